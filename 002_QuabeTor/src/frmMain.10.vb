@@ -1,0 +1,411 @@
+Imports System.Data.OleDb
+Imports Microsoft.Win32
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents frmAcftEdit As frmAcftType
+
+    Public Shared Property DefInstance() As frmMain
+        Get
+            ' A new form is built whenever none exists or the previous one was disposed. The flag
+            ' is true only while the constructor runs.
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_InitializingDefInstance = True
+                m_vb6FormDefInstance = New frmMain()
+                m_InitializingDefInstance = False
+            End If
+            Return m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As frmMain)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+
+    Public Sub objdsNORTENEX_PositionChanged()
+        ' Position is zero-based, so the first of 5 rows shows "1 of  5". An empty table shows "0
+        ' of  0".
+        Me.lblNavLocation.Text = (Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position + 1).ToString & _
+         " of  " & _
+          Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Count.ToString
+    End Sub
+
+    Public Sub UpdateDataSet()
+        Dim ChangedRows As New dsNORTENEX
+
+        ' End the current edit and write the changed rows in
+        ' the table passed into ChangedRows.
+        Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").EndCurrentEdit()
+        Me.BindingContext(Me.objdsNORTENEX, "tblEventAcc").EndCurrentEdit()
+
+        ' GetChanges returns Nothing when no row was changed, so nothing is written then.
+        ChangedRows = Me.objdsNORTENEX.GetChanges()
+
+        If Not ChangedRows Is Nothing Then
+            Try
+                ' Update the datasource with the changed rows.
+                UpdateDataSource(ChangedRows)
+
+                ' If the current row was updated write the new values to 
+                ' the dataset.
+                Me.objdsNORTENEX.Merge(ChangedRows)
+                ' Marks the merged rows unchanged so the next GetChanges does not send them again.
+                Me.objdsNORTENEX.AcceptChanges()
+            Catch exp As Exception
+                ' Handle the case where UpdateDataSource
+                ' throws an exception.
+                Throw exp
+            End Try
+
+        End If
+    End Sub
+
+    Public Sub LoadDataSet()
+        Dim NewDataSet As New dsNORTENEX
+
+        Try
+            FillDataSet(NewDataSet)
+        Catch exp As Exception
+            Throw exp
+        End Try
+
+        Try
+            ' FillDataSet runs first. If it fails, the current data is kept, because Clear is
+            ' never reached.
+            Me.objdsNORTENEX.Clear()
+            Me.objdsNORTENEX.Merge(NewDataSet)
+        Catch exp As Exception
+            Throw exp
+        End Try
+    End Sub
+
+    ' Make changes to the data in the datasource.
+    Public Sub UpdateDataSource(ByVal ChangedRows As dsNORTENEX)
+
+        ' Update the datasource.
+        Try
+            ' Connect to the datasource and Update.
+            If Not (ChangedRows Is Nothing) Then
+                ' One open connection serves every adapter. No transaction is used, so if one
+                ' adapter throws, the rows the earlier adapters wrote stay written and the rest
+                ' are skipped.
+                Me.OleDbConnection1.Open()
+
+                Me.adAcftType.Update(ChangedRows)
+
+                Me.adCurrencyInfo.Update(ChangedRows)
+                Me.adEventType.Update(ChangedRows)
+
+                Me.adInfoTakeOff.Update(ChangedRows)
+                Me.adInfoInflight.Update(ChangedRows)
+                Me.adInfoApproach.Update(ChangedRows)
+                Me.adInfoLand.Update(ChangedRows)
+
+                Me.adFlightLog.Update(ChangedRows)
+                Me.adICAO.Update(ChangedRows)
+                Me.adICAO_1.Update(ChangedRows)
+                Me.adOPR.Update(ChangedRows)
+
+
+                Me.adCurrencyInfo.Update(ChangedRows)
+
+                Me.adAuxTime.Update(ChangedRows)
+            End If
+        Catch exp As Exception
+            Throw exp
+        Finally
+            Me.OleDbConnection1.Close()
+        End Try
+    End Sub
+
+    Public Sub FillDataSet(ByVal dataSet As dsNORTENEX)
+
+        ' Ignore constraints while the data is in an inconsistent state.
+        dataSet.EnforceConstraints = False
+
+        Try
+
+            Me.OleDbConnection1.Open()
+            ' Get the data for the primary table by Filling the adapter.
+            Me.adAcftType.Fill(dataSet)
+
+            Me.adEventAcc.Fill(dataSet)
+            Me.adInfoTakeOff.Fill(dataSet)
+            Me.adInfoInflight.Fill(dataSet)
+            Me.adInfoApproach.Fill(dataSet)
+            Me.adInfoLand.Fill(dataSet)
+
+            Me.adEventType.Fill(dataSet)
+
+            Me.adFlightLog.Fill(dataSet)
+            Me.adICAO.Fill(dataSet)
+            Me.adICAO_1.Fill(dataSet)
+            Me.adOPR.Fill(dataSet)
+            Me.adAuxTime.Fill(dataSet)
+        Catch exp As Exception
+            Throw exp
+        Finally
+            ' Turning constraints back on checks the filled rows. If they break a constraint, this
+            ' throws from inside Finally.
+            dataSet.EnforceConstraints = True
+            OleDbConnection1.Close()
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' On close, the current record is saved only if airports, type and tail pass the same checks
+    ''' used by the toolbar.
+    ''' </summary>
+    Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        Dim TempName As String
+
+        Try
+            If Not NORTENEXFunctions.ValidICAO(cboTo, TempName) Then
+                ErrorProvider1.SetError(Me.cboTo, "Destination Required")
+                Exit Sub
+            End If
+
+            If Not NORTENEXFunctions.ValidICAO(cboFrom, TempName) Then
+                ErrorProvider1.SetError(Me.cboFrom, "Departure Location Required")
+                Exit Sub
+            End If
+
+            If Trim(cboType.Text) = "" Then
+                ErrorProvider1.SetError(Me.cboType, "Aircraft Type Required")
+                Exit Sub
+            End If
+            ' A type that is not in the list stops the save without an error message and moves
+            ' focus to the tail box.
+            If (cboType.FindStringExact(cboType.Text) = -1) Then
+                cboTail.Focus()
+                Exit Sub
+            End If
+
+
+            If Trim(cboTail.Text) = "" Then
+                ErrorProvider1.SetError(Me.cboTail, "Aircraft Tail Number Required")
+                Exit Sub
+            Else
+                ErrorProvider1.SetError(Me.cboTail, "")
+            End If
+            NORTENEXFunctions.UpdateRecord(DataClasses.recType.NotNew)
+        Catch exp As Exception
+            MsgBox(exp.Message, MsgBoxStyle.Critical, "Record Save Error")
+        End Try
+
+    End Sub
+
+    Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Me.saveMenu_Click()
+        Application.Exit()
+    End Sub
+
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Opens on the last record. With no rows, this is -1.
+        Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position = Me.objdsNORTENEX.Tables("tblFlightLogPPC").Rows.Count - 1
+        Me.objdsNORTENEX_PositionChanged()
+        SetupUserPref()
+        DisplayCurrentRecord()
+        NORTENEXFunctions.ConfigureTimeStyle()
+        Dim TimeBaseReg As RegistryKey
+        TimeBaseReg = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        Dim tmpTBString As String
+        Dim tmpTBlocal As Date = Date.UtcNow
+        ' Minutes from UTC to machine local time. In UTC-5 this is -300; in UTC+2 it is 120.
+        Dim TimeBaseShort As Short = DateDiff(DateInterval.Minute, tmpTBlocal, tmpTBlocal.ToLocalTime)
+        If TimeBaseReg Is Nothing = False Then
+            tmpTBString = TimeBaseReg.GetValue("TimeBase", "UTC")
+            ' A stored "UTC" sets TimeBase to the machine's offset, "Local" sets it to 0, and any
+            ' other value is read as a whole number of minutes.
+            Select Case tmpTBString
+                Case Is = "UTC"
+                    TimeBase = TimeBaseShort
+                    Me.ToolTip1.SetToolTip(NORTENEXFunctions.My.frmMain.DateTimePicker1, "Block Out Date (Local Time)")
+
+                Case Is = "Local"
+                    TimeBase = 0
+                    Me.ToolTip1.SetToolTip(Me.DateTimePicker1, "Block Out Date (UTC)")
+
+                Case Else
+                    ' A non-numeric value makes CInt throw, and nothing in this handler catches
+                    ' it. CInt rounds but the tooltip uses CDbl: "-330" gives TimeBase -330 and
+                    ' "-5.5 hrs".
+                    TimeBase = CInt(tmpTBString)
+                    Me.ToolTip1.SetToolTip(Me.DateTimePicker1, _
+                        "Block Out Date (Custom Time Offset: " & Format(CDbl(tmpTBString) / 60, "0.0") & " hrs)")
+
+            End Select
+            ' display tooltip for offset time 
+        Else
+            TimeBase = TimeBaseShort
+            Me.ToolTip1.SetToolTip(Me.DateTimePicker1, "Block Out Date (UTC)")
+        End If
+        Dim tmpdate As Date
+        ' Current time shifted by TimeBase with the seconds dropped. For example, 14:37:52 UTC
+        ' with TimeBase -300 shows "09:37".
+        tmpdate = DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow)
+        tmpdate = DateAdd(DateInterval.Second, -DatePart(DateInterval.Second, tmpdate), tmpdate)
+        Me.txtUTC.Text = Format(tmpdate, "HH:mm")
+
+        ' All four block times share one offset, so they stay consistent with txtUTC.
+        txtOut.TimeOffsetValue = TimeBase
+        txtOff.TimeOffsetValue = TimeBase
+        txtOn.TimeOffsetValue = TimeBase
+        txtIn.TimeOffsetValue = TimeBase
+
+        ' Ticks once a second.
+        Timer1.Interval = 1000
+        Timer1.Enabled = True
+
+        Try
+            TimeBaseReg = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+
+            Dim PicPath As String
+            ' The default is the My Pictures folder, not a file, so File.Exists is false unless
+            ' PicPath names a file, and the embedded picture is shown instead.
+            PicPath = TimeBaseReg.GetValue("PicPath", System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
+
+            If System.IO.File.Exists(PicPath) Then
+                Dim tmpImage As System.Drawing.Image
+                tmpImage = Image.FromFile(PicPath)
+                ' Width over height, for example 800 by 600 gives 1.333. Image.FromFile keeps the
+                ' file locked while the image is in use.
+                dblRatio = tmpImage.Width / tmpImage.Height
+                Me.PictureBox1.Image = tmpImage
+            Else
+                Dim picAssy As Reflection.Assembly
+                picAssy = System.Reflection.Assembly.GetExecutingAssembly
+                Dim thestr As IO.Stream
+                ' The name must match the embedded resource exactly. A missing resource gives
+                ' Nothing, FromStream then throws, and the Catch below reports it.
+                thestr = picAssy.GetManifestResourceStream("QuabeTor.C5LandingSmall.JPG")
+                PictureBox1.Image = System.Drawing.Image.FromStream(thestr)
+                dblRatio = 1.3
+            End If
+            ' Keeps the picture's proportions by sizing the width from the fixed height.
+            PictureBox1.Width = PictureBox1.Height * dblRatio
+        Catch exp As Exception
+            MsgBox(exp.Message, MsgBoxStyle.Critical, "Pic Setup on Form Load Error")
+        End Try
+
+        ' A new, empty DataSet each time the form loads.
+        dsCrewDay = New DataSet()
+    End Sub
+
+    
+    Private Sub ToolBar1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolBar1.GotFocus
+
+    End Sub
+
+    Private Sub ToolBar1_ButtonClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
+        Dim TempName As String
+        ToolBar1.Focus()
+        Try
+            ' Index 8 deletes. It skips the checks and the save so an incomplete record can still
+            ' be removed. Every other button first saves the current record, and a failed check or
+            ' save stops the move.
+            If Me.ToolBar1.Buttons.IndexOf(e.Button) <> 8 Then
+                If Not NORTENEXFunctions.ValidICAO(cboTo, TempName) Then
+                    ErrorProvider1.SetError(Me.cboTo, "Destination Required")
+                    Exit Sub
+                End If
+
+                If Not NORTENEXFunctions.ValidICAO(cboFrom, TempName) Then
+                    ErrorProvider1.SetError(Me.cboFrom, "Departure Location Required")
+                    Exit Sub
+                End If
+
+                If Trim(cboType.Text) = "" Then
+                    ErrorProvider1.SetError(Me.cboType, "Aircraft Type Required")
+                    Exit Sub
+                End If
+                If Me.cboType.FindStringExact(Me.cboType.Text) = -1 Then
+                    Me.cboTail.Focus()
+                    Exit Sub
+                End If
+                If Trim(cboTail.Text) = "" Then
+                    ErrorProvider1.SetError(Me.cboTail, "Aircraft Tail Number Required")
+                    Exit Sub
+                Else
+                    ErrorProvider1.SetError(Me.cboTail, "")
+                End If
+
+                If Not NORTENEXFunctions.UpdateRecord(DataClasses.recType.NotNew) Then
+                    MsgBox("Could not save record, please check for valid inputs and try again", MsgBoxStyle.Critical, _
+                     "Record Save Error")
+                    Exit Sub
+                End If
+            End If
+        Catch exp As Exception
+            MsgBox(exp.Message, MsgBoxStyle.Critical, "Record Save Error")
+        End Try
+
+        Try
+            Select Case ToolBar1.Buttons.IndexOf(e.Button)
+                Case 0
+                    Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position = 0
+                Case 1
+                    ' At the first row the manager keeps Position at 0.
+                    Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position -= 1
+                Case 2
+            'Leave be
+                Case 3
+                    Dim tmp1 As Integer = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position
+                    Dim tmp2 As Integer = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Count - 1
+                    ' The binding manager keeps Position inside the list, so +1 on the last row
+                    ' stays put. tmp1 and tmp2 are taken first so that case can be detected and a
+                    ' new record appended.
+                    Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position += 1
+
+                    If tmp1 = tmp2 Then
+                        Try
+                            Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").EndCurrentEdit()
+                            ' AddNew moves Position to the new row, and MakeNewRecord then fills
+                            ' it.
+                            Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").AddNew()
+
+                            Me.objdsNORTENEX_PositionChanged()
+                            If Not MakeNewRecord() Then
+                                MessageBox.Show("Could not Make new record", "Record Add Error")
+                                Exit Sub
+                            End If
+                        Catch exp As Exception
+                            MessageBox.Show(exp.Message, "Record Add Error")
+                        End Try
+                    End If
+                Case 4
+                    Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position = Me.objdsNORTENEX.Tables("tblFlightLogPPC").Rows.Count - 1
+
+                Case 6
+                    Try
+                        Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").EndCurrentEdit()
+                        Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").AddNew()
+
+                        Me.objdsNORTENEX_PositionChanged()
+                        MakeNewRecord()
+                    Catch exp As Exception
+                        MessageBox.Show(exp.Message, "Record Add Error")
+                    End Try
+                Case 8
+
+                    If Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Count > 0 Then
+                        ' The event row is deleted from the database before the bound row is
+                        ' removed. A non-integer txtEventID throws here, before RemoveAt, so the
+                        ' row stays.
+                        NORTENEXFunctions.DeleteEvent(CInt(Me.txtEventID.Text))
+                        Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").RemoveAt(Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position)
+                        Me.objdsNORTENEX_PositionChanged()
+                    End If
+
+            End Select
+        Catch exp As Exception
+            MsgBox(exp.Message, MsgBoxStyle.Critical, "Record Move Error")
+        End Try
+        ' Runs after every button, including one whose case failed, so the label and fields match
+        ' the current position.
+        Me.objdsNORTENEX_PositionChanged()
+        DisplayCurrentRecord()
+    End Sub
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmUtil
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlPICTotals As System.Windows.Forms.Panel
+    Friend WithEvents pnlSICTotals As System.Windows.Forms.Panel
+    Friend WithEvents pnlOtherTotals As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents tbtSubNight As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubIFR As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubXCountry As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubSolo As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubDualR As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubSimIFR As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubFormation As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubSimulator As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubCust01 As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubCust02 As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubPrimary As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubSecondary As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubInstructor As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubEvaluator As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtSubOther As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtPICFormation As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtPICXCountry As TextBoxTime.TextBoxTime
+    Friend WithEvents tbtPICSimulator As TextBoxTime.TextBoxTime
+    Friend WithEvents lblID As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox8 As GroupBox
+End Class
