@@ -52,6 +52,31 @@ Partial Module NORTENEXFunctions
         End Property
     End Class
 
+    ' Module code names the shared forms by their type names: these read the holders above.
+    Friend ReadOnly Property frmMain() As frmMain
+        Get
+            Return My.frmMain
+        End Get
+    End Property
+
+    Friend ReadOnly Property frmTotals() As frmTotals
+        Get
+            Return My.frmTotals
+        End Get
+    End Property
+
+    Friend ReadOnly Property frmUtil() As frmUtil
+        Get
+            Return My.frmUtil
+        End Get
+    End Property
+
+    Friend ReadOnly Property frmSearch() As frmSearch
+        Get
+            Return My.frmSearch
+        End Get
+    End Property
+
 
 #End Region
 
@@ -66,12 +91,6 @@ Partial Module NORTENEXFunctions
         USMil
         FAR121
         User
-    End Enum
-
-    Enum UnUsed
-        Aircraft = 1
-        Airports = 2
-        Events = 3
     End Enum
 
 #End Region

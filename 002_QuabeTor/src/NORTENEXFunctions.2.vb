@@ -194,7 +194,7 @@ Partial Module NORTENEXFunctions
             End If
             Return False
         Else
-            If cbo.FindStringExact(cbo.Text) = ComboBox.NoMatches Then
+            If cbo.FindStringExact(cbo.Text) = ListBox.NoMatches Then
                 Resp = MsgBox("Add " & cbo.Text.ToUpper.Trim & " as a new airport?", MsgBoxStyle.YesNo, "New Airport?")
                 If Resp = MsgBoxResult.Yes Then
                     newAirport = New ICAOdata
@@ -282,7 +282,7 @@ Partial Module NORTENEXFunctions
             strErrorMsg = "Aircraft type is required."
             Return False
         Else
-            If cbo.FindStringExact(cbo.Text) = ComboBox.NoMatches Then
+            If cbo.FindStringExact(cbo.Text) = ListBox.NoMatches Then
                 Resp = MsgBox("Add " & cbo.Text.ToUpper.Trim & " as a new aircraft type?", MsgBoxStyle.YesNo, "New Aircraft Type?")
                 If Resp = MsgBoxResult.Yes Then
                     frmMain.frmAcftEdit.txtShortName.Text = cbo.Text.ToUpper.Trim
@@ -410,11 +410,11 @@ Partial Module NORTENEXFunctions
             'Now hide seconds fields?
             strKeyVal = keyLmy.GetValue("TimePref", "010")
             ' Only the second character of TimePref is read. The default "010" therefore shows
-            ' seconds in the block time box.
+            ' tenths in the block time box, as TimeDispFormats reads it.
             If Mid(strKeyVal, 2, 1) = "1" Then
-                frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.ciHoursMinutesSeconds
+                frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
             Else
-                frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.ciHoursMinutes
+                frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
             End If
 
         End If

@@ -344,12 +344,12 @@ Partial Module NORTENEXFunctions
                             ' The times are formatted with the fixed en-US culture so that
                             ' TimeValue always receives "HH:mm" with a colon, whatever the user's
                             ' culture is.
-                            nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), TimeValue(dIn.ToString("HH:mm", ci)), FirstDayOfWeek.Sunday, FirstWeekOfYear.FirstJan1))
+                            nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), TimeValue(dIn.ToString("HH:mm", ci)), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
                             ' A negative difference means the flight crossed midnight, so the in
                             ' time is moved to the next day. For example, out 23:30 and in 01:10
                             ' gives -1340, and retrying with one day added gives 100 minutes.
                             If nFlt < 0 Then
-                                nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), DateAdd(DateInterval.Day, 1, TimeValue(dIn.ToString("HH:mm", ci))), FirstDayOfWeek.Sunday, FirstWeekOfYear.FirstJan1))
+                                nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), DateAdd(DateInterval.Day, 1, TimeValue(dIn.ToString("HH:mm", ci))), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
                             End If
                         End If
                     End If
@@ -395,9 +395,9 @@ Partial Module NORTENEXFunctions
                             ' dates of dteOff and dteIn are dropped.
                             nFlt = CInt(CDbl(FindFlightTime(CDate(dOut.ToString("HH:mm", ci)), CDate(dIn.ToString("HH:mm", ci)))) * 60)
                         Else
-                            nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), TimeValue(dIn.ToString("HH:mm", ci)), FirstDayOfWeek.Sunday, FirstWeekOfYear.FirstJan1))
+                            nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), TimeValue(dIn.ToString("HH:mm", ci)), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
                             If nFlt < 0 Then
-                                nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), DateAdd(DateInterval.Day, 1, TimeValue(dIn.ToString("HH:mm", ci))), FirstDayOfWeek.Sunday, FirstWeekOfYear.FirstJan1))
+                                nFlt = CInt(DateDiff("n", TimeValue(dOut.ToString("HH:mm", ci)), DateAdd(DateInterval.Day, 1, TimeValue(dIn.ToString("HH:mm", ci))), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
                             End If
                         End If
                     End If

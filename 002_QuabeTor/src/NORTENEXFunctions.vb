@@ -327,6 +327,112 @@ Partial Module NORTENEXFunctions
         End If
         Return bRetVal
     End Function
+    ''' <summary>
+    ''' The time columns of tblAuxFLightTime, in the order of frmMain.AuxBoxes.
+    ''' </summary>
+    Public ReadOnly AuxColumns() As String = {"dblXCountry", "dblSolo", "dblDualReceived", "dblSimIFR", "dblFormation", _
+        "dblSimular", "dblCustom01", "dblCustom02", "dblPrimaryTime", "dblSecondaryTime", "dblIPTime", "dblEvaluatorTime", "dblOtherTime"}
+    ''' <summary>
+    ''' The tblFlightLogPPC columns that the main window edits, in the order FlightLogValues gives them.
+    ''' </summary>
+    Private ReadOnly FlightLogColumns() As String = {"dteDate", "intFrom", "intTo", "strTail", "intType", "dteOut", "dteOff", _
+        "dteOn", "dteIn", "Block", "Flight", "Night", "IFR", "booCommander", "booSIC", "booDeadhead", "memCrew", "Notes", "txtFlightNumber"}
+
+    Public Function SaveFlightLog(ByVal intEventID As Integer, ByVal RecType As recType) As Boolean
+        Dim vals() As Object = FlightLogValues()
+        SaveRow("tblFlightLogPPC", "EventID", intEventID, "EventID", FlightLogColumns, vals)
+        ' The window's own copy of the row follows, so moving back to it shows what was saved.
+        Dim dr As DataRow = frmMain.objdsNORTENEX.tblFlightLogPPC.Rows.Find(intEventID)
+        If Not dr Is Nothing Then
+            For X As Integer = 0 To FlightLogColumns.Length - 1
+                dr(FlightLogColumns(X)) = vals(X)
+            Next
+        End If
+        Return True
+    End Function
+    Public Function SaveOPR(ByVal intEventID As Integer) As Boolean
+        SaveRow("tblOPRData", "EventID", intEventID, "OPRInfoID", New String() {"dblPAX", "dblCargo"}, _
+            New Object() {CInt(frmMain.nPax.Value), CInt(Val(frmMain.txtCargo.Text))})
+        Return True
+    End Function
+    Public Function SaveAux(ByVal intEventID As Integer) As Boolean
+        Dim boxes() As TextBoxTime.TextBoxTime = frmMain.AuxBoxes()
+        Dim vals(boxes.Length - 1) As Object
+        For X As Integer = 0 To boxes.Length - 1
+            vals(X) = MinutesOrNull(boxes(X).ValueMinutes)
+        Next
+        SaveRow("tblAuxFLightTime", "EventID", intEventID, "AuxFlightTimeID", AuxColumns, vals)
+        Return True
+    End Function
+    ''' <summary>
+    ''' The shown flight's values for FlightLogColumns. An empty time box gives Null; the times of
+    ''' day are put on the flight's date.
+    ''' </summary>
+    Private Function FlightLogValues() As Object()
+        Dim f As frmMain = frmMain
+        Dim dteDate As Date = f.DateTimePicker1.Value.Date
+        Dim times() As TextBoxTime.TextBoxTime = {f.txtOut, f.txtOff, f.txtOn, f.txtIn}
+        Dim dtes(3) As Object
+        For X As Integer = 0 To 3
+            If times(X).ValueMinutes < 0 Then dtes(X) = DBNull.Value Else dtes(X) = dteDate.AddMinutes(times(X).ValueMinutes)
+        Next
+        Dim flight As Object = DBNull.Value
+        If f.txtOff.ValueMinutes >= 0 And f.txtOn.ValueMinutes >= 0 Then flight = OffToOnMinutes(dtes(1), dtes(2))
+        Return New Object() {dteDate, ComboValue(f.cboFrom), ComboValue(f.cboTo), Trim(f.cboTail.Text), ComboValue(f.cboType), _
+            dtes(0), dtes(1), dtes(2), dtes(3), MinutesOrNull(f.tbtBlock.ValueMinutes), flight, _
+            MinutesOrNull(f.TextBoxTime6.ValueMinutes), MinutesOrNull(f.TextBoxTime7.ValueMinutes), _
+            f.cboCommand.SelectedIndex = 1, f.cboCommand.SelectedIndex = 2, f.cboCommand.SelectedIndex = 3, _
+            f.txtCrew.Text, f.txtNotes.Text, f.txtFlightNumber.Text}
+    End Function
+    Public Function MinutesOrNull(ByVal intMinutes As Integer) As Object
+        If intMinutes < 0 Then Return DBNull.Value
+        Return intMinutes
+    End Function
+    Private Function ComboValue(ByVal cbo As ComboBox) As Object
+        If cbo.SelectedIndex = -1 OrElse cbo.SelectedValue Is Nothing Then Return DBNull.Value
+        Return cbo.SelectedValue
+    End Function
+    ''' <summary>
+    ''' Writes vals into cols of the row of tbl whose keyCol is keyVal; with no such row, one is
+    ''' inserted, and idCol gets the next free number.
+    ''' </summary>
+    Private Sub SaveRow(ByVal tbl As String, ByVal keyCol As String, ByVal keyVal As Integer, ByVal idCol As String, ByVal cols() As String, ByVal vals() As Object)
+        Dim args As New List(Of Object)(vals)
+        args.Add(keyVal)
+        If ExecParams("UPDATE " & tbl & " SET " & String.Join(" = ?, ", cols) & " = ? WHERE " & keyCol & " = ?", args.ToArray()) > 0 Then Exit Sub
+        Dim names As New List(Of String)(cols)
+        names.Add(keyCol)
+        If idCol <> keyCol Then
+            Dim intRecs As Integer
+            Dim dsNew As New DataSet
+            ExecSQL("SELECT Max(" & idCol & ") FROM " & tbl, intRecs, dsNew)
+            names.Add(idCol)
+            args.Add(MakeInt(dsNew.Tables(0).Rows(0).Item(0)) + 1)
+        End If
+        ExecParams("INSERT INTO " & tbl & " (" & String.Join(", ", names) & ") VALUES (" & _
+            String.Join(", ", Enumerable.Repeat("?", names.Count)) & ")", args.ToArray())
+    End Sub
+    ''' <summary>
+    ''' Runs strSQL with vals bound in order to its ? marks, and returns the rows it changed; with
+    ''' dtResults given, it is filled with the rows the query returns.
+    ''' </summary>
+    Public Function ExecParams(ByVal strSQL As String, ByVal vals() As Object, Optional ByVal dtResults As DataTable = Nothing) As Integer
+        Dim cn As New System.Data.OleDb.OleDbConnection
+        cn.ConnectionString = sConnectString
+        cn.Open()
+        Try
+            Dim cmd As New System.Data.OleDb.OleDbCommand(strSQL, cn)
+            For Each v As Object In vals
+                cmd.Parameters.Add(New System.Data.OleDb.OleDbParameter("p" & cmd.Parameters.Count, v))
+            Next
+            If dtResults Is Nothing Then Return cmd.ExecuteNonQuery()
+            Dim da As New System.Data.OleDb.OleDbDataAdapter
+            da.SelectCommand = cmd
+            Return da.Fill(dtResults)
+        Finally
+            cn.Close()
+        End Try
+    End Function
     Public Function DeleteEventAccForEvntID(ByVal DeleteAll As Boolean, Optional ByVal intEventID As Integer = 0, Optional ByVal X As Integer = 0, Optional ByVal intEventAcc As Integer = 0) As Boolean
         Dim nNumRecsReturned As Integer
         Dim bRetVal As Boolean = False

@@ -201,6 +201,13 @@ Public Class frmAcftType
         End Set
     End Property
 
+    ''' <summary>
+    ''' AddNewAcftInfo doubles the quotes for its SQL itself, so the text is kept as typed.
+    ''' </summary>
+    Private Function HandleQuote(ByVal strText As String) As String
+        Return strText
+    End Function
+
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim tmpAcft As New DataClasses.AcftType
 
@@ -210,7 +217,7 @@ Public Class frmAcftType
         tmpAcft.LongName = HandleQuote(Trim(MakeString(txtLongName.Text)))
         tmpAcft.Heavy = chkHeavy.Checked
         tmpAcft.bTurboProp = chkTP.Checked
-        tmpAcft.Military = chkMulti.Checked
+        tmpAcft.bMultiEngine = chkMulti.Checked
         tmpAcft.Retractable = chkRetract.Checked
         tmpAcft.bTurbine = chkTurbine.Checked
         tmpAcft.Military = chkMil.Checked

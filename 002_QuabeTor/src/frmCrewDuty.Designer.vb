@@ -163,13 +163,13 @@ Partial Class frmCrewDuty
     'tbtCDTLeft
     '
     Me.tbtCDTLeft.BackColor = System.Drawing.SystemColors.Control
-    Me.tbtCDTLeft.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AcceptDay
+    Me.tbtCDTLeft.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AnyCharacter
     Me.tbtCDTLeft.Enabled = False
     Me.tbtCDTLeft.Location = New System.Drawing.Point(224, 88)
     Me.tbtCDTLeft.Name = "tbtCDTLeft"
     Me.tbtCDTLeft.Size = New System.Drawing.Size(77, 20)
     Me.tbtCDTLeft.TabIndex = 56
-    Me.tbtCDTLeft.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.DisplayFormatLeadingZero
+    Me.tbtCDTLeft.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
     Me.tbtCDTLeft.TimeOffsetValue = CType(300, Short)
     Me.tbtCDTLeft.TimeString = ""
     Me.tbtCDTLeft.ValueMinutes = -1
@@ -177,13 +177,13 @@ Partial Class frmCrewDuty
     'tbtFDPLeft
     '
     Me.tbtFDPLeft.BackColor = System.Drawing.SystemColors.Control
-    Me.tbtFDPLeft.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AcceptDay
+    Me.tbtFDPLeft.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AnyCharacter
     Me.tbtFDPLeft.Enabled = False
     Me.tbtFDPLeft.Location = New System.Drawing.Point(224, 64)
     Me.tbtFDPLeft.Name = "tbtFDPLeft"
     Me.tbtFDPLeft.Size = New System.Drawing.Size(77, 20)
     Me.tbtFDPLeft.TabIndex = 55
-    Me.tbtFDPLeft.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.DisplayFormatLeadingZero
+    Me.tbtFDPLeft.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
     Me.tbtFDPLeft.TimeOffsetValue = CType(300, Short)
     Me.tbtFDPLeft.TimeString = ""
     Me.tbtFDPLeft.ValueMinutes = -1
@@ -191,13 +191,13 @@ Partial Class frmCrewDuty
     'tbtTimeAloftLeft
     '
     Me.tbtTimeAloftLeft.BackColor = System.Drawing.SystemColors.Control
-    Me.tbtTimeAloftLeft.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AcceptDay
+    Me.tbtTimeAloftLeft.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AnyCharacter
     Me.tbtTimeAloftLeft.Enabled = False
     Me.tbtTimeAloftLeft.Location = New System.Drawing.Point(224, 40)
     Me.tbtTimeAloftLeft.Name = "tbtTimeAloftLeft"
     Me.tbtTimeAloftLeft.Size = New System.Drawing.Size(77, 20)
     Me.tbtTimeAloftLeft.TabIndex = 54
-    Me.tbtTimeAloftLeft.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.DisplayFormatLeadingZero
+    Me.tbtTimeAloftLeft.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
     Me.tbtTimeAloftLeft.TimeOffsetValue = CType(300, Short)
     Me.tbtTimeAloftLeft.TimeString = ""
     Me.tbtTimeAloftLeft.ValueMinutes = -1
@@ -205,12 +205,12 @@ Partial Class frmCrewDuty
     'tbtCDTLimit
     '
     Me.tbtCDTLimit.BackColor = System.Drawing.SystemColors.Control
-    Me.tbtCDTLimit.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AcceptDay
+    Me.tbtCDTLimit.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AnyCharacter
     Me.tbtCDTLimit.Location = New System.Drawing.Point(128, 88)
     Me.tbtCDTLimit.Name = "tbtCDTLimit"
     Me.tbtCDTLimit.Size = New System.Drawing.Size(77, 20)
     Me.tbtCDTLimit.TabIndex = 56
-    Me.tbtCDTLimit.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.DisplayFormatLeadingZero
+    Me.tbtCDTLimit.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
     Me.tbtCDTLimit.TimeOffsetValue = CType(300, Short)
     Me.tbtCDTLimit.TimeString = "18:00"
     Me.tbtCDTLimit.ValueMinutes = 1080
@@ -218,12 +218,12 @@ Partial Class frmCrewDuty
     'tbtFDPLimit
     '
     Me.tbtFDPLimit.BackColor = System.Drawing.SystemColors.Control
-    Me.tbtFDPLimit.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AcceptDay
+    Me.tbtFDPLimit.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AnyCharacter
     Me.tbtFDPLimit.Location = New System.Drawing.Point(128, 64)
     Me.tbtFDPLimit.Name = "tbtFDPLimit"
     Me.tbtFDPLimit.Size = New System.Drawing.Size(77, 20)
     Me.tbtFDPLimit.TabIndex = 55
-    Me.tbtFDPLimit.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.DisplayFormatLeadingZero
+    Me.tbtFDPLimit.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
     Me.tbtFDPLimit.TimeOffsetValue = CType(300, Short)
     Me.tbtFDPLimit.TimeString = "16:00"
     Me.tbtFDPLimit.ValueMinutes = 960
@@ -231,12 +231,12 @@ Partial Class frmCrewDuty
     'tbtTimeAloftLimit
     '
     Me.tbtTimeAloftLimit.BackColor = System.Drawing.SystemColors.Control
-    Me.tbtTimeAloftLimit.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AcceptDay
+    Me.tbtTimeAloftLimit.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AnyCharacter
     Me.tbtTimeAloftLimit.Location = New System.Drawing.Point(128, 40)
     Me.tbtTimeAloftLimit.Name = "tbtTimeAloftLimit"
     Me.tbtTimeAloftLimit.Size = New System.Drawing.Size(77, 20)
     Me.tbtTimeAloftLimit.TabIndex = 54
-    Me.tbtTimeAloftLimit.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.DisplayFormatLeadingZero
+    Me.tbtTimeAloftLimit.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
     Me.tbtTimeAloftLimit.TimeOffsetValue = CType(300, Short)
     Me.tbtTimeAloftLimit.TimeString = "08:00"
     Me.tbtTimeAloftLimit.ValueMinutes = 480
@@ -366,12 +366,12 @@ Partial Class frmCrewDuty
     'tbtValue
     '
     Me.tbtValue.BackColor = System.Drawing.SystemColors.Control
-    Me.tbtValue.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AcceptDay
+    Me.tbtValue.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.AnyCharacter
     Me.tbtValue.Location = New System.Drawing.Point(9, 16)
     Me.tbtValue.Name = "tbtValue"
     Me.tbtValue.Size = New System.Drawing.Size(77, 20)
     Me.tbtValue.TabIndex = 57
-    Me.tbtValue.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.DisplayFormatLeadingZero
+    Me.tbtValue.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
     Me.tbtValue.TimeOffsetValue = CType(300, Short)
     Me.tbtValue.TimeString = "01:00"
     Me.tbtValue.ValueMinutes = 60

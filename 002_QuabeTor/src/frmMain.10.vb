@@ -4,7 +4,7 @@ Imports Microsoft.Win32
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Public WithEvents frmAcftEdit As frmAcftType
+    Public WithEvents frmAcftEdit As New frmAcftType()
 
     Public Shared Property DefInstance() As frmMain
         Get
@@ -294,6 +294,149 @@ Partial Public Class frmMain
     End Sub
 
     
+    ''' <summary>
+    ''' The category time boxes, in the order of NORTENEXFunctions.AuxColumns.
+    ''' </summary>
+    Friend Function AuxBoxes() As TextBoxTime.TextBoxTime()
+        Return New TextBoxTime.TextBoxTime() {TextBoxTime8, TextBoxTime15, TextBoxTime9, TextBoxTime10, TextBoxTime11, _
+            TextBoxTime12, TextBoxTime13, TextBoxTime14, TextBoxTime1, TextBoxTime2, TextBoxTime3, TextBoxTime4, TextBoxTime5}
+    End Function
+
+    ''' <summary>
+    ''' Applies the settings that frmUserPref stores to this window.
+    ''' </summary>
+    Public Sub SetupUserPref()
+        Dim PrefKey As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        ' The third character of TimePref picks the sub-category format, as frmUserPref saves it.
+        If Mid(CStr(PrefKey.GetValue("TimePref", "1011")), 3, 1) = "0" Then
+            SubCatDisplayFormat = SubCatDsply.HHHmmm
+        Else
+            SubCatDisplayFormat = SubCatDsply.HoursTenths
+        End If
+        ' frmCrewDuty stores the limit in minutes, with the same default.
+        intFDPMinutes = CInt(PrefKey.GetValue("FDP", "960"))
+        PrefKey.Close()
+        NORTENEXFunctions.LoadAuxNames()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the current tblFlightLogPPC row, and the rows stored with it, in the window's
+    ''' controls. An empty Null time shows as an empty box.
+    ''' </summary>
+    Friend Sub DisplayCurrentRecord()
+        Dim cm As BindingManagerBase = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC")
+        ListView1.Items.Clear()
+        ReDim EventLog(3, 0)
+        If cm.Count = 0 OrElse cm.Position < 0 Then Exit Sub
+        Dim dr As DataRow = CType(cm.Current, DataRowView).Row
+        Dim intEventID As Integer = MakeInt(dr("EventID"))
+
+        If Not IsDBNull(dr("dteDate")) Then DateTimePicker1.Value = dr("dteDate")
+        ShowValue(cboFrom, dr("intFrom"))
+        ShowValue(cboTo, dr("intTo"))
+        ShowValue(cboType, dr("intType"))
+        cboTail.Text = MakeString(dr("strTail"))
+        txtOut.TimeString = MakeHHmmString(dr("dteOut"))
+        txtOff.TimeString = MakeHHmmString(dr("dteOff"))
+        txtOn.TimeString = MakeHHmmString(dr("dteOn"))
+        txtIn.TimeString = MakeHHmmString(dr("dteIn"))
+        tbtBlock.ValueMinutes = MinutesOf(dr("Block"))
+        txtBlock.Text = tbtBlock.TimeString
+        Dim flight As Integer = MinutesOf(dr("Flight"))
+        If flight < 0 Then
+            txtFlight.Text = ""
+        ElseIf TimeDispFormats().Flight = DataClasses.MyTimeFormat.HHHmm Then
+            txtFlight.Text = ConvertMinutesToFlighTimeString(flight)
+        Else
+            txtFlight.Text = MinutesToHoursTenths(flight)
+        End If
+        TextBoxTime6.ValueMinutes = MinutesOf(dr("Night"))
+        TextBoxTime7.ValueMinutes = MinutesOf(dr("IFR"))
+        txtCrew.Text = MakeString(dr("memCrew"))
+        txtNotes.Text = MakeString(dr("Notes"))
+        txtFlightNumber.Text = MakeString(dr("txtFlightNumber"))
+        cboCommand.SelectedIndex = 0
+        If MakeBoolean(dr("booCommander")) Then cboCommand.SelectedIndex = 1
+        If MakeBoolean(dr("booSIC")) Then cboCommand.SelectedIndex = 2
+        If MakeBoolean(dr("booDeadhead")) Then cboCommand.SelectedIndex = 3
+
+        Dim dt As New DataTable
+        ExecParams("SELECT dblPAX, dblCargo FROM tblOPRData WHERE EventID = ?", New Object() {intEventID}, dt)
+        nPax.Value = 0
+        txtCargo.Text = ""
+        If dt.Rows.Count > 0 Then
+            nPax.Value = MakeInt(dt.Rows(0)("dblPAX"))
+            txtCargo.Text = MakeString(dt.Rows(0)("dblCargo"))
+        End If
+
+        dt = New DataTable
+        ExecParams("SELECT " & String.Join(", ", AuxColumns) & " FROM tblAuxFLightTime WHERE EventID = ?", New Object() {intEventID}, dt)
+        Dim boxes() As TextBoxTime.TextBoxTime = AuxBoxes()
+        For X As Integer = 0 To boxes.Length - 1
+            If dt.Rows.Count > 0 Then boxes(X).ValueMinutes = MinutesOf(dt.Rows(0)(X)) Else boxes(X).ValueMinutes = -1
+        Next
+
+        dt = New DataTable
+        ExecParams("SELECT tblEventAcc.NumAcc, tblEventAcc.DayOrNt, tblEventAcc.Seat, tblEventAcc.EventInfoID, tblEventInfo.EventName " & _
+            "FROM tblEventAcc INNER JOIN tblEventInfo ON tblEventAcc.EventInfoID = tblEventInfo.EventInfoID " & _
+            "WHERE tblEventAcc.LogEventID = ? ORDER BY tblEventAcc.EvenAccID", New Object() {intEventID}, dt)
+        For Each ev As DataRow In dt.Rows
+            AddToEventList(MakeInt(ev(0)), MakeBoolean(ev(1)), MakeInt(ev(2)), MakeInt(ev(3)), MakeString(ev(4)))
+        Next
+    End Sub
+
+    Private Function MinutesOf(ByVal value As Object) As Integer
+        If IsDBNull(value) Then Return -1
+        Return CInt(value)
+    End Function
+
+    Private Sub ShowValue(ByVal cbo As ComboBox, ByVal value As Object)
+        If IsDBNull(value) Then
+            cbo.SelectedIndex = -1
+            cbo.Text = ""
+        Else
+            cbo.SelectedValue = value
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Fills the row that AddNew has just made: the next EventID, today's date in the time base,
+    ''' and the defaults that frmUserPref stores.
+    ''' </summary>
+    Friend Function MakeNewRecord() As Boolean
+        Dim cm As BindingManagerBase = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC")
+        Dim drNew As DataRowView = CType(cm.Current, DataRowView)
+        Dim intRecs As Integer
+        Dim dsMax As New DataSet
+        ExecSQL("SELECT Max(EventID) FROM tblFlightLogPPC", intRecs, dsMax)
+        drNew("EventID") = Math.Max(MakeInt(dsMax.Tables(0).Rows(0).Item(0)), MakeInt(objdsNORTENEX.tblFlightLogPPC.Compute("Max(EventID)", ""))) + 1
+        drNew("dteDate") = DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow).Date
+
+        Dim PrefKey As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        Dim DefaultAC As Integer = CInt(PrefKey.GetValue("DefaultAC", "-1"))
+        If DefaultAC <> -1 Then drNew("intType") = DefaultAC
+        Dim DefaultPIC As String = CStr(PrefKey.GetValue("DefaultPIC", "0"))
+        drNew("booCommander") = (DefaultPIC = "1")
+        drNew("booSIC") = (DefaultPIC = "2")
+        drNew("booDeadhead") = False
+        ' The flight before this one is the last row of the table, ahead of the new one.
+        Dim rows As DataRowCollection = objdsNORTENEX.tblFlightLogPPC.Rows
+        If rows.Count > 0 Then
+            If CStr(PrefKey.GetValue("ToIsFrom", "False")) = "True" Then drNew("intFrom") = rows(rows.Count - 1)("intTo")
+            If CStr(PrefKey.GetValue("CrewCopy", "False")) = "True" Then drNew("memCrew") = rows(rows.Count - 1)("memCrew")
+        End If
+        PrefKey.Close()
+        cm.EndCurrentEdit()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' File > Exit saves the shown record with the same checks as closing the window.
+    ''' </summary>
+    Private Sub saveMenu_Click()
+        frmMain_Closing(Me, New System.ComponentModel.CancelEventArgs())
+    End Sub
+
     Private Sub ToolBar1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolBar1.GotFocus
 
     End Sub

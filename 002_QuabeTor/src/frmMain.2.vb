@@ -6,9 +6,8 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "Member Variables"
-    Private frmAcftEdit As New frmAcftType()
     Private dblRatio As Double = 1.3
-    Private bRegistered As Boolean = False
+    Friend bRegistered As Boolean = False
 #End Region
 
 #Region "Public Subs"
@@ -42,6 +41,9 @@ Partial Public Class frmMain
                 End Try
             End If
         End If
+
+        ' Form code outside the modules reaches this window as frmMain, VB's default instance.
+        My.Forms.m_frmMain = DefInstance
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -570,12 +570,12 @@ Partial Public Class frmMain
         'tbtBlock
         '
         Me.tbtBlock.BackColor = System.Drawing.SystemColors.Control
-        Me.tbtBlock.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.textTimeNumericOnly
+        Me.tbtBlock.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtBlock.Location = New System.Drawing.Point(176, 20)
         Me.tbtBlock.Name = "tbtBlock"
         Me.tbtBlock.Size = New System.Drawing.Size(77, 20)
         Me.tbtBlock.TabIndex = 53
-        Me.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.textHmFormat
+        Me.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtBlock.TimeOffsetValue = CType(300, Short)
         Me.tbtBlock.TimeString = ""
         Me.tbtBlock.ValueMinutes = -1

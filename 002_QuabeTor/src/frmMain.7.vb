@@ -266,12 +266,12 @@ Partial Public Class frmMain
         'txtOut
         '
         Me.txtOut.BackColor = System.Drawing.SystemColors.Control
-        Me.txtOut.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.OnlyNumbers
+        Me.txtOut.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.txtOut.Location = New System.Drawing.Point(48, 16)
         Me.txtOut.Name = "txtOut"
         Me.txtOut.Size = New System.Drawing.Size(77, 20)
         Me.txtOut.TabIndex = 53
-        Me.txtOut.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursMinutes
+        Me.txtOut.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.ClockOnly
         Me.txtOut.TimeOffsetValue = CType(300, Short)
         Me.txtOut.TimeString = ""
         Me.txtOut.ValueMinutes = -1
@@ -279,12 +279,12 @@ Partial Public Class frmMain
         'txtOff
         '
         Me.txtOff.BackColor = System.Drawing.SystemColors.Control
-        Me.txtOff.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.OnlyNumbers
+        Me.txtOff.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.txtOff.Location = New System.Drawing.Point(48, 40)
         Me.txtOff.Name = "txtOff"
         Me.txtOff.Size = New System.Drawing.Size(77, 20)
         Me.txtOff.TabIndex = 53
-        Me.txtOff.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursMinutes
+        Me.txtOff.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.ClockOnly
         Me.txtOff.TimeOffsetValue = CType(300, Short)
         Me.txtOff.TimeString = ""
         Me.txtOff.ValueMinutes = -1
@@ -292,12 +292,12 @@ Partial Public Class frmMain
         'txtOn
         '
         Me.txtOn.BackColor = System.Drawing.SystemColors.Control
-        Me.txtOn.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.OnlyNumbers
+        Me.txtOn.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.txtOn.Location = New System.Drawing.Point(48, 64)
         Me.txtOn.Name = "txtOn"
         Me.txtOn.Size = New System.Drawing.Size(77, 20)
         Me.txtOn.TabIndex = 53
-        Me.txtOn.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursMinutes
+        Me.txtOn.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.ClockOnly
         Me.txtOn.TimeOffsetValue = CType(300, Short)
         Me.txtOn.TimeString = ""
         Me.txtOn.ValueMinutes = -1
@@ -305,12 +305,12 @@ Partial Public Class frmMain
         'txtIn
         '
         Me.txtIn.BackColor = System.Drawing.SystemColors.Control
-        Me.txtIn.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.OnlyNumbers
+        Me.txtIn.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.txtIn.Location = New System.Drawing.Point(48, 88)
         Me.txtIn.Name = "txtIn"
         Me.txtIn.Size = New System.Drawing.Size(77, 20)
         Me.txtIn.TabIndex = 53
-        Me.txtIn.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursMinutes
+        Me.txtIn.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.ClockOnly
         Me.txtIn.TimeOffsetValue = CType(300, Short)
         Me.txtIn.TimeString = ""
         Me.txtIn.ValueMinutes = -1
@@ -756,12 +756,12 @@ Partial Public Class frmMain
         'TextBoxTime1
         '
         Me.TextBoxTime1.BackColor = System.Drawing.SystemColors.Control
-        Me.TextBoxTime1.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.OnlyNumbers
+        Me.TextBoxTime1.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.TextBoxTime1.Location = New System.Drawing.Point(272, 16)
         Me.TextBoxTime1.Name = "TextBoxTime1"
         Me.TextBoxTime1.Size = New System.Drawing.Size(77, 20)
         Me.TextBoxTime1.TabIndex = 63
-        Me.TextBoxTime1.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.Decimal
+        Me.TextBoxTime1.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.TextBoxTime1.TimeOffsetValue = CType(300, Short)
         Me.TextBoxTime1.TimeString = ""
         Me.TextBoxTime1.ValueMinutes = -1
@@ -769,12 +769,12 @@ Partial Public Class frmMain
         'TextBoxTime2
         '
         Me.TextBoxTime2.BackColor = System.Drawing.SystemColors.Control
-        Me.TextBoxTime2.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.OnlyNumbers
+        Me.TextBoxTime2.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.TextBoxTime2.Location = New System.Drawing.Point(272, 40)
         Me.TextBoxTime2.Name = "TextBoxTime2"
         Me.TextBoxTime2.Size = New System.Drawing.Size(77, 20)
         Me.TextBoxTime2.TabIndex = 64
-        Me.TextBoxTime2.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.Decimal
+        Me.TextBoxTime2.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.TextBoxTime2.TimeOffsetValue = CType(300, Short)
         Me.TextBoxTime2.TimeString = ""
         Me.TextBoxTime2.ValueMinutes = -1
@@ -782,12 +782,12 @@ Partial Public Class frmMain
         'TextBoxTime3
         '
         Me.TextBoxTime3.BackColor = System.Drawing.SystemColors.Control
-        Me.TextBoxTime3.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.OnlyNumbers
+        Me.TextBoxTime3.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.TextBoxTime3.Location = New System.Drawing.Point(272, 64)
         Me.TextBoxTime3.Name = "TextBoxTime3"
         Me.TextBoxTime3.Size = New System.Drawing.Size(77, 20)
         Me.TextBoxTime3.TabIndex = 65
-        Me.TextBoxTime3.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.Decimal
+        Me.TextBoxTime3.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.TextBoxTime3.TimeOffsetValue = CType(300, Short)
         Me.TextBoxTime3.TimeString = ""
         Me.TextBoxTime3.ValueMinutes = -1

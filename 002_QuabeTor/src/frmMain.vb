@@ -224,6 +224,7 @@ Partial Public Class frmMain
   ''' order they were attached, on the thread that raises it.
   ''' </summary>
   Public Event ValidateAcft As ValidateAcftEventHandler
+  Public Delegate Sub ValidateAcftEventHandler(ByVal sender As Object, ByVal e As System.EventArgs)
   Friend WithEvents OleDbUpdateCommand6 As System.Data.OleDb.OleDbCommand
   Friend WithEvents Button12 As System.Windows.Forms.Button
   Friend WithEvents OleDbDeleteCommand6 As System.Data.OleDb.OleDbCommand
@@ -288,6 +289,20 @@ Partial Public Class frmMain
   ''' </summary>
   ''' <remarks></remarks>
   Private m_subCatDisp As SubCatDsply
+
+  Public Enum SubCatDsply
+    HoursTenths
+    HHHmmm
+  End Enum
+
+  Public Property SubCatDisplayFormat() As SubCatDsply
+    Get
+      Return m_subCatDisp
+    End Get
+    Set(ByVal Value As SubCatDsply)
+      m_subCatDisp = Value
+    End Set
+  End Property
 
   ''' <summary>
   ''' Public field with no validation, so any caller may set it, including a negative value. It

@@ -88,7 +88,7 @@ Public Class frmRegister
                         oRegKey.Close()
                     Case Else
                         If eStatus = CopyProtect.ALROLIOCopyProtect(guid.ToString("D", MyCultureInfo), 3) Then
-                            My.frmMain.bRegistered = True
+                            NORTENEXFunctions.My.frmMain.bRegistered = True
                             oRegKey.SetValue("ActivationKeyCode", eStatus)
                             oRegKey.SetValue("UserEmail", Trim(TextBox1.Text))
                             ErrorProvider1.SetError(TextBox3, "")

@@ -217,7 +217,7 @@ Public Class frmUserPref
                 NORTENEXFunctions.My.frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HOURSTENTHS
             Else
                 preference &= "1"
-                NORTENEXFunctions.My.frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HOURSMINUTES
+                NORTENEXFunctions.My.frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
             End If
             If Option5.Checked Then
                 preference &= "0"

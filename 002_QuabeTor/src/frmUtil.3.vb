@@ -857,195 +857,195 @@ Partial Public Class frmUtil
         'tbtSubNight
         '
         Me.tbtSubNight.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubNight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubNight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubNight.Location = New System.Drawing.Point(0, 0)
         Me.tbtSubNight.Name = "tbtSubNight"
         Me.tbtSubNight.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubNight.TabIndex = 0
         Me.tbtSubNight.TabStop = False
-        Me.tbtSubNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubNight.TimeString = "0.0"
         Me.tbtSubNight.ValueMinutes = 0
         '
         'tbtSubIFR
         '
         Me.tbtSubIFR.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubIFR.Location = New System.Drawing.Point(0, 16)
         Me.tbtSubIFR.Name = "tbtSubIFR"
         Me.tbtSubIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubIFR.TabIndex = 0
         Me.tbtSubIFR.TabStop = False
-        Me.tbtSubIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubIFR.TimeString = "0.0"
         Me.tbtSubIFR.ValueMinutes = 0
         '
         'tbtSubXCountry
         '
         Me.tbtSubXCountry.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubXCountry.Location = New System.Drawing.Point(0, 32)
         Me.tbtSubXCountry.Name = "tbtSubXCountry"
         Me.tbtSubXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubXCountry.TabIndex = 0
         Me.tbtSubXCountry.TabStop = False
-        Me.tbtSubXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubXCountry.TimeString = "0.0"
         Me.tbtSubXCountry.ValueMinutes = 0
         '
         'tbtSubSolo
         '
         Me.tbtSubSolo.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubSolo.Location = New System.Drawing.Point(0, 48)
         Me.tbtSubSolo.Name = "tbtSubSolo"
         Me.tbtSubSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSolo.TabIndex = 0
         Me.tbtSubSolo.TabStop = False
-        Me.tbtSubSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubSolo.TimeString = "0.0"
         Me.tbtSubSolo.ValueMinutes = 0
         '
         'tbtSubDualR
         '
         Me.tbtSubDualR.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubDualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubDualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubDualR.Location = New System.Drawing.Point(0, 64)
         Me.tbtSubDualR.Name = "tbtSubDualR"
         Me.tbtSubDualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubDualR.TabIndex = 0
         Me.tbtSubDualR.TabStop = False
-        Me.tbtSubDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubDualR.TimeString = "0.0"
         Me.tbtSubDualR.ValueMinutes = 0
         '
         'tbtSubSimIFR
         '
         Me.tbtSubSimIFR.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubSimIFR.Location = New System.Drawing.Point(0, 80)
         Me.tbtSubSimIFR.Name = "tbtSubSimIFR"
         Me.tbtSubSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSimIFR.TabIndex = 0
         Me.tbtSubSimIFR.TabStop = False
-        Me.tbtSubSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubSimIFR.TimeString = "0.0"
         Me.tbtSubSimIFR.ValueMinutes = 0
         '
         'tbtSubFormation
         '
         Me.tbtSubFormation.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubFormation.Location = New System.Drawing.Point(0, 96)
         Me.tbtSubFormation.Name = "tbtSubFormation"
         Me.tbtSubFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubFormation.TabIndex = 0
         Me.tbtSubFormation.TabStop = False
-        Me.tbtSubFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubFormation.TimeString = "0.0"
         Me.tbtSubFormation.ValueMinutes = 0
         '
         'tbtSubSimulator
         '
         Me.tbtSubSimulator.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubSimulator.Location = New System.Drawing.Point(0, 112)
         Me.tbtSubSimulator.Name = "tbtSubSimulator"
         Me.tbtSubSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSimulator.TabIndex = 0
         Me.tbtSubSimulator.TabStop = False
-        Me.tbtSubSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubSimulator.TimeString = "0.0"
         Me.tbtSubSimulator.ValueMinutes = 0
         '
         'tbtSubCust01
         '
         Me.tbtSubCust01.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubCust01.Location = New System.Drawing.Point(0, 128)
         Me.tbtSubCust01.Name = "tbtSubCust01"
         Me.tbtSubCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubCust01.TabIndex = 0
         Me.tbtSubCust01.TabStop = False
-        Me.tbtSubCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubCust01.TimeString = "0.0"
         Me.tbtSubCust01.ValueMinutes = 0
         '
         'tbtSubCust02
         '
         Me.tbtSubCust02.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubCust02.Location = New System.Drawing.Point(0, 144)
         Me.tbtSubCust02.Name = "tbtSubCust02"
         Me.tbtSubCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubCust02.TabIndex = 0
         Me.tbtSubCust02.TabStop = False
-        Me.tbtSubCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubCust02.TimeString = "0.0"
         Me.tbtSubCust02.ValueMinutes = 0
         '
         'tbtSubPrimary
         '
         Me.tbtSubPrimary.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubPrimary.Location = New System.Drawing.Point(0, 184)
         Me.tbtSubPrimary.Name = "tbtSubPrimary"
         Me.tbtSubPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubPrimary.TabIndex = 0
         Me.tbtSubPrimary.TabStop = False
-        Me.tbtSubPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubPrimary.TimeString = "0.0"
         Me.tbtSubPrimary.ValueMinutes = 0
         '
         'tbtSubSecondary
         '
         Me.tbtSubSecondary.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubSecondary.Location = New System.Drawing.Point(0, 200)
         Me.tbtSubSecondary.Name = "tbtSubSecondary"
         Me.tbtSubSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSecondary.TabIndex = 0
         Me.tbtSubSecondary.TabStop = False
-        Me.tbtSubSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubSecondary.TimeString = "0.0"
         Me.tbtSubSecondary.ValueMinutes = 0
         '
         'tbtSubInstructor
         '
         Me.tbtSubInstructor.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubInstructor.Location = New System.Drawing.Point(0, 216)
         Me.tbtSubInstructor.Name = "tbtSubInstructor"
         Me.tbtSubInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubInstructor.TabIndex = 0
         Me.tbtSubInstructor.TabStop = False
-        Me.tbtSubInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubInstructor.TimeString = "0.0"
         Me.tbtSubInstructor.ValueMinutes = 0
         '
         'tbtSubEvaluator
         '
         Me.tbtSubEvaluator.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubEvaluator.Location = New System.Drawing.Point(0, 232)
         Me.tbtSubEvaluator.Name = "tbtSubEvaluator"
         Me.tbtSubEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubEvaluator.TabIndex = 0
         Me.tbtSubEvaluator.TabStop = False
-        Me.tbtSubEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubEvaluator.TimeString = "0.0"
         Me.tbtSubEvaluator.ValueMinutes = 0
         '
         'tbtSubOther
         '
         Me.tbtSubOther.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tbtSubOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSubOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSubOther.Location = New System.Drawing.Point(0, 248)
         Me.tbtSubOther.Name = "tbtSubOther"
         Me.tbtSubOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubOther.TabIndex = 0
         Me.tbtSubOther.TabStop = False
-        Me.tbtSubOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSubOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSubOther.TimeString = "0.0"
         Me.tbtSubOther.ValueMinutes = 0
         '
@@ -1261,12 +1261,12 @@ Partial Public Class frmUtil
         'tbtGrandTotal
         '
         Me.tbtGrandTotal.BackColor = System.Drawing.SystemColors.Control
-        Me.tbtGrandTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtGrandTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtGrandTotal.Location = New System.Drawing.Point(310, 16)
         Me.tbtGrandTotal.Name = "tbtGrandTotal"
         Me.tbtGrandTotal.Size = New System.Drawing.Size(160, 20)
         Me.tbtGrandTotal.TabIndex = 0
-        Me.tbtGrandTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtGrandTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtGrandTotal.TimeString = "0.0"
         Me.tbtGrandTotal.ValueMinutes = 0
         '
@@ -1445,186 +1445,186 @@ Partial Public Class frmUtil
         'tbtPICNight
         '
         Me.tbtPICNight.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICNight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICNight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICNight.Location = New System.Drawing.Point(0, 0)
         Me.tbtPICNight.Name = "tbtPICNight"
         Me.tbtPICNight.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICNight.TabIndex = 0
         Me.tbtPICNight.Tag = "1"
-        Me.tbtPICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICNight.TimeString = "0.0"
         Me.tbtPICNight.ValueMinutes = 0
         '
         'tbtPICIFR
         '
         Me.tbtPICIFR.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICIFR.Location = New System.Drawing.Point(0, 16)
         Me.tbtPICIFR.Name = "tbtPICIFR"
         Me.tbtPICIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICIFR.TabIndex = 0
         Me.tbtPICIFR.Tag = "2"
-        Me.tbtPICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICIFR.TimeString = "0.0"
         Me.tbtPICIFR.ValueMinutes = 0
         '
         'tbtPICXCountry
         '
         Me.tbtPICXCountry.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICXCountry.Location = New System.Drawing.Point(0, 32)
         Me.tbtPICXCountry.Name = "tbtPICXCountry"
         Me.tbtPICXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICXCountry.TabIndex = 0
         Me.tbtPICXCountry.Tag = "3"
-        Me.tbtPICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICXCountry.TimeString = "0.0"
         Me.tbtPICXCountry.ValueMinutes = 0
         '
         'tbtPICSolo
         '
         Me.tbtPICSolo.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICSolo.Location = New System.Drawing.Point(0, 48)
         Me.tbtPICSolo.Name = "tbtPICSolo"
         Me.tbtPICSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSolo.TabIndex = 0
         Me.tbtPICSolo.Tag = "4"
-        Me.tbtPICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICSolo.TimeString = "0.0"
         Me.tbtPICSolo.ValueMinutes = 0
         '
         'tbtPICDualR
         '
         Me.tbtPICDualR.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICDualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICDualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICDualR.Location = New System.Drawing.Point(0, 64)
         Me.tbtPICDualR.Name = "tbtPICDualR"
         Me.tbtPICDualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICDualR.TabIndex = 0
         Me.tbtPICDualR.Tag = "5"
-        Me.tbtPICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICDualR.TimeString = "0.0"
         Me.tbtPICDualR.ValueMinutes = 0
         '
         'tbtPICSimIFR
         '
         Me.tbtPICSimIFR.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICSimIFR.Location = New System.Drawing.Point(0, 80)
         Me.tbtPICSimIFR.Name = "tbtPICSimIFR"
         Me.tbtPICSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSimIFR.TabIndex = 0
         Me.tbtPICSimIFR.Tag = "6"
-        Me.tbtPICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICSimIFR.TimeString = "0.0"
         Me.tbtPICSimIFR.ValueMinutes = 0
         '
         'tbtPICFormation
         '
         Me.tbtPICFormation.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICFormation.Location = New System.Drawing.Point(0, 96)
         Me.tbtPICFormation.Name = "tbtPICFormation"
         Me.tbtPICFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICFormation.TabIndex = 0
-        Me.tbtPICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICFormation.TimeString = "0.0"
         Me.tbtPICFormation.ValueMinutes = 0
         '
         'tbtPICSimulator
         '
         Me.tbtPICSimulator.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICSimulator.Location = New System.Drawing.Point(0, 112)
         Me.tbtPICSimulator.Name = "tbtPICSimulator"
         Me.tbtPICSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSimulator.TabIndex = 0
-        Me.tbtPICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICSimulator.TimeString = "0.0"
         Me.tbtPICSimulator.ValueMinutes = 0
         '
         'tbtPICCust01
         '
         Me.tbtPICCust01.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICCust01.Location = New System.Drawing.Point(0, 128)
         Me.tbtPICCust01.Name = "tbtPICCust01"
         Me.tbtPICCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICCust01.TabIndex = 0
-        Me.tbtPICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICCust01.TimeString = "0.0"
         Me.tbtPICCust01.ValueMinutes = 0
         '
         'tbtPICCust02
         '
         Me.tbtPICCust02.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICCust02.Location = New System.Drawing.Point(0, 144)
         Me.tbtPICCust02.Name = "tbtPICCust02"
         Me.tbtPICCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICCust02.TabIndex = 0
-        Me.tbtPICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICCust02.TimeString = "0.0"
         Me.tbtPICCust02.ValueMinutes = 0
         '
         'tbtPICPrimary
         '
         Me.tbtPICPrimary.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICPrimary.Location = New System.Drawing.Point(0, 184)
         Me.tbtPICPrimary.Name = "tbtPICPrimary"
         Me.tbtPICPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICPrimary.TabIndex = 0
-        Me.tbtPICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICPrimary.TimeString = "0.0"
         Me.tbtPICPrimary.ValueMinutes = 0
         '
         'tbtPICSecondary
         '
         Me.tbtPICSecondary.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICSecondary.Location = New System.Drawing.Point(0, 200)
         Me.tbtPICSecondary.Name = "tbtPICSecondary"
         Me.tbtPICSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSecondary.TabIndex = 0
-        Me.tbtPICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICSecondary.TimeString = "0.0"
         Me.tbtPICSecondary.ValueMinutes = 0
         '
         'tbtPICInstructor
         '
         Me.tbtPICInstructor.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICInstructor.Location = New System.Drawing.Point(0, 216)
         Me.tbtPICInstructor.Name = "tbtPICInstructor"
         Me.tbtPICInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICInstructor.TabIndex = 0
-        Me.tbtPICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICInstructor.TimeString = "0.0"
         Me.tbtPICInstructor.ValueMinutes = 0
         '
         'tbtPICEvaluator
         '
         Me.tbtPICEvaluator.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICEvaluator.Location = New System.Drawing.Point(0, 232)
         Me.tbtPICEvaluator.Name = "tbtPICEvaluator"
         Me.tbtPICEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICEvaluator.TabIndex = 0
-        Me.tbtPICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICEvaluator.TimeString = "0.0"
         Me.tbtPICEvaluator.ValueMinutes = 0
         '
         'tbtPICOther
         '
         Me.tbtPICOther.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICOther.Location = New System.Drawing.Point(0, 248)
         Me.tbtPICOther.Name = "tbtPICOther"
         Me.tbtPICOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICOther.TabIndex = 0
-        Me.tbtPICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICOther.TimeString = "0.0"
         Me.tbtPICOther.ValueMinutes = 0
         '
@@ -1706,180 +1706,180 @@ Partial Public Class frmUtil
         'tbtSICNight
         '
         Me.tbtSICNight.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICNight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICNight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICNight.Location = New System.Drawing.Point(0, 0)
         Me.tbtSICNight.Name = "tbtSICNight"
         Me.tbtSICNight.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICNight.TabIndex = 0
-        Me.tbtSICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICNight.TimeString = "0.0"
         Me.tbtSICNight.ValueMinutes = 0
         '
         'tbtSICIFR
         '
         Me.tbtSICIFR.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICIFR.Location = New System.Drawing.Point(0, 16)
         Me.tbtSICIFR.Name = "tbtSICIFR"
         Me.tbtSICIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICIFR.TabIndex = 0
-        Me.tbtSICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICIFR.TimeString = "0.0"
         Me.tbtSICIFR.ValueMinutes = 0
         '
         'tbtSICXCountry
         '
         Me.tbtSICXCountry.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICXCountry.Location = New System.Drawing.Point(0, 32)
         Me.tbtSICXCountry.Name = "tbtSICXCountry"
         Me.tbtSICXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICXCountry.TabIndex = 0
-        Me.tbtSICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICXCountry.TimeString = "0.0"
         Me.tbtSICXCountry.ValueMinutes = 0
         '
         'tbtSICSolo
         '
         Me.tbtSICSolo.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICSolo.Location = New System.Drawing.Point(0, 48)
         Me.tbtSICSolo.Name = "tbtSICSolo"
         Me.tbtSICSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSolo.TabIndex = 0
-        Me.tbtSICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICSolo.TimeString = "0.0"
         Me.tbtSICSolo.ValueMinutes = 0
         '
         'tbtSICDualR
         '
         Me.tbtSICDualR.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICDualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICDualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICDualR.Location = New System.Drawing.Point(0, 64)
         Me.tbtSICDualR.Name = "tbtSICDualR"
         Me.tbtSICDualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICDualR.TabIndex = 0
-        Me.tbtSICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICDualR.TimeString = "0.0"
         Me.tbtSICDualR.ValueMinutes = 0
         '
         'tbtSICSimIFR
         '
         Me.tbtSICSimIFR.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICSimIFR.Location = New System.Drawing.Point(0, 80)
         Me.tbtSICSimIFR.Name = "tbtSICSimIFR"
         Me.tbtSICSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSimIFR.TabIndex = 0
-        Me.tbtSICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICSimIFR.TimeString = "0.0"
         Me.tbtSICSimIFR.ValueMinutes = 0
         '
         'tbtSICFormation
         '
         Me.tbtSICFormation.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICFormation.Location = New System.Drawing.Point(0, 96)
         Me.tbtSICFormation.Name = "tbtSICFormation"
         Me.tbtSICFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICFormation.TabIndex = 0
-        Me.tbtSICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICFormation.TimeString = "0.0"
         Me.tbtSICFormation.ValueMinutes = 0
         '
         'tbtSICSimulator
         '
         Me.tbtSICSimulator.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICSimulator.Location = New System.Drawing.Point(0, 112)
         Me.tbtSICSimulator.Name = "tbtSICSimulator"
         Me.tbtSICSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSimulator.TabIndex = 0
-        Me.tbtSICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICSimulator.TimeString = "0.0"
         Me.tbtSICSimulator.ValueMinutes = 0
         '
         'tbtSICCust01
         '
         Me.tbtSICCust01.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICCust01.Location = New System.Drawing.Point(0, 128)
         Me.tbtSICCust01.Name = "tbtSICCust01"
         Me.tbtSICCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICCust01.TabIndex = 0
-        Me.tbtSICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICCust01.TimeString = "0.0"
         Me.tbtSICCust01.ValueMinutes = 0
         '
         'tbtSICCust02
         '
         Me.tbtSICCust02.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICCust02.Location = New System.Drawing.Point(0, 144)
         Me.tbtSICCust02.Name = "tbtSICCust02"
         Me.tbtSICCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICCust02.TabIndex = 0
-        Me.tbtSICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICCust02.TimeString = "0.0"
         Me.tbtSICCust02.ValueMinutes = 0
         '
         'tbtSICPrimary
         '
         Me.tbtSICPrimary.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICPrimary.Location = New System.Drawing.Point(0, 184)
         Me.tbtSICPrimary.Name = "tbtSICPrimary"
         Me.tbtSICPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICPrimary.TabIndex = 0
-        Me.tbtSICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICPrimary.TimeString = "0.0"
         Me.tbtSICPrimary.ValueMinutes = 0
         '
         'tbtSICSecondary
         '
         Me.tbtSICSecondary.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICSecondary.Location = New System.Drawing.Point(0, 200)
         Me.tbtSICSecondary.Name = "tbtSICSecondary"
         Me.tbtSICSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSecondary.TabIndex = 0
-        Me.tbtSICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICSecondary.TimeString = "0.0"
         Me.tbtSICSecondary.ValueMinutes = 0
         '
         'tbtSICInstructor
         '
         Me.tbtSICInstructor.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICInstructor.Location = New System.Drawing.Point(0, 216)
         Me.tbtSICInstructor.Name = "tbtSICInstructor"
         Me.tbtSICInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICInstructor.TabIndex = 0
-        Me.tbtSICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICInstructor.TimeString = "0.0"
         Me.tbtSICInstructor.ValueMinutes = 0
         '
         'tbtSICEvaluator
         '
         Me.tbtSICEvaluator.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICEvaluator.Location = New System.Drawing.Point(0, 232)
         Me.tbtSICEvaluator.Name = "tbtSICEvaluator"
         Me.tbtSICEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICEvaluator.TabIndex = 0
-        Me.tbtSICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICEvaluator.TimeString = "0.0"
         Me.tbtSICEvaluator.ValueMinutes = 0
         '
         'tbtSICOther
         '
         Me.tbtSICOther.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICOther.Location = New System.Drawing.Point(0, 248)
         Me.tbtSICOther.Name = "tbtSICOther"
         Me.tbtSICOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICOther.TabIndex = 0
-        Me.tbtSICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICOther.TimeString = "0.0"
         Me.tbtSICOther.ValueMinutes = 0
         '
@@ -2195,180 +2195,180 @@ Partial Public Class frmUtil
         'tbtONight
         '
         Me.tbtONight.BackColor = System.Drawing.Color.OldLace
-        Me.tbtONight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtONight.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtONight.Location = New System.Drawing.Point(0, 0)
         Me.tbtONight.Name = "tbtONight"
         Me.tbtONight.Size = New System.Drawing.Size(88, 16)
         Me.tbtONight.TabIndex = 0
-        Me.tbtONight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtONight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtONight.TimeString = "0.0"
         Me.tbtONight.ValueMinutes = 0
         '
         'tbtOIFR
         '
         Me.tbtOIFR.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOIFR.Location = New System.Drawing.Point(0, 16)
         Me.tbtOIFR.Name = "tbtOIFR"
         Me.tbtOIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtOIFR.TabIndex = 0
-        Me.tbtOIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOIFR.TimeString = "0.0"
         Me.tbtOIFR.ValueMinutes = 0
         '
         'tbtOXCountry
         '
         Me.tbtOXCountry.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOXCountry.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOXCountry.Location = New System.Drawing.Point(0, 32)
         Me.tbtOXCountry.Name = "tbtOXCountry"
         Me.tbtOXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtOXCountry.TabIndex = 0
-        Me.tbtOXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOXCountry.TimeString = "0.0"
         Me.tbtOXCountry.ValueMinutes = 0
         '
         'tbtOSolo
         '
         Me.tbtOSolo.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOSolo.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOSolo.Location = New System.Drawing.Point(0, 48)
         Me.tbtOSolo.Name = "tbtOSolo"
         Me.tbtOSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSolo.TabIndex = 0
-        Me.tbtOSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOSolo.TimeString = "0.0"
         Me.tbtOSolo.ValueMinutes = 0
         '
         'tbtODualR
         '
         Me.tbtODualR.BackColor = System.Drawing.Color.OldLace
-        Me.tbtODualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtODualR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtODualR.Location = New System.Drawing.Point(0, 64)
         Me.tbtODualR.Name = "tbtODualR"
         Me.tbtODualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtODualR.TabIndex = 0
-        Me.tbtODualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtODualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtODualR.TimeString = "0.0"
         Me.tbtODualR.ValueMinutes = 0
         '
         'tbtOSimIFR
         '
         Me.tbtOSimIFR.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOSimIFR.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOSimIFR.Location = New System.Drawing.Point(0, 80)
         Me.tbtOSimIFR.Name = "tbtOSimIFR"
         Me.tbtOSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSimIFR.TabIndex = 0
-        Me.tbtOSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOSimIFR.TimeString = "0.0"
         Me.tbtOSimIFR.ValueMinutes = 0
         '
         'tbtOFormation
         '
         Me.tbtOFormation.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOFormation.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOFormation.Location = New System.Drawing.Point(0, 96)
         Me.tbtOFormation.Name = "tbtOFormation"
         Me.tbtOFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtOFormation.TabIndex = 0
-        Me.tbtOFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOFormation.TimeString = "0.0"
         Me.tbtOFormation.ValueMinutes = 0
         '
         'tbtOSimulator
         '
         Me.tbtOSimulator.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOSimulator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOSimulator.Location = New System.Drawing.Point(0, 112)
         Me.tbtOSimulator.Name = "tbtOSimulator"
         Me.tbtOSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSimulator.TabIndex = 0
-        Me.tbtOSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOSimulator.TimeString = "0.0"
         Me.tbtOSimulator.ValueMinutes = 0
         '
         'tbtOCust01
         '
         Me.tbtOCust01.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOCust01.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOCust01.Location = New System.Drawing.Point(0, 128)
         Me.tbtOCust01.Name = "tbtOCust01"
         Me.tbtOCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtOCust01.TabIndex = 0
-        Me.tbtOCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOCust01.TimeString = "0.0"
         Me.tbtOCust01.ValueMinutes = 0
         '
         'tbtOCust02
         '
         Me.tbtOCust02.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOCust02.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOCust02.Location = New System.Drawing.Point(0, 144)
         Me.tbtOCust02.Name = "tbtOCust02"
         Me.tbtOCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtOCust02.TabIndex = 0
-        Me.tbtOCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOCust02.TimeString = "0.0"
         Me.tbtOCust02.ValueMinutes = 0
         '
         'tbtOPrimary
         '
         Me.tbtOPrimary.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOPrimary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOPrimary.Location = New System.Drawing.Point(0, 184)
         Me.tbtOPrimary.Name = "tbtOPrimary"
         Me.tbtOPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtOPrimary.TabIndex = 0
-        Me.tbtOPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOPrimary.TimeString = "0.0"
         Me.tbtOPrimary.ValueMinutes = 0
         '
         'tbtOSecondary
         '
         Me.tbtOSecondary.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOSecondary.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOSecondary.Location = New System.Drawing.Point(0, 200)
         Me.tbtOSecondary.Name = "tbtOSecondary"
         Me.tbtOSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSecondary.TabIndex = 0
-        Me.tbtOSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOSecondary.TimeString = "0.0"
         Me.tbtOSecondary.ValueMinutes = 0
         '
         'tbtOInstructor
         '
         Me.tbtOInstructor.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOInstructor.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOInstructor.Location = New System.Drawing.Point(0, 216)
         Me.tbtOInstructor.Name = "tbtOInstructor"
         Me.tbtOInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtOInstructor.TabIndex = 0
-        Me.tbtOInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOInstructor.TimeString = "0.0"
         Me.tbtOInstructor.ValueMinutes = 0
         '
         'tbtOEvaluator
         '
         Me.tbtOEvaluator.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOEvaluator.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOEvaluator.Location = New System.Drawing.Point(0, 232)
         Me.tbtOEvaluator.Name = "tbtOEvaluator"
         Me.tbtOEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtOEvaluator.TabIndex = 0
-        Me.tbtOEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOEvaluator.TimeString = "0.0"
         Me.tbtOEvaluator.ValueMinutes = 0
         '
         'tbtOOther
         '
         Me.tbtOOther.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOOther.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOOther.Location = New System.Drawing.Point(0, 248)
         Me.tbtOOther.Name = "tbtOOther"
         Me.tbtOOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtOOther.TabIndex = 0
-        Me.tbtOOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOOther.TimeString = "0.0"
         Me.tbtOOther.ValueMinutes = 0
         '
@@ -2398,13 +2398,13 @@ Partial Public Class frmUtil
         'tbtPICTotal
         '
         Me.tbtPICTotal.BackColor = System.Drawing.Color.Lavender
-        Me.tbtPICTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtPICTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtPICTotal.Location = New System.Drawing.Point(5, 5)
         Me.tbtPICTotal.Name = "tbtPICTotal"
         Me.tbtPICTotal.Size = New System.Drawing.Size(110, 20)
         Me.tbtPICTotal.TabIndex = 0
         Me.tbtPICTotal.TabStop = False
-        Me.tbtPICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtPICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtPICTotal.TimeString = "0.0"
         Me.tbtPICTotal.ValueMinutes = 0
         '
@@ -2422,13 +2422,13 @@ Partial Public Class frmUtil
         'tbtSICTotal
         '
         Me.tbtSICTotal.BackColor = System.Drawing.Color.LemonChiffon
-        Me.tbtSICTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtSICTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtSICTotal.Location = New System.Drawing.Point(5, 5)
         Me.tbtSICTotal.Name = "tbtSICTotal"
         Me.tbtSICTotal.Size = New System.Drawing.Size(110, 20)
         Me.tbtSICTotal.TabIndex = 0
         Me.tbtSICTotal.TabStop = False
-        Me.tbtSICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtSICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtSICTotal.TimeString = "0.0"
         Me.tbtSICTotal.ValueMinutes = 0
         '
@@ -2446,13 +2446,13 @@ Partial Public Class frmUtil
         'tbtOTotal
         '
         Me.tbtOTotal.BackColor = System.Drawing.Color.OldLace
-        Me.tbtOTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericChar
+        Me.tbtOTotal.CharAccept = TextBoxTime.TextBoxTime.TextBoxTimeConstants.NumericOnly
         Me.tbtOTotal.Location = New System.Drawing.Point(5, 5)
         Me.tbtOTotal.Name = "tbtOTotal"
         Me.tbtOTotal.Size = New System.Drawing.Size(110, 20)
         Me.tbtOTotal.TabIndex = 0
         Me.tbtOTotal.TabStop = False
-        Me.tbtOTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.TwelveHour
+        Me.tbtOTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
         Me.tbtOTotal.TimeString = "0.0"
         Me.tbtOTotal.ValueMinutes = 0
         '

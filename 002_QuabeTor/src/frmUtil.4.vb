@@ -22,7 +22,7 @@ Partial Public Class frmUtil
         Cursor.Current = Cursors.WaitCursor
         clbDelete.Items.Clear()
         If rbAcft.Checked = True Then ShowUnused(UnUsed.Aircraft, Me.clbDelete)
-        If rbAirports.Checked = True Then ShowUnused(UnUsed.Airport, Me.clbDelete)
+        If rbAirports.Checked = True Then ShowUnused(UnUsed.Airports, Me.clbDelete)
         If rbEvents.Checked = True Then ShowUnused(UnUsed.Events, Me.clbDelete)
         Cursor.Current = Cursors.Default
     End Sub
@@ -105,7 +105,7 @@ Partial Public Class frmUtil
             ' The unused list is rebuilt so deleted entries disappear and the rest stay current.
             clbDelete.Items.Clear()
             If Me.rbAcft.Checked = True Then ShowUnused(UnUsed.Aircraft, Me.clbDelete)
-            If Me.rbAirports.Checked = True Then ShowUnused(UnUsed.Airport, Me.clbDelete)
+            If Me.rbAirports.Checked = True Then ShowUnused(UnUsed.Airports, Me.clbDelete)
             If Me.rbEvents.Checked = True Then ShowUnused(UnUsed.Events, Me.clbDelete)
             ' The search form's combos are reloaded only when frmSearch is set, so they stop
             ' offering deleted entries.
@@ -124,15 +124,15 @@ Partial Public Class frmUtil
             If Me.rbAcft.Checked = True Then
                 Me.lbAcft.Items.Clear()
                 clearAcftFormFields()
-                LoadAcftComboListBox(Me.lbAcft)
+                LoadAcftComboListBox(Me.lbAcft, True)
                 Me.cboType.Items.Clear()
                 Me.cboType.Text = ""
-                LoadAcftComboListBox(Me.cboType)
+                LoadAcftComboListBox(Me.cboType, False)
                 Me.initACid()
             End If
             If Me.rbAirports.Checked = True Then
                 Me.lbICAO.Items.Clear()
-                LoadICAOComboListBox(Me.lbICAO)
+                LoadICAOComboListBox(Me.lbICAO, True)
             End If
         End If
     End Sub
@@ -146,8 +146,8 @@ Partial Public Class frmUtil
     ''' The lists must be filled before initACid, because it selects from their items.
     ''' </summary>
     Private Sub frmUtil_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LoadAcftComboListBox(Me.lbAcft)
-        LoadICAOComboListBox(Me.lbICAO)
+        LoadAcftComboListBox(Me.lbAcft, True)
+        LoadICAOComboListBox(Me.lbICAO, True)
         LoadAcftComboListBox(Me.cboType, False)
         Me.cboSeat.SelectedIndex = 0
         initACid()

@@ -85,6 +85,13 @@ Namespace Global.System.Data.OleDb
             SourceColumn = srcColumn
         End Sub
 
+        ' The type follows the value's own type.
+        Public Sub New(name As String, value As Object)
+            Me.New(name, If(TypeOf value Is Date, OleDbType.DBDate, If(TypeOf value Is Boolean, OleDbType.Boolean,
+                If(TypeOf value Is Integer, OleDbType.Integer, OleDbType.VarWChar))), 0, "")
+            Me.Value = value
+        End Sub
+
         Public Sub New(parameterName As String, dbType As OleDbType, size As Integer, direction As ParameterDirection, isNullable As Boolean,
                        precision As Byte, scale As Byte, srcColumn As String, srcVersion As DataRowVersion, value As Object)
             Me.New(parameterName, dbType, size, srcColumn)
