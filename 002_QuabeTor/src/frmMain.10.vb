@@ -437,6 +437,61 @@ Partial Public Class frmMain
         frmMain_Closing(Me, New System.ComponentModel.CancelEventArgs())
     End Sub
 
+    ''' <summary>
+    ''' Each ToolBar2 button runs the code of its menu item.
+    ''' </summary>
+    Private Sub ToolBar2_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar2.ButtonClick
+        If e.Button Is btnOpen Then MenuItem15.PerformClick()
+        If e.Button Is btnPrint Then MenuItem13.PerformClick()
+        If e.Button Is btnCut Then mnuCut.PerformClick()
+        If e.Button Is btnCopy Then mnuCopy.PerformClick()
+        If e.Button Is btnPaste Then mnuPaste.PerformClick()
+        If e.Button Is btnTotals Then MenuItem10.PerformClick()
+        If e.Button Is btnSearch Then MenuItem9.PerformClick()
+        If e.Button Is btnCrewDuty Then MenuItem21.PerformClick()
+    End Sub
+
+    ' Tools > Totals: the modules write the window through NORTENEXFunctions.My.frmTotals.
+    Private Sub MenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
+        NORTENEXFunctions.My.frmTotals = New frmTotals()
+        NORTENEXFunctions.My.frmTotals.Show()
+    End Sub
+
+    ' Tools > Search: one search window, kept until it closes.
+    Private Sub MenuItem9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
+        If NORTENEXFunctions.My.frmSearch Is Nothing Then NORTENEXFunctions.My.frmSearch = New frmSearch()
+        NORTENEXFunctions.My.frmSearch.Show()
+        NORTENEXFunctions.My.frmSearch.BringToFront()
+    End Sub
+
+    ' Tools > Utilities: the window's changes are shown here when it closes.
+    Private Sub MenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+        NORTENEXFunctions.My.frmUtil = New frmUtil()
+        NORTENEXFunctions.My.frmUtil.ShowDialog(Me)
+        NORTENEXFunctions.My.frmUtil = Nothing
+        DisplayCurrentRecord()
+    End Sub
+
+    ' Tools > Crew Duty.
+    Private Sub MenuItem21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem21.Click
+        Dim f As New frmCrewDuty()
+        f.ShowDialog(Me)
+    End Sub
+
+    ' Tools > Preferences: what is saved applies to this window at once.
+    Private Sub MenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        NORTENEXFunctions.My.frmUserPref = New frmUserPref()
+        NORTENEXFunctions.My.frmUserPref.ShowDialog(Me)
+        NORTENEXFunctions.My.frmUserPref = Nothing
+        SetupUserPref()
+    End Sub
+
+    ' Help > Activate.
+    Private Sub MenuItem20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem20.Click
+        Dim f As New frmRegister()
+        f.ShowDialog(Me)
+    End Sub
+
     Private Sub ToolBar1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolBar1.GotFocus
 
     End Sub
