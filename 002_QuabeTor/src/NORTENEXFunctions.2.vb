@@ -408,9 +408,10 @@ Partial Module NORTENEXFunctions
             End Select
 
             'Now hide seconds fields?
-            strKeyVal = keyLmy.GetValue("TimePref", "010")
-            ' Only the second character of TimePref is read. The default "010" therefore shows
-            ' tenths in the block time box, as TimeDispFormats reads it.
+            strKeyVal = keyLmy.GetValue("TimePref", "101")
+            ' Only the second character of TimePref is read, as TimeDispFormats and FigureTimes
+            ' read it: "1" shows tenths in the block time box. With no setting it shows H:mm, the
+            ' format FigureTimes then writes.
             If Mid(strKeyVal, 2, 1) = "1" Then
                 frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
             Else

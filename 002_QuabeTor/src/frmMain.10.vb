@@ -5,6 +5,10 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Public WithEvents frmAcftEdit As New frmAcftType()
+    ''' <summary>
+    ''' The seats of the shown type, as DataClasses.AcftType.Seats lists them.
+    ''' </summary>
+    Private m_Seats As Collection
 
     Public Shared Property DefInstance() As frmMain
         Get
@@ -490,6 +494,262 @@ Partial Public Class frmMain
     Private Sub MenuItem20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem20.Click
         Dim f As New frmRegister()
         f.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Out, off, on and in give the block and flight times.
+    ''' </summary>
+    Private Sub txtTimes_MinuteValueChanged(ByVal sender As Object) Handles txtOut.MinuteValueChanged, txtOff.MinuteValueChanged, txtOn.MinuteValueChanged, txtIn.MinuteValueChanged
+        FigureTimes()
+    End Sub
+
+    Private Sub cboAirport_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboFrom.Validating, cboTo.Validating
+        Dim cbo As ComboBox = CType(sender, ComboBox)
+        Dim strErrorMsg As String = ""
+        If NORTENEXFunctions.ValidICAO(cbo, strErrorMsg) Then cbo.SelectedIndex = cbo.FindStringExact(cbo.Text)
+        ErrorProvider1.SetError(cbo, strErrorMsg)
+    End Sub
+
+    Private Sub cboTail_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboTail.Validating
+        If Trim(cboTail.Text) = "" Then
+            ErrorProvider1.SetError(Me.cboTail, "Aircraft Tail Number Required")
+        Else
+            ErrorProvider1.SetError(Me.cboTail, "")
+        End If
+    End Sub
+
+    Private Sub cboType_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboType.GotFocus
+        m_TypeTemp = cboType.Text
+    End Sub
+
+    ''' <summary>
+    ''' A changed type must be in the list; a new name is offered to frmAcftEdit.
+    ''' </summary>
+    Private Sub cboType_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboType.Validating
+        If cboType.Text = m_TypeTemp Then Exit Sub
+        Dim strErrorMsg As String = ""
+        NORTENEXFunctions.ValidAcftType(cboType, strErrorMsg)
+        ' Mono enables the owner of a modal window again only when that window closes, and
+        ' frmAcftEdit hides itself.
+        Me.Enabled = True
+        ErrorProvider1.SetError(cboType, strErrorMsg)
+        m_TypeTemp = cboType.Text
+    End Sub
+
+    ''' <summary>
+    ''' The seat button offers the seats of the chosen type's layout.
+    ''' </summary>
+    Private Sub cboType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboType.SelectedIndexChanged
+        Dim ac As New DataClasses.AcftType
+        ac.SeatConfig = CType(NORTENEXFunctions.FindDisplay(cboType.Text), DataClasses.AcftType.StCfg)
+        m_Seats = ac.Seats
+        If m_Seats.Count > 0 Then btnSeat.Text = m_Seats(1)(1)
+    End Sub
+
+    Private Sub frmAcftEdit_DoneWithAcftEdit(ByVal sender As Object, ByVal e As System.EventArgs) Handles frmAcftEdit.DoneWithAcftEdit
+        cboType.SelectedIndex = cboType.FindStringExact(frmAcftEdit.txtShortName.Text)
+        ErrorProvider1.SetError(cboType, "")
+        m_TypeTemp = cboType.Text
+    End Sub
+
+    Private Sub btnSeat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSeat.Click
+        If m_Seats Is Nothing OrElse m_Seats.Count = 0 Then Exit Sub
+        For i As Integer = 1 To m_Seats.Count
+            If m_Seats(i)(1) = btnSeat.Text Then
+                btnSeat.Text = m_Seats(i Mod m_Seats.Count + 1)(1)
+                Exit Sub
+            End If
+        Next
+        btnSeat.Text = m_Seats(1)(1)
+    End Sub
+
+    Private Sub btnDayNight_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDayNight.Click
+        If btnDayNight.Text = "Day" Then btnDayNight.Text = "Night" Else btnDayNight.Text = "Day"
+    End Sub
+
+    ''' <summary>
+    ''' Each + button adds one of its list's events, as day or night and in the shown seat, whose
+    ''' code is its place in AddToEventList's seat names.
+    ''' </summary>
+    Private Sub cmdEventPlus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdTOPlus.Click, cmdInFltEventPlus.Click, cmdAppPlus.Click, cmdLandPlus.Click
+        Dim cbo As ComboBox = cboTakeOff
+        If sender Is cmdInFltEventPlus Then cbo = cboInflight
+        If sender Is cmdAppPlus Then cbo = cboApproach
+        If sender Is cmdLandPlus Then cbo = cboLand
+        Dim strErrorMsg As String = ""
+        If NORTENEXFunctions.UpdateComboList(cbo, strErrorMsg) AndAlso strErrorMsg = "" Then
+            cbo.SelectedIndex = cbo.FindStringExact(cbo.Text)
+            AddToEventList(1, btnDayNight.Text = "Day", Array.IndexOf(New String() {"Left", "Rt", "Front", "Back", "Single"}, btnSeat.Text), _
+                CInt(cbo.SelectedValue), cbo.Text)
+        End If
+        ErrorProvider1.SetError(cbo, strErrorMsg)
+    End Sub
+
+    Private Sub cmdEventMinus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdEventMinus.Click
+        If ListView1.SelectedIndices.Count > 0 Then RemoveFromEventList()
+    End Sub
+
+    ''' <summary>
+    ''' Each category button puts the flight's block time into the time box beside it.
+    ''' </summary>
+    Private Sub CategoryButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, _
+        Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, _
+        Button11.Click, Button12.Click, Button13.Click, Button14.Click, Button15.Click
+        Dim buttons() As Button = {Button8, Button9, Button10, Button7, Button11, Button12, Button13, Button14, Button15, Button6, _
+            Button1, Button2, Button3, Button4, Button5}
+        Dim boxes As New List(Of TextBoxTime.TextBoxTime)(New TextBoxTime.TextBoxTime() {TextBoxTime6, TextBoxTime7})
+        boxes.AddRange(AuxBoxes())
+        boxes(Array.IndexOf(buttons, sender)).ValueMinutes = tbtBlock.ValueMinutes
+    End Sub
+
+    ''' <summary>
+    ''' P/S/O shares the block among udSplitCount crew as primary, secondary and other; P/O as
+    ''' primary and other. SplitTimes counts in tenths when the block is shown in tenths.
+    ''' </summary>
+    Private Sub btnSplit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPSO.Click, btnPO.Click
+        Dim intShare As Integer = CInt(udSplitCount.Value)
+        Dim strPrim, strSec, strOther As String
+        Dim bTenths As Boolean = TimeDispFormats().Block = DataClasses.MyTimeFormat.HoursTenths
+        If Not NORTENEXFunctions.SplitTimes(sender Is btnPO, intShare, strPrim, strSec, strOther, bTenths) Then Exit Sub
+        Dim unit As Integer = IIf(bTenths, 6, 1)
+        TextBoxTime1.ValueMinutes = CInt(strPrim) * unit
+        TextBoxTime2.ValueMinutes = CInt(strSec) * unit
+        TextBoxTime5.ValueMinutes = CInt(strOther) * unit
+    End Sub
+
+    ' File > New: a new logbook in a picked folder.
+    Private Sub MenuItem11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
+        If SetPathToDatabase(DBCreateStatus.ShowDialogNewDB) Then ShowLogbook()
+    End Sub
+
+    ' File > Open: a picked logbook file.
+    Private Sub MenuItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem15.Click
+        If SetPathToDatabase(DBCreateStatus.ShowDialogExistingDB) Then ShowLogbook()
+    End Sub
+
+    ''' <summary>
+    ''' Loads the logbook that SetPathToDatabase connected and opens on its last record, as
+    ''' frmMain_Load does.
+    ''' </summary>
+    Private Sub ShowLogbook()
+        LoadDataSet()
+        Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position = Me.objdsNORTENEX.Tables("tblFlightLogPPC").Rows.Count - 1
+        Me.objdsNORTENEX_PositionChanged()
+        NORTENEXFunctions.LoadAuxNames()
+        DisplayCurrentRecord()
+    End Sub
+
+    ''' <summary>
+    ''' Tools > Customize: the name boxes open over the category buttons whose names they edit.
+    ''' </summary>
+    Private Sub MenuItem17_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
+        Dim boxes() As TextBox = NameBoxes()
+        Dim buttons() As Button = NamedButtons()
+        For i As Integer = 0 To boxes.Length - 1
+            boxes(i).Text = buttons(i).Text
+        Next
+        pnlButtonName.Location = New System.Drawing.Point(440, 104)
+        pnlButtonName.Visible = True
+        pnlButtonName.BringToFront()
+        cmdEditFlightTimeInfo.Visible = True
+        btnRestoreAux.Visible = True
+    End Sub
+
+    ' TextBox1 to TextBox8 name the buttons that SaveAuxNames stores as PrefID 1 to 8.
+    Private Function NameBoxes() As TextBox()
+        Return New TextBox() {TextBox1, TextBox2, TextBox3, TextBox4, TextBox5, TextBox6, TextBox7, TextBox8}
+    End Function
+
+    Private Function NamedButtons() As Button()
+        Return New Button() {Button10, Button7, Button11, Button12, Button13, Button14, Button15, Button6}
+    End Function
+
+    Private Sub NameBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.LostFocus, TextBox2.LostFocus, _
+        TextBox3.LostFocus, TextBox4.LostFocus, TextBox5.LostFocus, TextBox6.LostFocus, TextBox7.LostFocus, TextBox8.LostFocus
+        NamedButtons()(Array.IndexOf(NameBoxes(), sender)).Text = CType(sender, TextBox).Text
+    End Sub
+
+    Private Sub cmdEditFlightTimeInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdEditFlightTimeInfo.Click
+        NORTENEXFunctions.SaveAuxNames()
+        pnlButtonName.Visible = False
+        cmdEditFlightTimeInfo.Visible = False
+        btnRestoreAux.Visible = False
+    End Sub
+
+    ' The names a new logbook starts with (CreateNewDatabase, tblUserPref 1 to 8).
+    Private Sub btnRestoreAux_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRestoreAux.Click
+        Dim names() As String = {"X-Country", "Solo", "Dual Rec'vd", "Sim IFR", "Formation", "Simulator", "Custom 1", "Custom 2"}
+        For i As Integer = 0 To names.Length - 1
+            NameBoxes()(i).Text = names(i)
+            NamedButtons()(i).Text = names(i)
+        Next
+    End Sub
+
+    ' The clock shows the time in the chosen time base.
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        txtUTC.Text = Format(DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow), "HH:mm")
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+        Dim dlg As New OpenFileDialog
+        dlg.Filter = "Pictures|*.jpg;*.jpeg;*.gif;*.bmp;*.png"
+        If dlg.ShowDialog(Me) = DialogResult.OK Then ShowPicture(dlg.FileName)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the picked picture as PicPath, which frmMain_Load shows at the next start, and shows it.
+    ''' </summary>
+    Friend Sub ShowPicture(ByVal PicPath As String)
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor").SetValue("PicPath", PicPath)
+        Dim tmpImage As System.Drawing.Image = Image.FromFile(PicPath)
+        dblRatio = tmpImage.Width / tmpImage.Height
+        PictureBox1.Image = tmpImage
+        PictureBox1.Width = PictureBox1.Height * dblRatio
+    End Sub
+
+    Private Sub PictureBox1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.SizeChanged
+        PictureBox1.Width = PictureBox1.Height * dblRatio
+    End Sub
+
+    ''' <summary>
+    ''' The Edit menu acts on the text of the field that has the focus: a text box, the box inside
+    ''' a TextBoxTime, or a combo box.
+    ''' </summary>
+    Private Sub EditMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCut.Click, mnuCopy.Click, _
+        mnuPaste.Click, mnuSelectCopy.Click, mnuSelectPaste.Click
+        Dim c As Control = Me.ActiveControl
+        Do While TypeOf c Is ContainerControl AndAlso CType(c, ContainerControl).ActiveControl IsNot Nothing
+            c = CType(c, ContainerControl).ActiveControl
+        Loop
+        If sender Is mnuSelectCopy Or sender Is mnuSelectPaste Then
+            If TypeOf c Is TextBoxBase Then CType(c, TextBoxBase).SelectAll()
+            If TypeOf c Is ComboBox Then CType(c, ComboBox).SelectAll()
+        End If
+        If TypeOf c Is TextBoxBase Then
+            Dim tb As TextBoxBase = CType(c, TextBoxBase)
+            If sender Is mnuCut Then tb.Cut()
+            If sender Is mnuCopy Or sender Is mnuSelectCopy Then tb.Copy()
+            If sender Is mnuPaste Or sender Is mnuSelectPaste Then tb.Paste()
+        ElseIf TypeOf c Is ComboBox Then
+            Dim cbo As ComboBox = CType(c, ComboBox)
+            If sender IsNot mnuPaste And sender IsNot mnuSelectPaste AndAlso cbo.SelectedText <> "" Then Clipboard.SetText(cbo.SelectedText)
+            If sender Is mnuCut Then cbo.SelectedText = ""
+            If sender Is mnuPaste Or sender Is mnuSelectPaste Then cbo.SelectedText = Clipboard.GetText()
+        End If
+    End Sub
+
+    ' Help > About.
+    Private Sub MenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+        MsgBox(Application.ProductName & " " & Application.ProductVersion, MsgBoxStyle.Information, "About")
+    End Sub
+
+    ' Help > Support Website: the system's browser opens the site.
+    Private Sub MenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
+        Try
+            Process.Start("http://www.evrotia.com")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Support Website")
+        End Try
     End Sub
 
     Private Sub ToolBar1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolBar1.GotFocus

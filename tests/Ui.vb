@@ -1,0 +1,47 @@
+Imports System.Reflection
+Imports QuabeTor
+
+' Acts on the main window as a user does: toolbar buttons, leaving fields, typing times, and
+' modal windows answered while they are shown.
+Public Module Ui
+    Public Sub Raise(target As Control, handler As String, e As EventArgs)
+        GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    Public Sub Press(f As frmMain, button As ToolBarButton)
+        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button.Parent, {New ToolBarButtonClickEventArgs(button)})
+    End Sub
+
+    ' Enters a field and leaves it, so its Validating handler runs.
+    Public Sub Leave(c As Control)
+        Raise(c, "OnGotFocus", EventArgs.Empty)
+        Raise(c, "OnValidating", New ComponentModel.CancelEventArgs())
+    End Sub
+
+    ' Types text into a time box and leaves it.
+    Public Sub TypeTime(t As TextBoxTime.TextBoxTime, text As String)
+        t.txtBase.Text = text
+        t.GetType().GetMethod("txtCharSet_Leave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {t.txtBase, EventArgs.Empty})
+    End Sub
+
+    ' Runs act on the first window of type T that is shown while a modal call runs.
+    Public Sub WhenShown(Of T As Form)(act As Action(Of T))
+        Dim ticker As New Timer() With {.Interval = 50}
+        AddHandler ticker.Tick, Sub()
+                                    For Each w As Form In Application.OpenForms
+                                        If TypeOf w Is T AndAlso w.Visible Then
+                                            ticker.Stop()
+                                            act(CType(w, T))
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        ticker.Start()
+    End Sub
+
+    Public Function Rows(sql As String) As DataTable
+        Dim dt As New DataTable
+        NORTENEXFunctions.ExecParams(sql, New Object() {}, dt)
+        Return dt
+    End Function
+End Module
