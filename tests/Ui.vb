@@ -24,12 +24,12 @@ Public Module Ui
         t.GetType().GetMethod("txtCharSet_Leave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(t, {t.txtBase, EventArgs.Empty})
     End Sub
 
-    ' Runs act on the first window of type T that is shown while a modal call runs.
-    Public Sub WhenShown(Of T As Form)(act As Action(Of T))
+    ' Runs act on the first window of type T, other than skip, that is shown while a modal call runs.
+    Public Sub WhenShown(Of T As Form)(act As Action(Of T), Optional skip As Form = Nothing)
         Dim ticker As New Timer() With {.Interval = 50}
         AddHandler ticker.Tick, Sub()
                                     For Each w As Form In Application.OpenForms
-                                        If TypeOf w Is T AndAlso w.Visible Then
+                                        If TypeOf w Is T AndAlso w.Visible AndAlso w IsNot skip Then
                                             ticker.Stop()
                                             act(CType(w, T))
                                             Exit For
