@@ -451,8 +451,10 @@ Partial Public Class frmMain
         If e.Button Is btnCrewDuty Then MenuItem21.PerformClick()
     End Sub
 
-    ' Tools > Totals: the modules write the window through NORTENEXFunctions.My.frmTotals.
+    ' Tools > Totals: the modules write the window through NORTENEXFunctions.My.frmTotals, so a
+    ' Totals window already open is closed first: it would write into the new one.
     Private Sub MenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
+        If Not NORTENEXFunctions.My.frmTotals Is Nothing Then NORTENEXFunctions.My.frmTotals.Close()
         NORTENEXFunctions.My.frmTotals = New frmTotals()
         NORTENEXFunctions.My.frmTotals.Show()
     End Sub
