@@ -203,7 +203,7 @@ Partial Module NORTENEXFunctions
         Dim dvCurrent As New DataView(dtFltRec.Tables("tblFlightLogPPC"), "", "", DataViewRowState.CurrentRows)
 
         Dim i As Integer
-        For i = 1 To dvCurrent.Table.Rows.Count
+        For i = 0 To dvCurrent.Table.Rows.Count - 1
             If myRec = dvCurrent.Table.Rows(i).Item("EventID") Then
                 FindOrdinal = i
                 Exit Function
