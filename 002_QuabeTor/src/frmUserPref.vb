@@ -214,10 +214,10 @@ Public Class frmUserPref
             End If
             If Option3.Checked Then
                 preference &= "0"
-                NORTENEXFunctions.My.frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HOURSTENTHS
+                NORTENEXFunctions.My.frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
             Else
                 preference &= "1"
-                NORTENEXFunctions.My.frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+                NORTENEXFunctions.My.frmMain.tbtBlock.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HOURSTENTHS
             End If
             If Option5.Checked Then
                 preference &= "0"
