@@ -606,4 +606,9 @@ Partial Public Class frmMain
         DisplayCurrentRecord()
     End Sub
 
+    ' Started when the Crew Duty window closes: shows the time left in the crew day.
+    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        NORTENEXFunctions.UpdateCrewDuty(Me, intFDPMinutes)
+    End Sub
+
 End Class
