@@ -490,6 +490,7 @@ Partial Public Class frmMain
     Private Sub MenuItem20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem20.Click
         Dim f As New frmRegister()
         f.ShowDialog(Me)
+        f.Dispose()
     End Sub
 
     Private Sub ToolBar1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolBar1.GotFocus
