@@ -30,6 +30,15 @@ Public Class ActivationReportTests
         End Sub
     End Class
 
+    ' Answers the Save As window: types the path and clicks the named button.
+    Private Shared Function SaveAs(path As String, button As String) As Action(Of Form)
+        Return Sub(w)
+                   Dim all = w.Controls.Cast(Of Control)()
+                   all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   all.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+               End Sub
+    End Function
+
     ' Adds a flight on the given date through the program's own add and save.
     Private Shared Sub AddFlight(f As frmMain, day As Date)
         f.BindingContext(f.objdsNORTENEX, "tblFlightLogPPC").AddNew()
@@ -106,6 +115,67 @@ Public Class ActivationReportTests
             End Using
         Finally
             File.Delete(made)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportOfADateRangeHoldsExactlyItsFlights()
+        Dim made = NewLogbook()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+        Try
+            Using f = Start(made)
+                f.DateTimePicker1.Value = #2/29/2024#
+                Assert.True(NORTENEXFunctions.UpdateRecord(DataClasses.recType.NotNew))
+                For Each day In {#3/1/2024#, #3/31/2024#, #4/1/2024#}
+                    AddFlight(f, day)
+                Next
+                Using d As New Driver("frmPickDates", Sub(w)
+                                                          Dim p = CType(w, frmPickDates)
+                                                          p.RadioButton2.Checked = True
+                                                          p.MonthCalendar1.SetDate(#3/1/2024#)
+                                                          p.MonthCalendar2.SetDate(#3/31/2024#)
+                                                          p.rdoExport.Checked = True
+                                                          p.Button1.PerformClick()
+                                                      End Sub, "DialogForm", SaveAs(path, "Save"))
+                    f.MenuItem13.PerformClick()
+                    Assert.Equal({"frmPickDates", "DialogForm"}, d.Shown)
+                End Using
+            End Using
+            Dim lines = File.ReadAllLines(path)
+            Assert.Contains("prmBlockFormat=3", lines)
+            Dim head = Array.FindIndex(lines, Function(l) l.StartsWith("EventID" & vbTab))
+            Dim ids = lines.Skip(head + 1).TakeWhile(Function(l) l <> "").Select(Function(l) l.Split(vbTab(0))(0))
+            Assert.Equal({"2", "3"}, ids)
+            ' A start date turns the initial totals off, so tblAnnualTotals is not given.
+            Assert.DoesNotContain(lines, Function(l) l.StartsWith("AnnTotalID"))
+        Finally
+            File.Delete(made)
+            File.Delete(path)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CancelInEitherWindowWritesNothing()
+        Dim made = NewLogbook()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+        Try
+            Using f = Start(made)
+                For Each button In {"Button2", "Button1"}
+                    Using d As New Driver("frmPickDates", Sub(w)
+                                                              Dim p = CType(w, frmPickDates)
+                                                              p.rdoExport.Checked = True
+                                                              CType(p.Controls.Find(button, True)(0), Button).PerformClick()
+                                                          End Sub, "DialogForm", SaveAs(path, "Cancel"))
+                        f.MenuItem13.PerformClick()
+                        Application.DoEvents()
+                        Assert.Equal(If(button = "Button2", {"frmPickDates"}, {"frmPickDates", "DialogForm"}), d.Shown)
+                    End Using
+                Next
+                Assert.False(File.Exists(path))
+            End Using
+        Finally
+            File.Delete(made)
+            File.Delete(path)
         End Try
     End Sub
 End Class

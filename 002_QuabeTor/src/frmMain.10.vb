@@ -607,4 +607,54 @@ Partial Public Class frmMain
         DisplayCurrentRecord()
     End Sub
 
+    ' File > Print-N-Export: Make Report raises DonePickingOptions; Cancel raises nothing.
+    Private WithEvents frmPick As frmPickDates
+
+    Private Sub MenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
+        frmPick = New frmPickDates()
+        frmPick.ShowDialog(Me)
+        frmPick.Dispose()
+        frmPick = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Gives the chosen report the logbook rows in the chosen dates (and the initial times when
+    ''' chosen) and the time formats, then prints it or exports it to the file the user picks.
+    ''' </summary>
+    Private Sub frmPick_DonePickingOptions(ByVal sender As Object, ByVal e As System.EventArgs) Handles frmPick.DonePickingOptions
+        Dim fileName As String = ""
+        If Not frmPick.PrintOrExport Then
+            Dim dlg As New SaveFileDialog()
+            dlg.Filter = "Excel (*.xls)|*.xls|All files (*.*)|*.*"
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            fileName = dlg.FileName
+        End If
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportClass
+        If fileName <> "" Then
+            rpt = New rptExportToExcelBig()
+        ElseIf frmPick.ReportType = DataClasses.rptType.ATP Then
+            rpt = New rptATP()
+        Else
+            rpt = New rptFlightSummWithOptions()
+        End If
+        Dim ds As New DataSet
+        ExecParams("SELECT * FROM tblFlightLogPPC WHERE dteDate >= ? AND dteDate < ? ORDER BY dteDate, EventID", _
+            New Object() {frmPick.StartDate.Date, frmPick.EndDate.Date.AddDays(1)}, ds.Tables.Add("tblFlightLogPPC"))
+        If frmPick.IncludeInitial Then ExecParams("SELECT * FROM tblAnnualTotals", New Object() {}, ds.Tables.Add("tblAnnualTotals"))
+        rpt.SetDataSource(ds)
+        ' rptATP has no parameters.
+        If Not TypeOf rpt Is rptATP Then
+            Dim prefs As DataClasses.TimeDisplayPrefs = TimeDispFormats()
+            rpt.SetParameterValue("prmBlockFormat", CInt(prefs.Block))
+            rpt.SetParameterValue("prmFlightFormat", CInt(prefs.Flight))
+            rpt.SetParameterValue("prmSubCatFormat", CInt(prefs.SubCat))
+        End If
+        If fileName = "" Then
+            rpt.PrintToPrinter(1, False, 0, 0)
+        Else
+            rpt.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.Excel, fileName)
+        End If
+        rpt.Dispose()
+    End Sub
+
 End Class
