@@ -169,6 +169,7 @@ Public Class ActivationReportTests
                         f.MenuItem13.PerformClick()
                         Application.DoEvents()
                         Assert.Equal(If(button = "Button2", {"frmPickDates"}, {"frmPickDates", "DialogForm"}), d.Shown)
+                        Assert.True(f.Enabled)
                     End Using
                 Next
                 Assert.False(File.Exists(path))

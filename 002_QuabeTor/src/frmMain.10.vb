@@ -880,6 +880,8 @@ Partial Public Class frmMain
     Private Sub MenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
         frmPick = New frmPickDates()
         frmPick.ShowDialog(Me)
+        ' frmPickDates hides itself, so Mono leaves this window disabled (see cboType_Validating).
+        Me.Enabled = True
         frmPick.Dispose()
         frmPick = Nothing
     End Sub
