@@ -594,7 +594,7 @@ Partial Public Class frmUtil
         '
         'cboSeat
         '
-        Me.cboSeat.Items.AddRange(New Object() {"Left/Right", "Front/Back", "Single"})
+        Me.cboSeat.Items.AddRange(New Object() {"Single", "Left/Right", "Front/Back"})
         Me.cboSeat.Location = New System.Drawing.Point(376, 272)
         Me.cboSeat.Name = "cboSeat"
         Me.cboSeat.Size = New System.Drawing.Size(128, 21)

@@ -107,10 +107,9 @@ Partial Public Class frmUtil
             If Me.rbAcft.Checked = True Then ShowUnused(UnUsed.Aircraft, Me.clbDelete)
             If Me.rbAirports.Checked = True Then ShowUnused(UnUsed.Airports, Me.clbDelete)
             If Me.rbEvents.Checked = True Then ShowUnused(UnUsed.Events, Me.clbDelete)
-            ' The search form's combos are reloaded only when frmSearch is set, so they stop
-            ' offering deleted entries.
-            If Not frmSearch Is Nothing Then
-                With frmSearch
+            ' The open search window's combos are reloaded, so they stop offering deleted entries.
+            If Not NORTENEXFunctions.My.frmSearch Is Nothing Then
+                With NORTENEXFunctions.My.frmSearch
                     LoadAcftComboListBox(.cboType, False)
                     LoadICAOComboListBox(.cboICAO, False)
                     LoadEventCombo(.cboTakeOff, EventInfo.EvntType.TakeOff)
@@ -133,6 +132,8 @@ Partial Public Class frmUtil
             If Me.rbAirports.Checked = True Then
                 Me.lbICAO.Items.Clear()
                 LoadICAOComboListBox(Me.lbICAO, True)
+                ' The first airport is shown again, since the previous one may have been deleted.
+                If Me.lbICAO.Items.Count > 0 Then Me.lbICAO.SelectedIndex = 0
             End If
         End If
     End Sub
@@ -302,12 +303,12 @@ Partial Public Class frmUtil
         ' This runs before the checks below, so the selected type's initial times are saved even
         ' when the close is then cancelled.
         SaveInitialAcftTimes(CType(cboType.SelectedItem, AcftType))
-        ' The limit is checked on trimmed text here. Closing is cancelled and the third tab is
+        ' The limit is checked on trimmed text here. Closing is cancelled and the airports tab is
         ' shown so the error is visible.
         If Len(Me.txtICAOName.Text.Trim) > 6 Then
             Beep()
             ep1.SetError(Me.txtICAOName, "No more than 6 characters for ICAO Identifiers")
-            Me.tbMain.SelectedIndex = 2
+            Me.tbMain.SelectedIndex = 1
             e.Cancel = True
             Exit Sub
         End If
