@@ -39,6 +39,11 @@ Public Module Ui
         ticker.Start()
     End Sub
 
+    ' Each row of the query as its columns joined by "|", the rows joined by " ".
+    Public Function Stored(sql As String) As String
+        Return String.Join(" ", Rows(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+    End Function
+
     Public Function Rows(sql As String) As DataTable
         Dim dt As New DataTable
         NORTENEXFunctions.ExecParams(sql, New Object() {}, dt)

@@ -38,13 +38,6 @@ Public Class UtilTests
         Return String.Join(",", items.Cast(Of Object).Select(Function(o) o.ToString()))
     End Function
 
-    ' Each row of the query as its columns joined by "|", the rows joined by " ".
-    Private Shared Function Stored(sql As String) As String
-        Dim dt As New DataTable
-        NORTENEXFunctions.ExecParams(sql, {}, dt)
-        Return String.Join(" ", dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
-    End Function
-
     <Fact>
     Public Sub DeleteUnusedFindsTicksAndDeletesWhatNoFlightUses()
         Dim made = NewLogbook()
