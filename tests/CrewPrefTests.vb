@@ -67,7 +67,7 @@ Public Class CrewPrefTests
         WithDefaults(
             Sub(made)
                 SetSetting("FDP", "600") : SetSetting("CDT", "720")
-                Dim clock As String = Nothing, left As Integer
+                Dim left As Integer
                 Using f = Start(made)
                     WhileShown(Of frmCrewDuty)(Sub() f.MenuItem21.PerformClick(),
                         Sub(cd)
@@ -82,23 +82,22 @@ Public Class CrewPrefTests
                             cd.ListView1.Items(1).Selected = True : cd.btnRemove.PerformClick()
                             Assert.Equal("00:30 leg90, 00:45 leg45", Items(cd))
                             Assert.Equal(Format(cd.dtpStart.Value.AddMinutes(75), "dd MMM @ HH:mm"), cd.ListView1.Items(1).SubItems(1).Text)
-                            Assert.Equal(600 - 75, cd.tbtFDPLeft.ValueMinutes)
-                            Assert.Equal(720 - 75, cd.tbtCDTLeft.ValueMinutes)
+                            ' The time left counts from the clock, which may pass a minute meanwhile.
+                            Assert.InRange(cd.tbtFDPLeft.ValueMinutes, 600 - 75 - 1, 600 - 75)
+                            Assert.InRange(cd.tbtCDTLeft.ValueMinutes, 720 - 75 - 1, 720 - 75)
                             Assert.Equal(cd.dtpStart.Value.AddMinutes(720), cd.dtpDayEnd.Value)
                             ' Each second the window recounts from its limits.
                             cd.tbtFDPLimit.ValueMinutes = 480 : cd.tbtCDTLimit.ValueMinutes = 660
                             WaitFor(Function() cd.dtpDayEnd.Value = cd.dtpStart.Value.AddMinutes(660))
                             Assert.Equal(cd.dtpStart.Value.AddMinutes(660), cd.dtpDayEnd.Value)
-                            clock = cd.txtUTC.Text : left = cd.tbtFDPLeft.ValueMinutes
+                            left = cd.tbtFDPLeft.ValueMinutes
                             Assert.InRange(left, 480 - 75 - 1, 480 - 75)
                         End Sub)
                     Assert.Equal("480", Setting("FDP"))
                     Assert.Equal("660", Setting("CDT"))
                     Assert.Equal(480, f.intFDPMinutes)
-                    ' The main window's clock, as its own timer keeps it.
-                    f.txtUTC.Text = clock
                     WaitFor(Function() f.tbtCrewDay.ValueMinutes <> -1)
-                    Assert.Equal(left, f.tbtCrewDay.ValueMinutes)
+                    Assert.InRange(f.tbtCrewDay.ValueMinutes, left - 1, left)
 
                     WhileShown(Of frmCrewDuty)(Sub() f.MenuItem21.PerformClick(),
                         Sub(cd)
