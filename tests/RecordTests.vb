@@ -134,6 +134,7 @@ Public Class RecordTests
         f.cboFrom.Text = ""
         Leave(f.cboFrom)
         Assert.Equal("Departure location is required.", f.ErrorProvider1.GetError(f.cboFrom))
+        f.cboFrom.SelectedValue = 1
         f.cboTo.Text = "ksea"
         Dialogs.Answer(DialogResult.No)
         Leave(f.cboTo)
@@ -145,6 +146,10 @@ Public Class RecordTests
         Assert.Equal("KSEA", f.cboTo.Text)
         Assert.Equal(f.cboTo.SelectedValue, Rows("SELECT ICAOID FROM tblICAO WHERE ICAO = 'KSEA'").Rows(0)(0))
         Assert.True(f.cboFrom.FindStringExact("KSEA") >= 0)
+        f.cboType.SelectedValue = 1
+        f.cboTail.Text = "N1"
+        Press(f, f.btnGoto)
+        Assert.Equal("KDOV|KSEA", Stored("SELECT a.ICAO, b.ICAO FROM tblFlightLogPPC, tblICAO a, tblICAO b WHERE a.ICAOID = intFrom AND b.ICAOID = intTo"))
 
         f.cboTail.Text = " "
         Leave(f.cboTail)
