@@ -474,6 +474,7 @@ Partial Public Class frmMain
     Private Sub MenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         NORTENEXFunctions.My.frmUtil = New frmUtil()
         NORTENEXFunctions.My.frmUtil.ShowDialog(Me)
+        NORTENEXFunctions.My.frmUtil.Dispose()
         NORTENEXFunctions.My.frmUtil = Nothing
         DisplayCurrentRecord()
     End Sub
@@ -482,12 +483,14 @@ Partial Public Class frmMain
     Private Sub MenuItem21_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem21.Click
         Dim f As New frmCrewDuty()
         f.ShowDialog(Me)
+        f.Dispose()
     End Sub
 
     ' Tools > Preferences: what is saved applies to this window at once.
     Private Sub MenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         NORTENEXFunctions.My.frmUserPref = New frmUserPref()
         NORTENEXFunctions.My.frmUserPref.ShowDialog(Me)
+        NORTENEXFunctions.My.frmUserPref.Dispose()
         NORTENEXFunctions.My.frmUserPref = Nothing
         SetupUserPref()
     End Sub
