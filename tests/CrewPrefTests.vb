@@ -122,6 +122,8 @@ Public Class CrewPrefTests
                     Assert.True(f.txtOff.Visible)
                     WhileShown(Of frmUserPref)(Sub() f.MenuItem4.PerformClick(),
                         Sub(p)
+                            ' With no setting yet it shows the formats the main window uses.
+                            Assert.Equal({True, True, True}, {p.Option2.Checked, p.Option3.Checked, p.Option6.Checked})
                             ' Flight in tenths, block and sub-categories in hh:mm.
                             p.Option2.Checked = True : p.Option3.Checked = True : p.Option5.Checked = True
                             p.cboService.SelectedIndex = 1 : p.cboTimeInStyle.SelectedIndex = 1 : p.cboPrimaryUse.SelectedIndex = 2

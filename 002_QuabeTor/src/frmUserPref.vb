@@ -44,7 +44,7 @@ Public Class frmUserPref
             ' Three characters, one each for the Flight, Block and Subcategory rows. A "1" picks
             ' the right-hand option, and anything else, including a short string, picks the left
             ' one.
-            TimeRules = CStr(KeyVal.GetValue("TimePref", "010"))
+            TimeRules = CStr(KeyVal.GetValue("TimePref", "101"))
             If Mid(TimeRules, 1, 1) = "1" Then
                 Option2.Checked = True
             Else
