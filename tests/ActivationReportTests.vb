@@ -30,15 +30,6 @@ Public Class ActivationReportTests
         End Sub
     End Class
 
-    ' Answers the Save As window: types the path and clicks the named button.
-    Private Shared Function SaveAs(path As String, button As String) As Action(Of Form)
-        Return Sub(w)
-                   Dim all = w.Controls.Cast(Of Control)()
-                   all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   all.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
-               End Sub
-    End Function
-
     ' Adds a flight on the given date through the program's own add and save.
     Private Shared Sub AddFlight(f As frmMain, day As Date)
         f.BindingContext(f.objdsNORTENEX, "tblFlightLogPPC").AddNew()
@@ -136,7 +127,7 @@ Public Class ActivationReportTests
                                                           p.MonthCalendar2.SetDate(#3/31/2024#)
                                                           p.rdoExport.Checked = True
                                                           p.Button1.PerformClick()
-                                                      End Sub, "DialogForm", SaveAs(path, "Save"))
+                                                      End Sub, "DialogForm", FileAnswer(path, "Save"))
                     f.MenuItem13.PerformClick()
                     Assert.Equal({"frmPickDates", "DialogForm"}, d.Shown)
                 End Using
@@ -165,7 +156,7 @@ Public Class ActivationReportTests
                                                               Dim p = CType(w, frmPickDates)
                                                               p.rdoExport.Checked = True
                                                               CType(p.Controls.Find(button, True)(0), Button).PerformClick()
-                                                          End Sub, "DialogForm", SaveAs(path, "Cancel"))
+                                                          End Sub, "DialogForm", FileAnswer(path, "Cancel"))
                         f.MenuItem13.PerformClick()
                         Application.DoEvents()
                         Assert.Equal(If(button = "Button2", {"frmPickDates"}, {"frmPickDates", "DialogForm"}), d.Shown)

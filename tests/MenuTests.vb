@@ -44,10 +44,20 @@ Public Class MenuTests
         Assert.True(f.Enabled)
 
         ' The first logbook again, with a second record made there.
-        AnswerDialog(Sub() f.OpenFileDialog1.FileName = Logbook)
+        WhenShown(Of Form)(FileAnswer(Logbook, "Open"), f)
         Press(f, f.btnOpen)
         Assert.Equal("Connected to: " & Logbook, f.StatusBar1.Text)
         Assert.Equal("1 of  1", f.lblNavLocation.Text)
+
+        ' Open then Cancel keeps the logbook that File > New made after that pick.
+        AnswerDialog(Sub() f.FolderBrowserDialog1.SelectedPath = folder)
+        f.MenuItem11.PerformClick()
+        Dim newer = f.StatusBar1.Text
+        Assert.NotEqual("Connected to: " & Logbook, newer)
+        WhenShown(Of Form)(FileAnswer("", "Cancel"), f)
+        f.MenuItem15.PerformClick()
+        Assert.Equal(newer, f.StatusBar1.Text)
+        Assert.Equal(newer, "Connected to: " & CStr(Setting("DatabasePath", "SOFTWARE\\EvroTia\\QuabeTor\\DatabasePath")))
     End Sub
 
     <Fact>

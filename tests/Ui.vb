@@ -39,6 +39,15 @@ Public Module Ui
         ticker.Start()
     End Sub
 
+    ' Answers a file dialog as a user does: types the path into its name box and clicks the named button.
+    Public Function FileAnswer(path As String, button As String) As Action(Of Form)
+        Return Sub(w)
+                   Dim all = w.Controls.Cast(Of Control)()
+                   all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   all.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+               End Sub
+    End Function
+
     ' Each row of the query as its columns joined by "|", the rows joined by " ".
     Public Function Stored(sql As String) As String
         Return String.Join(" ", Rows(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))

@@ -165,7 +165,7 @@ Partial Module NORTENEXFunctions
                         End If
                     End If
                 Case DBCreateStatus.ShowDialogExistingDB ' making new db msg dialog, after load to Par 20 version
-                    frmMain.OpenFileDialog1.ShowDialog()
+                    If frmMain.OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return False
                     If frmMain.OpenFileDialog1.FileName <> "" Then
                         DatabasePath = frmMain.OpenFileDialog1.FileName
                     Else
