@@ -93,6 +93,7 @@ Public Class RecordTests
         FillRequired()
         f.cboTail.Text = "N2"
         f.txtNotes.Text = "second"
+        f.nPax.Value = 7
         Press(f, f.btnFirst)
         Assert.Equal("1 of  2", f.lblNavLocation.Text)
         Assert.Equal("N1", f.cboTail.Text)
@@ -107,6 +108,10 @@ Public Class RecordTests
         Assert.Equal("1 of  1", f.lblNavLocation.Text)
         Assert.Equal("N1", f.cboTail.Text)
         Assert.Equal(1, Rows("SELECT EventID FROM tblFlightLogPPC").Rows.Count)
+        ' The deleted flight's passengers stay stored under its EventID, which a new flight must not take.
+        Press(f, f.btnAdd1)
+        Assert.Equal("3", f.txtEventID.Text)
+        Assert.Equal(0D, f.nPax.Value)
     End Sub
 
     <Fact>

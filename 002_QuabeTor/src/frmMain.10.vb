@@ -404,7 +404,7 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Fills the row that AddNew has just made: the next EventID, today's date in the time base,
+    ''' Fills the row that AddNew has just made: the next unused EventID, today's date in the time base,
     ''' and the defaults that frmUserPref stores.
     ''' </summary>
     Friend Function MakeNewRecord() As Boolean
@@ -412,7 +412,9 @@ Partial Public Class frmMain
         Dim drNew As DataRowView = CType(cm.Current, DataRowView)
         Dim intRecs As Integer
         Dim dsMax As New DataSet
-        ExecSQL("SELECT Max(EventID) FROM tblFlightLogPPC", intRecs, dsMax)
+        ' A deleted flight leaves its OPR, aux and event rows, so its EventID is not given again.
+        ExecSQL("SELECT Max(EventID) FROM (SELECT EventID FROM tblFlightLogPPC UNION SELECT EventID FROM tblOPRData" & _
+            " UNION SELECT EventID FROM tblAuxFLightTime UNION SELECT LogEventID FROM tblEventAcc)", intRecs, dsMax)
         drNew("EventID") = Math.Max(MakeInt(dsMax.Tables(0).Rows(0).Item(0)), MakeInt(objdsNORTENEX.tblFlightLogPPC.Compute("Max(EventID)", ""))) + 1
         drNew("dteDate") = DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow).Date
 
