@@ -8,8 +8,13 @@ Public Module Ui
         GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
+    ' Clicks the toolbar button with the mouse: the toolbar gets the button down and up messages.
     Public Sub Press(f As frmMain, button As ToolBarButton)
-        GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button.Parent, {New ToolBarButtonClickEventArgs(button)})
+        Dim r = button.Rectangle
+        Dim at = New IntPtr(((r.Top + r.Height \ 2) << 16) Or (r.Left + r.Width \ 2))
+        For Each msg In {&H201, &H202}
+            GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button.Parent, {Message.Create(button.Parent.Handle, msg, New IntPtr(1), at)})
+        Next
     End Sub
 
     ' Enters a field and leaves it, so its Validating handler runs.

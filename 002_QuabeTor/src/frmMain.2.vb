@@ -47,6 +47,8 @@ Partial Public Class frmMain
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' A click on ToolBar2 leaves the focus on the field, as on Windows, so Cut, Copy and Paste act on it.
+        GetType(Control).GetMethod("SetStyle", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ToolBar2, New Object() {ControlStyles.Selectable, False})
 
         ' This must follow InitializeComponent and the default-instance step. DefInstance is
         ' passed, not Me, so a second frmMain leaves the shared reference on the first one.
