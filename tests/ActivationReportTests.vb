@@ -151,6 +151,7 @@ Public Class ActivationReportTests
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
         Try
             Using f = Start(made)
+                f.MenuItem10.PerformClick()
                 For Each button In {"Button2", "Button1"}
                     Using d As New Driver("frmPickDates", Sub(w)
                                                               Dim p = CType(w, frmPickDates)
@@ -160,9 +161,10 @@ Public Class ActivationReportTests
                         f.MenuItem13.PerformClick()
                         Application.DoEvents()
                         Assert.Equal(If(button = "Button2", {"frmPickDates"}, {"frmPickDates", "DialogForm"}), d.Shown)
-                        Assert.True(f.Enabled)
+                        Assert.True(f.Enabled And NORTENEXFunctions.My.frmTotals.Enabled)
                     End Using
                 Next
+                NORTENEXFunctions.My.frmTotals.Close()
                 Assert.False(File.Exists(path))
             End Using
         Finally

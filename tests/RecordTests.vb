@@ -160,6 +160,8 @@ Public Class RecordTests
         Leave(f.cboTail)
         Assert.Equal("Aircraft Tail Number Required", f.ErrorProvider1.GetError(f.cboTail))
 
+        ' The new type's window leaves every open window usable.
+        f.MenuItem9.PerformClick()
         Dialogs.Answer(DialogResult.Yes)
         WhenShown(Of frmAcftType)(Sub(w)
                                       w.cboSeat.SelectedIndex = 2
@@ -169,6 +171,8 @@ Public Class RecordTests
         f.cboType.Text = "c-17"
         Raise(f.cboType, "OnValidating", New ComponentModel.CancelEventArgs())
         Assert.Equal("C-17", f.cboType.Text)
+        Assert.True(f.Enabled And NORTENEXFunctions.My.frmSearch.Enabled)
+        NORTENEXFunctions.My.frmSearch.Close()
         Assert.Equal(f.cboType.SelectedValue, Rows("SELECT AcftTypeID FROM tblAcftType WHERE AcftTypeName = 'C-17'").Rows(0)(0))
         Assert.Equal("Front", f.btnSeat.Text)
         f.btnSeat.PerformClick()

@@ -537,9 +537,7 @@ Partial Public Class frmMain
         If cboType.Text = m_TypeTemp Then Exit Sub
         Dim strErrorMsg As String = ""
         NORTENEXFunctions.ValidAcftType(cboType, strErrorMsg)
-        ' Mono enables the owner of a modal window again only when that window closes, and
-        ' frmAcftEdit hides itself.
-        Me.Enabled = True
+        EnableOpenForms()
         ErrorProvider1.SetError(cboType, strErrorMsg)
         m_TypeTemp = cboType.Text
     End Sub
@@ -874,6 +872,14 @@ Partial Public Class frmMain
         DisplayCurrentRecord()
     End Sub
 
+    ' Mono enables the windows that a modal window disabled again only when that window closes,
+    ' and frmPickDates and frmAcftEdit hide themselves: every open window is usable again.
+    Private Sub EnableOpenForms()
+        For Each f As Form In Application.OpenForms
+            f.Enabled = True
+        Next
+    End Sub
+
     ' Started when the Crew Duty window closes: shows the time left in the crew day.
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         NORTENEXFunctions.UpdateCrewDuty(Me, intFDPMinutes)
@@ -885,8 +891,7 @@ Partial Public Class frmMain
     Private Sub MenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
         frmPick = New frmPickDates()
         frmPick.ShowDialog(Me)
-        ' frmPickDates hides itself, so Mono leaves this window disabled (see cboType_Validating).
-        Me.Enabled = True
+        EnableOpenForms()
         frmPick.Dispose()
         frmPick = Nothing
     End Sub
