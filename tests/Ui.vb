@@ -8,12 +8,15 @@ Public Module Ui
         GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
-    ' Clicks the toolbar button with the mouse: the toolbar gets the button down and up messages.
     Public Sub Press(f As frmMain, button As ToolBarButton)
-        Dim r = button.Rectangle
-        Dim at = New IntPtr(((r.Top + r.Height \ 2) << 16) Or (r.Left + r.Width \ 2))
+        MouseClick(button.Parent, button.Rectangle)
+    End Sub
+
+    ' Clicks the middle of the area with the mouse: the control gets the button down and up messages.
+    Public Sub MouseClick(c As Control, area As Rectangle)
+        Dim at = New IntPtr(((area.Top + area.Height \ 2) << 16) Or (area.Left + area.Width \ 2))
         For Each msg In {&H201, &H202}
-            GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button.Parent, {Message.Create(button.Parent.Handle, msg, New IntPtr(1), at)})
+            GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {Message.Create(c.Handle, msg, New IntPtr(1), at)})
         Next
     End Sub
 

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports QuabeTor
 
 ' Tools > Utilities, opened from the main window's menu as a user opens it.
@@ -28,10 +27,9 @@ Public Class UtilTests
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ' A user's pick in a list: the click comes before the selection moves, as Mono delivers them.
-    Private Shared Sub Pick(list As ListControl, index As Integer)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {EventArgs.Empty})
-        list.SelectedIndex = index
+    ' A user's pick in a list: a click with the mouse on the item.
+    Private Shared Sub Pick(list As ListBox, index As Integer)
+        MouseClick(list, list.GetItemRectangle(index))
     End Sub
 
     Private Shared Function Names(items As IEnumerable) As String
@@ -147,6 +145,9 @@ Public Class UtilTests
                                      u.cboSeat.SelectedIndex = 2
                                      Pick(u.lbAcft, 0)
                                      Assert.Equal("Lockheed Martin|Left/Right", u.txtMaker.Text & "|" & u.cboSeat.Text)
+                                     ' A type below the shown one.
+                                     Pick(u.lbAcft, 1)
+                                     Assert.Equal("T-38|Talon", u.txtShortName.Text & "|" & u.txtLongName.Text)
                                      Assert.Equal("C-5,T-38", Names(u.cboType.Items))
                                  End Sub)
                 Assert.Equal("C-5|Lockheed Martin|False|1 T-38|Talon|True|2", Stored("SELECT AcftTypeName, CASE AcftTypeID WHEN 1 THEN txtActMaker ELSE txtLongAcftName END, booFighter, intSeatConfig FROM tblAcftType ORDER BY AcftTypeID"))

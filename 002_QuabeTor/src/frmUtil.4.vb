@@ -285,11 +285,13 @@ Partial Public Class frmUtil
             SaveMyAcftInfo(LastAC)
             Dim n As Integer = -1
             ' The item is removed and reinserted at the same index so the list redraws it with the
-            ' edited name while keeping its position.
+            ' edited name while keeping its position, and the user's selection stands.
             n = Me.lbAcft.FindStringExact(LastAC.Name)
             If n <> -1 Then
+                Dim picked As Object = Me.lbAcft.SelectedItem
                 Me.lbAcft.Items.Remove(LastAC)
                 Me.lbAcft.Items.Insert(n, LastAC)
+                Me.lbAcft.SelectedItem = picked
             End If
             Cursor.Current = Cursors.Default
         Catch exa As System.Exception
