@@ -67,6 +67,11 @@ Public Class ControlTests
             t.ValueMinutes = 4
             minutes.Value -= 1
             Assert.Equal(4, t.ValueMinutes)
+            ' A window scaled by its font scales the control and then its children: the minute
+            ' spinner stays on the right edge, with the text box up to it.
+            f.Scale(New SizeF(1.3F, 1.0F))
+            Assert.Equal(t.Width, minutes.Right)
+            Assert.Equal(minutes.Left, t.txtBase.Right)
         End Using
     End Sub
 

@@ -64,6 +64,8 @@ Public Class MenuTests
     Public Sub CustomizeRenamesTheCategoryButtonsAndRestoresTheFirstNames()
         f.MenuItem17.PerformClick()
         Assert.True(f.pnlButtonName.Visible)
+        ' The name panel opens over the first button it names, whatever the window's scaling.
+        Assert.Equal(f.Button10.PointToScreen(Point.Empty), f.PointToScreen(f.pnlButtonName.Location))
         Assert.Equal("Solo", f.TextBox2.Text)
         f.TextBox2.Text = "Ferry"
         Raise(f.TextBox2, "OnLostFocus", EventArgs.Empty)

@@ -654,7 +654,7 @@ Partial Public Class frmMain
         For i As Integer = 0 To boxes.Length - 1
             boxes(i).Text = buttons(i).Text
         Next
-        pnlButtonName.Location = New System.Drawing.Point(440, 104)
+        pnlButtonName.Location = Me.PointToClient(buttons(0).PointToScreen(New System.Drawing.Point(0, 0)))
         pnlButtonName.Visible = True
         pnlButtonName.BringToFront()
         cmdEditFlightTimeInfo.Visible = True

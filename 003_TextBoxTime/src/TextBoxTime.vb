@@ -31,15 +31,16 @@ Public Class TextBoxTime
     Public Event InvalidTime()
     Public Event BadKeyEntered()
 
-    Private Sub TextBoxTime_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    ' Layout follows the scaling of the children, which moves them again after Resize.
+    Private Sub TextBoxTime_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize, Me.Layout
         ' Widths below 78 snap to 77, the designer size, which leaves a 45-pixel text box between
         ' the two 16-pixel spinners.
         If Me.Width < 78 Then Me.Width = 77
         Me.txtCharSet.Height = Me.Height
-        ' This leaves room for the two 16-pixel spinners.
-        Me.txtCharSet.Width = Me.Width - 32
+        ' The text box runs from the left spinner to the right one.
+        Me.txtCharSet.Width = Me.Width - Me.txtCharSet.Left - Me.NumericUpDown2.Width
         ' This keeps the right spinner on the right edge.
-        Me.NumericUpDown2.Left = Me.Width - 16
+        Me.NumericUpDown2.Left = Me.Width - Me.NumericUpDown2.Width
     End Sub
     Public Property txtBase() As TextBoxBase
         Get
