@@ -171,7 +171,7 @@ Public Class UtilTests
                                      u.tbMain.SelectedIndex = 3
                                      Assert.Equal("C-5", u.cboType.Text)
                                      u.cb1.Checked = True : u.cbSIC1.Checked = True : u.cbO3.Checked = True
-                                     u.tbtPICNight.ValueMinutes = 90
+                                     TypeTime(u.tbtPICNight, "1.5")
                                      u.tbtPICIFR.ValueMinutes = 60
                                      u.tbtSICNight.ValueMinutes = 30
                                      u.tbtOXCountry.ValueMinutes = 45

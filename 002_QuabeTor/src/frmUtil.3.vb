@@ -863,7 +863,7 @@ Partial Public Class frmUtil
         Me.tbtSubNight.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubNight.TabIndex = 0
         Me.tbtSubNight.TabStop = False
-        Me.tbtSubNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubNight.TimeString = "0.0"
         Me.tbtSubNight.ValueMinutes = 0
         '
@@ -876,7 +876,7 @@ Partial Public Class frmUtil
         Me.tbtSubIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubIFR.TabIndex = 0
         Me.tbtSubIFR.TabStop = False
-        Me.tbtSubIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubIFR.TimeString = "0.0"
         Me.tbtSubIFR.ValueMinutes = 0
         '
@@ -889,7 +889,7 @@ Partial Public Class frmUtil
         Me.tbtSubXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubXCountry.TabIndex = 0
         Me.tbtSubXCountry.TabStop = False
-        Me.tbtSubXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubXCountry.TimeString = "0.0"
         Me.tbtSubXCountry.ValueMinutes = 0
         '
@@ -902,7 +902,7 @@ Partial Public Class frmUtil
         Me.tbtSubSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSolo.TabIndex = 0
         Me.tbtSubSolo.TabStop = False
-        Me.tbtSubSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubSolo.TimeString = "0.0"
         Me.tbtSubSolo.ValueMinutes = 0
         '
@@ -915,7 +915,7 @@ Partial Public Class frmUtil
         Me.tbtSubDualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubDualR.TabIndex = 0
         Me.tbtSubDualR.TabStop = False
-        Me.tbtSubDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubDualR.TimeString = "0.0"
         Me.tbtSubDualR.ValueMinutes = 0
         '
@@ -928,7 +928,7 @@ Partial Public Class frmUtil
         Me.tbtSubSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSimIFR.TabIndex = 0
         Me.tbtSubSimIFR.TabStop = False
-        Me.tbtSubSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubSimIFR.TimeString = "0.0"
         Me.tbtSubSimIFR.ValueMinutes = 0
         '
@@ -941,7 +941,7 @@ Partial Public Class frmUtil
         Me.tbtSubFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubFormation.TabIndex = 0
         Me.tbtSubFormation.TabStop = False
-        Me.tbtSubFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubFormation.TimeString = "0.0"
         Me.tbtSubFormation.ValueMinutes = 0
         '
@@ -954,7 +954,7 @@ Partial Public Class frmUtil
         Me.tbtSubSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSimulator.TabIndex = 0
         Me.tbtSubSimulator.TabStop = False
-        Me.tbtSubSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubSimulator.TimeString = "0.0"
         Me.tbtSubSimulator.ValueMinutes = 0
         '
@@ -967,7 +967,7 @@ Partial Public Class frmUtil
         Me.tbtSubCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubCust01.TabIndex = 0
         Me.tbtSubCust01.TabStop = False
-        Me.tbtSubCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubCust01.TimeString = "0.0"
         Me.tbtSubCust01.ValueMinutes = 0
         '
@@ -980,7 +980,7 @@ Partial Public Class frmUtil
         Me.tbtSubCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubCust02.TabIndex = 0
         Me.tbtSubCust02.TabStop = False
-        Me.tbtSubCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubCust02.TimeString = "0.0"
         Me.tbtSubCust02.ValueMinutes = 0
         '
@@ -993,7 +993,7 @@ Partial Public Class frmUtil
         Me.tbtSubPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubPrimary.TabIndex = 0
         Me.tbtSubPrimary.TabStop = False
-        Me.tbtSubPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubPrimary.TimeString = "0.0"
         Me.tbtSubPrimary.ValueMinutes = 0
         '
@@ -1006,7 +1006,7 @@ Partial Public Class frmUtil
         Me.tbtSubSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubSecondary.TabIndex = 0
         Me.tbtSubSecondary.TabStop = False
-        Me.tbtSubSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubSecondary.TimeString = "0.0"
         Me.tbtSubSecondary.ValueMinutes = 0
         '
@@ -1019,7 +1019,7 @@ Partial Public Class frmUtil
         Me.tbtSubInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubInstructor.TabIndex = 0
         Me.tbtSubInstructor.TabStop = False
-        Me.tbtSubInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubInstructor.TimeString = "0.0"
         Me.tbtSubInstructor.ValueMinutes = 0
         '
@@ -1032,7 +1032,7 @@ Partial Public Class frmUtil
         Me.tbtSubEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubEvaluator.TabIndex = 0
         Me.tbtSubEvaluator.TabStop = False
-        Me.tbtSubEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubEvaluator.TimeString = "0.0"
         Me.tbtSubEvaluator.ValueMinutes = 0
         '
@@ -1045,7 +1045,7 @@ Partial Public Class frmUtil
         Me.tbtSubOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtSubOther.TabIndex = 0
         Me.tbtSubOther.TabStop = False
-        Me.tbtSubOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSubOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSubOther.TimeString = "0.0"
         Me.tbtSubOther.ValueMinutes = 0
         '
@@ -1266,7 +1266,7 @@ Partial Public Class frmUtil
         Me.tbtGrandTotal.Name = "tbtGrandTotal"
         Me.tbtGrandTotal.Size = New System.Drawing.Size(160, 20)
         Me.tbtGrandTotal.TabIndex = 0
-        Me.tbtGrandTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtGrandTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtGrandTotal.TimeString = "0.0"
         Me.tbtGrandTotal.ValueMinutes = 0
         '
@@ -1451,7 +1451,7 @@ Partial Public Class frmUtil
         Me.tbtPICNight.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICNight.TabIndex = 0
         Me.tbtPICNight.Tag = "1"
-        Me.tbtPICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICNight.TimeString = "0.0"
         Me.tbtPICNight.ValueMinutes = 0
         '
@@ -1464,7 +1464,7 @@ Partial Public Class frmUtil
         Me.tbtPICIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICIFR.TabIndex = 0
         Me.tbtPICIFR.Tag = "2"
-        Me.tbtPICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICIFR.TimeString = "0.0"
         Me.tbtPICIFR.ValueMinutes = 0
         '
@@ -1477,7 +1477,7 @@ Partial Public Class frmUtil
         Me.tbtPICXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICXCountry.TabIndex = 0
         Me.tbtPICXCountry.Tag = "3"
-        Me.tbtPICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICXCountry.TimeString = "0.0"
         Me.tbtPICXCountry.ValueMinutes = 0
         '
@@ -1490,7 +1490,7 @@ Partial Public Class frmUtil
         Me.tbtPICSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSolo.TabIndex = 0
         Me.tbtPICSolo.Tag = "4"
-        Me.tbtPICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICSolo.TimeString = "0.0"
         Me.tbtPICSolo.ValueMinutes = 0
         '
@@ -1503,7 +1503,7 @@ Partial Public Class frmUtil
         Me.tbtPICDualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICDualR.TabIndex = 0
         Me.tbtPICDualR.Tag = "5"
-        Me.tbtPICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICDualR.TimeString = "0.0"
         Me.tbtPICDualR.ValueMinutes = 0
         '
@@ -1516,7 +1516,7 @@ Partial Public Class frmUtil
         Me.tbtPICSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSimIFR.TabIndex = 0
         Me.tbtPICSimIFR.Tag = "6"
-        Me.tbtPICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICSimIFR.TimeString = "0.0"
         Me.tbtPICSimIFR.ValueMinutes = 0
         '
@@ -1528,7 +1528,7 @@ Partial Public Class frmUtil
         Me.tbtPICFormation.Name = "tbtPICFormation"
         Me.tbtPICFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICFormation.TabIndex = 0
-        Me.tbtPICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICFormation.TimeString = "0.0"
         Me.tbtPICFormation.ValueMinutes = 0
         '
@@ -1540,7 +1540,7 @@ Partial Public Class frmUtil
         Me.tbtPICSimulator.Name = "tbtPICSimulator"
         Me.tbtPICSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSimulator.TabIndex = 0
-        Me.tbtPICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICSimulator.TimeString = "0.0"
         Me.tbtPICSimulator.ValueMinutes = 0
         '
@@ -1552,7 +1552,7 @@ Partial Public Class frmUtil
         Me.tbtPICCust01.Name = "tbtPICCust01"
         Me.tbtPICCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICCust01.TabIndex = 0
-        Me.tbtPICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICCust01.TimeString = "0.0"
         Me.tbtPICCust01.ValueMinutes = 0
         '
@@ -1564,7 +1564,7 @@ Partial Public Class frmUtil
         Me.tbtPICCust02.Name = "tbtPICCust02"
         Me.tbtPICCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICCust02.TabIndex = 0
-        Me.tbtPICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICCust02.TimeString = "0.0"
         Me.tbtPICCust02.ValueMinutes = 0
         '
@@ -1576,7 +1576,7 @@ Partial Public Class frmUtil
         Me.tbtPICPrimary.Name = "tbtPICPrimary"
         Me.tbtPICPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICPrimary.TabIndex = 0
-        Me.tbtPICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICPrimary.TimeString = "0.0"
         Me.tbtPICPrimary.ValueMinutes = 0
         '
@@ -1588,7 +1588,7 @@ Partial Public Class frmUtil
         Me.tbtPICSecondary.Name = "tbtPICSecondary"
         Me.tbtPICSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICSecondary.TabIndex = 0
-        Me.tbtPICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICSecondary.TimeString = "0.0"
         Me.tbtPICSecondary.ValueMinutes = 0
         '
@@ -1600,7 +1600,7 @@ Partial Public Class frmUtil
         Me.tbtPICInstructor.Name = "tbtPICInstructor"
         Me.tbtPICInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICInstructor.TabIndex = 0
-        Me.tbtPICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICInstructor.TimeString = "0.0"
         Me.tbtPICInstructor.ValueMinutes = 0
         '
@@ -1612,7 +1612,7 @@ Partial Public Class frmUtil
         Me.tbtPICEvaluator.Name = "tbtPICEvaluator"
         Me.tbtPICEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICEvaluator.TabIndex = 0
-        Me.tbtPICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICEvaluator.TimeString = "0.0"
         Me.tbtPICEvaluator.ValueMinutes = 0
         '
@@ -1624,7 +1624,7 @@ Partial Public Class frmUtil
         Me.tbtPICOther.Name = "tbtPICOther"
         Me.tbtPICOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtPICOther.TabIndex = 0
-        Me.tbtPICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICOther.TimeString = "0.0"
         Me.tbtPICOther.ValueMinutes = 0
         '
@@ -1711,7 +1711,7 @@ Partial Public Class frmUtil
         Me.tbtSICNight.Name = "tbtSICNight"
         Me.tbtSICNight.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICNight.TabIndex = 0
-        Me.tbtSICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICNight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICNight.TimeString = "0.0"
         Me.tbtSICNight.ValueMinutes = 0
         '
@@ -1723,7 +1723,7 @@ Partial Public Class frmUtil
         Me.tbtSICIFR.Name = "tbtSICIFR"
         Me.tbtSICIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICIFR.TabIndex = 0
-        Me.tbtSICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICIFR.TimeString = "0.0"
         Me.tbtSICIFR.ValueMinutes = 0
         '
@@ -1735,7 +1735,7 @@ Partial Public Class frmUtil
         Me.tbtSICXCountry.Name = "tbtSICXCountry"
         Me.tbtSICXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICXCountry.TabIndex = 0
-        Me.tbtSICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICXCountry.TimeString = "0.0"
         Me.tbtSICXCountry.ValueMinutes = 0
         '
@@ -1747,7 +1747,7 @@ Partial Public Class frmUtil
         Me.tbtSICSolo.Name = "tbtSICSolo"
         Me.tbtSICSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSolo.TabIndex = 0
-        Me.tbtSICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICSolo.TimeString = "0.0"
         Me.tbtSICSolo.ValueMinutes = 0
         '
@@ -1759,7 +1759,7 @@ Partial Public Class frmUtil
         Me.tbtSICDualR.Name = "tbtSICDualR"
         Me.tbtSICDualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICDualR.TabIndex = 0
-        Me.tbtSICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICDualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICDualR.TimeString = "0.0"
         Me.tbtSICDualR.ValueMinutes = 0
         '
@@ -1771,7 +1771,7 @@ Partial Public Class frmUtil
         Me.tbtSICSimIFR.Name = "tbtSICSimIFR"
         Me.tbtSICSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSimIFR.TabIndex = 0
-        Me.tbtSICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICSimIFR.TimeString = "0.0"
         Me.tbtSICSimIFR.ValueMinutes = 0
         '
@@ -1783,7 +1783,7 @@ Partial Public Class frmUtil
         Me.tbtSICFormation.Name = "tbtSICFormation"
         Me.tbtSICFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICFormation.TabIndex = 0
-        Me.tbtSICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICFormation.TimeString = "0.0"
         Me.tbtSICFormation.ValueMinutes = 0
         '
@@ -1795,7 +1795,7 @@ Partial Public Class frmUtil
         Me.tbtSICSimulator.Name = "tbtSICSimulator"
         Me.tbtSICSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSimulator.TabIndex = 0
-        Me.tbtSICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICSimulator.TimeString = "0.0"
         Me.tbtSICSimulator.ValueMinutes = 0
         '
@@ -1807,7 +1807,7 @@ Partial Public Class frmUtil
         Me.tbtSICCust01.Name = "tbtSICCust01"
         Me.tbtSICCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICCust01.TabIndex = 0
-        Me.tbtSICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICCust01.TimeString = "0.0"
         Me.tbtSICCust01.ValueMinutes = 0
         '
@@ -1819,7 +1819,7 @@ Partial Public Class frmUtil
         Me.tbtSICCust02.Name = "tbtSICCust02"
         Me.tbtSICCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICCust02.TabIndex = 0
-        Me.tbtSICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICCust02.TimeString = "0.0"
         Me.tbtSICCust02.ValueMinutes = 0
         '
@@ -1831,7 +1831,7 @@ Partial Public Class frmUtil
         Me.tbtSICPrimary.Name = "tbtSICPrimary"
         Me.tbtSICPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICPrimary.TabIndex = 0
-        Me.tbtSICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICPrimary.TimeString = "0.0"
         Me.tbtSICPrimary.ValueMinutes = 0
         '
@@ -1843,7 +1843,7 @@ Partial Public Class frmUtil
         Me.tbtSICSecondary.Name = "tbtSICSecondary"
         Me.tbtSICSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICSecondary.TabIndex = 0
-        Me.tbtSICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICSecondary.TimeString = "0.0"
         Me.tbtSICSecondary.ValueMinutes = 0
         '
@@ -1855,7 +1855,7 @@ Partial Public Class frmUtil
         Me.tbtSICInstructor.Name = "tbtSICInstructor"
         Me.tbtSICInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICInstructor.TabIndex = 0
-        Me.tbtSICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICInstructor.TimeString = "0.0"
         Me.tbtSICInstructor.ValueMinutes = 0
         '
@@ -1867,7 +1867,7 @@ Partial Public Class frmUtil
         Me.tbtSICEvaluator.Name = "tbtSICEvaluator"
         Me.tbtSICEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICEvaluator.TabIndex = 0
-        Me.tbtSICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICEvaluator.TimeString = "0.0"
         Me.tbtSICEvaluator.ValueMinutes = 0
         '
@@ -1879,7 +1879,7 @@ Partial Public Class frmUtil
         Me.tbtSICOther.Name = "tbtSICOther"
         Me.tbtSICOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtSICOther.TabIndex = 0
-        Me.tbtSICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICOther.TimeString = "0.0"
         Me.tbtSICOther.ValueMinutes = 0
         '
@@ -2200,7 +2200,7 @@ Partial Public Class frmUtil
         Me.tbtONight.Name = "tbtONight"
         Me.tbtONight.Size = New System.Drawing.Size(88, 16)
         Me.tbtONight.TabIndex = 0
-        Me.tbtONight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtONight.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtONight.TimeString = "0.0"
         Me.tbtONight.ValueMinutes = 0
         '
@@ -2212,7 +2212,7 @@ Partial Public Class frmUtil
         Me.tbtOIFR.Name = "tbtOIFR"
         Me.tbtOIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtOIFR.TabIndex = 0
-        Me.tbtOIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOIFR.TimeString = "0.0"
         Me.tbtOIFR.ValueMinutes = 0
         '
@@ -2224,7 +2224,7 @@ Partial Public Class frmUtil
         Me.tbtOXCountry.Name = "tbtOXCountry"
         Me.tbtOXCountry.Size = New System.Drawing.Size(88, 16)
         Me.tbtOXCountry.TabIndex = 0
-        Me.tbtOXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOXCountry.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOXCountry.TimeString = "0.0"
         Me.tbtOXCountry.ValueMinutes = 0
         '
@@ -2236,7 +2236,7 @@ Partial Public Class frmUtil
         Me.tbtOSolo.Name = "tbtOSolo"
         Me.tbtOSolo.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSolo.TabIndex = 0
-        Me.tbtOSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOSolo.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOSolo.TimeString = "0.0"
         Me.tbtOSolo.ValueMinutes = 0
         '
@@ -2248,7 +2248,7 @@ Partial Public Class frmUtil
         Me.tbtODualR.Name = "tbtODualR"
         Me.tbtODualR.Size = New System.Drawing.Size(88, 16)
         Me.tbtODualR.TabIndex = 0
-        Me.tbtODualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtODualR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtODualR.TimeString = "0.0"
         Me.tbtODualR.ValueMinutes = 0
         '
@@ -2260,7 +2260,7 @@ Partial Public Class frmUtil
         Me.tbtOSimIFR.Name = "tbtOSimIFR"
         Me.tbtOSimIFR.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSimIFR.TabIndex = 0
-        Me.tbtOSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOSimIFR.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOSimIFR.TimeString = "0.0"
         Me.tbtOSimIFR.ValueMinutes = 0
         '
@@ -2272,7 +2272,7 @@ Partial Public Class frmUtil
         Me.tbtOFormation.Name = "tbtOFormation"
         Me.tbtOFormation.Size = New System.Drawing.Size(88, 16)
         Me.tbtOFormation.TabIndex = 0
-        Me.tbtOFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOFormation.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOFormation.TimeString = "0.0"
         Me.tbtOFormation.ValueMinutes = 0
         '
@@ -2284,7 +2284,7 @@ Partial Public Class frmUtil
         Me.tbtOSimulator.Name = "tbtOSimulator"
         Me.tbtOSimulator.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSimulator.TabIndex = 0
-        Me.tbtOSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOSimulator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOSimulator.TimeString = "0.0"
         Me.tbtOSimulator.ValueMinutes = 0
         '
@@ -2296,7 +2296,7 @@ Partial Public Class frmUtil
         Me.tbtOCust01.Name = "tbtOCust01"
         Me.tbtOCust01.Size = New System.Drawing.Size(88, 16)
         Me.tbtOCust01.TabIndex = 0
-        Me.tbtOCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOCust01.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOCust01.TimeString = "0.0"
         Me.tbtOCust01.ValueMinutes = 0
         '
@@ -2308,7 +2308,7 @@ Partial Public Class frmUtil
         Me.tbtOCust02.Name = "tbtOCust02"
         Me.tbtOCust02.Size = New System.Drawing.Size(88, 16)
         Me.tbtOCust02.TabIndex = 0
-        Me.tbtOCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOCust02.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOCust02.TimeString = "0.0"
         Me.tbtOCust02.ValueMinutes = 0
         '
@@ -2320,7 +2320,7 @@ Partial Public Class frmUtil
         Me.tbtOPrimary.Name = "tbtOPrimary"
         Me.tbtOPrimary.Size = New System.Drawing.Size(88, 16)
         Me.tbtOPrimary.TabIndex = 0
-        Me.tbtOPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOPrimary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOPrimary.TimeString = "0.0"
         Me.tbtOPrimary.ValueMinutes = 0
         '
@@ -2332,7 +2332,7 @@ Partial Public Class frmUtil
         Me.tbtOSecondary.Name = "tbtOSecondary"
         Me.tbtOSecondary.Size = New System.Drawing.Size(88, 16)
         Me.tbtOSecondary.TabIndex = 0
-        Me.tbtOSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOSecondary.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOSecondary.TimeString = "0.0"
         Me.tbtOSecondary.ValueMinutes = 0
         '
@@ -2344,7 +2344,7 @@ Partial Public Class frmUtil
         Me.tbtOInstructor.Name = "tbtOInstructor"
         Me.tbtOInstructor.Size = New System.Drawing.Size(88, 16)
         Me.tbtOInstructor.TabIndex = 0
-        Me.tbtOInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOInstructor.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOInstructor.TimeString = "0.0"
         Me.tbtOInstructor.ValueMinutes = 0
         '
@@ -2356,7 +2356,7 @@ Partial Public Class frmUtil
         Me.tbtOEvaluator.Name = "tbtOEvaluator"
         Me.tbtOEvaluator.Size = New System.Drawing.Size(88, 16)
         Me.tbtOEvaluator.TabIndex = 0
-        Me.tbtOEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOEvaluator.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOEvaluator.TimeString = "0.0"
         Me.tbtOEvaluator.ValueMinutes = 0
         '
@@ -2368,7 +2368,7 @@ Partial Public Class frmUtil
         Me.tbtOOther.Name = "tbtOOther"
         Me.tbtOOther.Size = New System.Drawing.Size(88, 16)
         Me.tbtOOther.TabIndex = 0
-        Me.tbtOOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOOther.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOOther.TimeString = "0.0"
         Me.tbtOOther.ValueMinutes = 0
         '
@@ -2404,7 +2404,7 @@ Partial Public Class frmUtil
         Me.tbtPICTotal.Size = New System.Drawing.Size(110, 20)
         Me.tbtPICTotal.TabIndex = 0
         Me.tbtPICTotal.TabStop = False
-        Me.tbtPICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtPICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtPICTotal.TimeString = "0.0"
         Me.tbtPICTotal.ValueMinutes = 0
         '
@@ -2428,7 +2428,7 @@ Partial Public Class frmUtil
         Me.tbtSICTotal.Size = New System.Drawing.Size(110, 20)
         Me.tbtSICTotal.TabIndex = 0
         Me.tbtSICTotal.TabStop = False
-        Me.tbtSICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtSICTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtSICTotal.TimeString = "0.0"
         Me.tbtSICTotal.ValueMinutes = 0
         '
@@ -2452,7 +2452,7 @@ Partial Public Class frmUtil
         Me.tbtOTotal.Size = New System.Drawing.Size(110, 20)
         Me.tbtOTotal.TabIndex = 0
         Me.tbtOTotal.TabStop = False
-        Me.tbtOTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HHHmm
+        Me.tbtOTotal.TimeDisplayFormat = TextBoxTime.TextBoxTime.DisplayFormatConsts.HoursTenths
         Me.tbtOTotal.TimeString = "0.0"
         Me.tbtOTotal.ValueMinutes = 0
         '
