@@ -99,11 +99,15 @@ Public Class MenuTests
         Using b As New Bitmap(200, 100)
             b.Save(pic, Imaging.ImageFormat.Png)
         End Using
-        f.ShowPicture(pic)
+        WhenShown(Of Form)(FileAnswer(pic, "Open"), f)
+        Raise(f.PictureBox1, "OnClick", EventArgs.Empty)
         Assert.Equal(pic, Setting("PicPath"))
         Assert.Equal(200, f.PictureBox1.Image.Width)
         f.PictureBox1.Height = 60
         Assert.Equal(120, f.PictureBox1.Width)
+        f.Dispose()
+        f = Start(Logbook)
+        Assert.Equal(200, f.PictureBox1.Image.Width)
     End Sub
 
     <Fact>

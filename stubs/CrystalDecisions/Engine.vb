@@ -85,12 +85,6 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
 
         Private ReadOnly m_Fields As New List(Of ParameterFieldDefinition)
 
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_Fields.Count
-            End Get
-        End Property
-
         Default Public ReadOnly Property Item(ByVal index As Integer) As ParameterFieldDefinition
             Get
                 If index < 0 OrElse index >= m_Fields.Count Then

@@ -1,7 +1,7 @@
 ' Stand-in for CrystalDecisions.CrystalReports.Engine.ReportDocument of the Crystal Reports
 ' engine, which is not rebuilt. A plain stand-in: it renders nothing. It keeps what it is handed
-' (data, parameters); ExportToDisk writes that as plain text and PrintToPrinter only keeps the
-' request (there is no printer).
+' (data, parameters); ExportToDisk writes that as plain text and PrintToPrinter does nothing
+' (there is no printer).
 
 Imports System.Globalization
 Imports System.IO
@@ -19,8 +19,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
 
         Private ReadOnly m_ReportDefinition As New ReportDefinition
         Private ReadOnly m_DataDefinition As New DataDefinition
-        Private m_DataSource As Object
-        Private m_LastPrintRequest As PrintRequest
+        Private m_DataSource As DataSet
 
         Public ReadOnly Property ReportDefinition() As ReportDefinition
             Get
@@ -33,13 +32,6 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
                 Return m_DataDefinition
             End Get
         End Property
-
-        ''' <summary>
-        ''' Keeps the table (not a copy); ExportToDisk writes its rows as they are then.
-        ''' </summary>
-        Public Sub SetDataSource(ByVal dataTable As DataTable)
-            m_DataSource = dataTable
-        End Sub
 
         ''' <summary>
         ''' Keeps the data set (not a copy); ExportToDisk writes each of its tables.
@@ -57,26 +49,15 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         End Sub
 
         ''' <summary>
-        ''' Prints nothing: there is no renderer and no printer. The request is kept in
-        ''' LastPrintRequest.
+        ''' Prints nothing: there is no renderer and no printer.
         ''' </summary>
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPage As Integer, ByVal endPage As Integer)
-            m_LastPrintRequest = New PrintRequest(nCopies, collated, startPage, endPage)
         End Sub
-
-        ''' <summary>
-        ''' The last PrintToPrinter request; Nothing before the first.
-        ''' </summary>
-        Public ReadOnly Property LastPrintRequest() As PrintRequest
-            Get
-                Return m_LastPrintRequest
-            End Get
-        End Property
 
         ''' <summary>
         ''' Writes plain text whatever the format: one name=value line per parameter, in the order
         ''' they were first set, then the data as tab-separated lines, a header line of column
-        ''' names first. A data set gives one such block per table, with a blank line between.
+        ''' names first, one such block per table of the data set, with a blank line between.
         ''' Null values are written empty; tabs and line breaks inside a value become spaces.
         ''' </summary>
         Public Sub ExportToDisk(ByVal formatType As ExportFormatType, ByVal fileName As String)
@@ -85,15 +66,13 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
                 sb.Append(field.Name).Append("=").Append(PlainText(field.Value)).AppendLine()
             Next
 
-            If TypeOf m_DataSource Is DataSet Then
+            If m_DataSource IsNot Nothing Then
                 Dim first As Boolean = True
-                For Each table As DataTable In CType(m_DataSource, DataSet).Tables
+                For Each table As DataTable In m_DataSource.Tables
                     If Not first Then sb.AppendLine()
                     AppendTable(sb, table)
                     first = False
                 Next
-            ElseIf TypeOf m_DataSource Is DataTable Then
-                AppendTable(sb, CType(m_DataSource, DataTable))
             End If
 
             File.WriteAllText(fileName, sb.ToString())
@@ -123,47 +102,6 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             Return text.Replace(vbTab, " ").Replace(vbCr, " ").Replace(vbLf, " ")
         End Function
 
-    End Class
-
-    ''' <summary>
-    ''' What PrintToPrinter was asked for.
-    ''' </summary>
-    Public Class PrintRequest
-        Private ReadOnly m_Copies As Integer
-        Private ReadOnly m_Collated As Boolean
-        Private ReadOnly m_StartPage As Integer
-        Private ReadOnly m_EndPage As Integer
-
-        Friend Sub New(ByVal copies As Integer, ByVal collated As Boolean, ByVal startPage As Integer, ByVal endPage As Integer)
-            m_Copies = copies
-            m_Collated = collated
-            m_StartPage = startPage
-            m_EndPage = endPage
-        End Sub
-
-        Public ReadOnly Property Copies() As Integer
-            Get
-                Return m_Copies
-            End Get
-        End Property
-
-        Public ReadOnly Property Collated() As Boolean
-            Get
-                Return m_Collated
-            End Get
-        End Property
-
-        Public ReadOnly Property StartPage() As Integer
-            Get
-                Return m_StartPage
-            End Get
-        End Property
-
-        Public ReadOnly Property EndPage() As Integer
-            Get
-                Return m_EndPage
-            End Get
-        End Property
     End Class
 
 End Namespace

@@ -14,14 +14,10 @@ Namespace Global.CrystalDecisions.Shared
     End Interface
 
     ''' <summary>
-    ''' Formats a caller may ask ExportToDisk for. The stand-in writes plain text for every one.
+    ''' The format the program asks ExportToDisk for. The stand-in writes plain text.
     ''' </summary>
     Public Enum ExportFormatType
-        CrystalReport
-        RichText
-        WordForWindows
         Excel
-        PortableDocFormat
     End Enum
 
     ''' <summary>

@@ -46,12 +46,6 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Public ReadOnly Property State As ConnectionState
-            Get
-                Return If(Sqlite Is Nothing, ConnectionState.Closed, Sqlite.State)
-            End Get
-        End Property
-
         Public Sub Open()
             If Sqlite Is Nothing Then Throw New InvalidOperationException("The ConnectionString property has not been initialized.")
             Try
