@@ -22,7 +22,8 @@ Public Class MenuTests
         Next
     End Sub
 
-    ' Answers the file or folder dialog that the code shows: set picks the answer, then OK.
+    ' Answers the folder dialog that the code shows: pick sets the folder, then OK. File dialogs take
+    ' FileAnswer: Mono's file dialog turns any close but its own button into Cancel.
     Private Sub AnswerDialog(pick As Action)
         WhenShown(Of Form)(Sub(w)
                                pick()
