@@ -69,6 +69,8 @@ Public Class CrewPrefTests
                 SetSetting("FDP", "600") : SetSetting("CDT", "720")
                 Dim left As Integer
                 Using f = Start(made)
+                    ' The periods count down with the clock: start clear of a minute's turn.
+                    Do While Date.UtcNow.Second >= 50 : Threading.Thread.Sleep(100) : Loop
                     WhileShown(Of frmCrewDuty)(Sub() f.MenuItem21.PerformClick(),
                         Sub(cd)
                             Assert.Equal(600, cd.tbtFDPLimit.ValueMinutes)
