@@ -42,12 +42,20 @@ Public Class RecordTests
         f.txtNotes.Text = "Local"
         f.txtFlightNumber.Text = "RCH123"
         f.cboCommand.SelectedIndex = 2
-        f.nPax.Value = 5
+        ' Passengers typed over the 0 that a fresh start shows, as one key, then the box is left.
+        Dim pax = f.nPax.Controls.OfType(Of TextBox)().First()
+        pax.SelectAll()
+        TypeKeys(pax, "5")
+        Raise(f.nPax, "OnLostFocus", EventArgs.Empty)
         f.txtCargo.Text = "1200"
         Dialogs.Answer()
         f.cmdTOPlus.PerformClick()
         Press(f, f.btnGoto)
         Assert.Empty(Dialogs.Seen)
+        Assert.Equal("5", Stored("SELECT dblPAX FROM tblOPRData"))
+        ' The next flight shows its own 0, not the count typed on this one.
+        Press(f, f.btnAdd1)
+        Assert.Equal("0", f.nPax.Text)
         f.Dispose()
         Using g = Start(Logbook)
             Assert.Equal(New Date(2024, 3, 5), g.DateTimePicker1.Value.Date)
@@ -112,6 +120,12 @@ Public Class RecordTests
         Press(f, f.btnAdd1)
         Assert.Equal("3", f.txtEventID.Text)
         Assert.Equal(0D, f.nPax.Value)
+        ' Passengers typed on a flight that is then deleted are not shown on the flight shown next.
+        Dim pax = f.nPax.Controls.OfType(Of TextBox)().First()
+        pax.SelectAll()
+        TypeKeys(pax, "4")
+        Press(f, f.btnDelete1)
+        Assert.Equal("0", f.nPax.Text)
     End Sub
 
     <Fact>

@@ -16,8 +16,19 @@ Public Module Ui
     Public Sub MouseClick(c As Control, area As Rectangle)
         Dim at = New IntPtr(((area.Top + area.Height \ 2) << 16) Or (area.Left + area.Width \ 2))
         For Each msg In {&H201, &H202}
-            GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {Message.Create(c.Handle, msg, New IntPtr(1), at)})
+            Send(c, msg, New IntPtr(1), at)
         Next
+    End Sub
+
+    ' Types the text as the keyboard does: the control gets a character message for each character.
+    Public Sub TypeKeys(c As Control, text As String)
+        For Each ch In text
+            Send(c, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+        Next
+    End Sub
+
+    Private Sub Send(c As Control, msg As Integer, wParam As IntPtr, lParam As IntPtr)
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {Message.Create(c.Handle, msg, wParam, lParam)})
     End Sub
 
     ' Enters a field and leaves it, so its Validating handler runs.

@@ -351,10 +351,18 @@ Partial Module NORTENEXFunctions
         Return True
     End Function
     Public Function SaveOPR(ByVal intEventID As Integer) As Boolean
+        TakeTypedCount(frmMain.nPax)
         SaveRow("tblOPRData", "EventID", intEventID, "OPRInfoID", New String() {"dblPAX", "dblCargo"}, _
             New Object() {CInt(frmMain.nPax.Value), CInt(Val(frmMain.txtCargo.Text))})
         Return True
     End Function
+    ''' <summary>
+    ''' Makes the box's Value the count its text shows. Mono's NumericUpDown can show a typed count
+    ''' and keep the old Value, when the typing follows a refresh that left its text unchanged.
+    ''' </summary>
+    Public Sub TakeTypedCount(ByVal box As NumericUpDown)
+        GetType(UpDownBase).GetMethod("ValidateEditText", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, Nothing)
+    End Sub
     Public Function SaveAux(ByVal intEventID As Integer) As Boolean
         Dim boxes() As TextBoxTime.TextBoxTime = frmMain.AuxBoxes()
         Dim vals(boxes.Length - 1) As Object

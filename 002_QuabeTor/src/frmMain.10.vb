@@ -366,6 +366,8 @@ Partial Public Class frmMain
 
         Dim dt As New DataTable
         ExecParams("SELECT dblPAX, dblCargo FROM tblOPRData WHERE EventID = ?", New Object() {intEventID}, dt)
+        ' A count typed here before is taken first, so that setting the Value below replaces its text.
+        TakeTypedCount(nPax)
         nPax.Value = 0
         txtCargo.Text = ""
         If dt.Rows.Count > 0 Then
