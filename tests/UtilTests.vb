@@ -149,9 +149,17 @@ Public Class UtilTests
                                      Pick(u.lbAcft, 1)
                                      Assert.Equal("T-38|Talon", u.txtShortName.Text & "|" & u.txtLongName.Text)
                                      Assert.Equal("C-5,T-38", Names(u.cboType.Items))
+                                     ' A type two rows below the edited one.
+                                     u.btnAddAcft.PerformClick()
+                                     u.txtShortName.Text = "C172"
+                                     Pick(u.lbAcft, 0)
+                                     u.txtLongName.Text = "Galaxy"
+                                     Pick(u.lbAcft, 2)
+                                     Assert.Equal("C-5,T-38,C172|C172", Names(u.lbAcft.Items) & "|" & u.txtShortName.Text)
                                  End Sub)
-                Assert.Equal("C-5|Lockheed Martin|False|1 T-38|Talon|True|2", Stored("SELECT AcftTypeName, CASE AcftTypeID WHEN 1 THEN txtActMaker ELSE txtLongAcftName END, booFighter, intSeatConfig FROM tblAcftType ORDER BY AcftTypeID"))
+                Assert.Equal("C-5|Lockheed Martin|False|1 T-38|Talon|True|2 C172||False|2", Stored("SELECT AcftTypeName, CASE AcftTypeID WHEN 1 THEN txtActMaker ELSE txtLongAcftName END, booFighter, intSeatConfig FROM tblAcftType ORDER BY AcftTypeID"))
                 Assert.Equal("True|True|True|False", Stored("SELECT booFighter, booMilitary, booHighPerformance, booHeavy FROM tblAcftType WHERE AcftTypeID = 2"))
+                Assert.Equal("Galaxy", Stored("SELECT txtLongAcftName FROM tblAcftType WHERE AcftTypeID = 1"))
                 f.cboType.SelectedValue = 2
                 Assert.Equal("T-38", f.cboType.Text)
                 Assert.Empty(Dialogs.Seen)

@@ -285,12 +285,15 @@ Partial Public Class frmUtil
             SaveMyAcftInfo(LastAC)
             Dim n As Integer = -1
             ' The item is removed and reinserted at the same index so the list redraws it with the
-            ' edited name while keeping its position, and the user's selection stands.
+            ' edited name while keeping its position, and the user's selection stands. The removal
+            ' moves the selection, and ShowAcft then makes another type LastAC, so the saved type is
+            ' kept aside for the insert.
             n = Me.lbAcft.FindStringExact(LastAC.Name)
             If n <> -1 Then
                 Dim picked As Object = Me.lbAcft.SelectedItem
-                Me.lbAcft.Items.Remove(LastAC)
-                Me.lbAcft.Items.Insert(n, LastAC)
+                Dim saved As AcftType = LastAC
+                Me.lbAcft.Items.Remove(saved)
+                Me.lbAcft.Items.Insert(n, saved)
                 Me.lbAcft.SelectedItem = picked
             End If
             Cursor.Current = Cursors.Default
