@@ -136,10 +136,16 @@ Public Class RecordTests
         TypeTime(f.txtOff, "23:40")
         TypeTime(f.txtOn, "01:00")
         Assert.Equal("1.4", f.txtFlight.Text)
+        ' The window is scaled by its font: Crew and Notes start clear of the time boxes' minute
+        ' spinners, and keep their right edge when the block style widens them.
+        Dim timesRight = {f.txtOut, f.txtOff, f.txtOn, f.txtIn}.Max(Function(t) f.GroupBox2.Left + t.Right)
+        Assert.True(timesRight <= Math.Min(f.txtCrew.Left, f.txtNotes.Left))
+        Dim rights = {f.lblCrew.Right, f.txtCrew.Right, f.lblNotes.Right, f.txtNotes.Right}
         SetSetting("TimeInputStyle", "2")
         NORTENEXFunctions.ConfigureTimeStyle()
         Assert.True(f.tbtBlock.Visible)
         Assert.False(f.txtOut.Visible)
+        Assert.Equal(rights, {f.lblCrew.Right, f.txtCrew.Right, f.lblNotes.Right, f.txtNotes.Right})
         FillRequired()
         TypeTime(f.txtOut, "")
         TypeTime(f.txtIn, "")

@@ -329,6 +329,9 @@ Partial Module NORTENEXFunctions
         If Not keyLmy Is Nothing Then
 
             strKeyVal = keyLmy.GetValue("TimeInputStyle", "0")
+            ' The places below are the designer's, scaled as the window is (Mono scales it by its
+            ' font); GroupBox2, which holds the time boxes, keeps its designer width of 136 scaled.
+            Dim sx As Single = frmMain.GroupBox2.Width / 136
             ' Any value other than "0", "1" or "2" leaves the layout as it was.
             Select Case strKeyVal
                 Case "0"
@@ -346,16 +349,16 @@ Partial Module NORTENEXFunctions
                     frmMain.txtOn.Visible = True
                     frmMain.txtIn.Visible = True
                     frmMain.tbtBlock.Visible = False
-                    ' Notes and crew keep their right edge at 424 in every style: 144 + 280 in the
-                    ' first two, 8 + 416 when the time boxes are hidden.
-                    frmMain.lblNotes.Left = 144
-                    frmMain.lblNotes.Width = 280
-                    frmMain.txtNotes.Left = 144
-                    frmMain.txtNotes.Width = 280
-                    frmMain.lblCrew.Left = 144
-                    frmMain.lblCrew.Width = 280
-                    frmMain.txtCrew.Left = 144
-                    frmMain.txtCrew.Width = 280
+                    ' Notes and crew keep their right edge at 424 (scaled) in every style: 144 + 280
+                    ' in the first two, 8 + 416 when the time boxes are hidden.
+                    frmMain.lblNotes.Left = 144 * sx
+                    frmMain.lblNotes.Width = 280 * sx
+                    frmMain.txtNotes.Left = 144 * sx
+                    frmMain.txtNotes.Width = 280 * sx
+                    frmMain.lblCrew.Left = 144 * sx
+                    frmMain.lblCrew.Width = 280 * sx
+                    frmMain.txtCrew.Left = 144 * sx
+                    frmMain.txtCrew.Width = 280 * sx
                 Case "1"
                     'Time entered as FOOT, BLOCK OUT AND IN
 
@@ -371,14 +374,14 @@ Partial Module NORTENEXFunctions
                     frmMain.txtOn.Visible = False
                     frmMain.txtIn.Visible = True
                     frmMain.tbtBlock.Visible = False
-                    frmMain.lblNotes.Left = 144
-                    frmMain.lblNotes.Width = 280
-                    frmMain.txtNotes.Left = 144
-                    frmMain.txtNotes.Width = 280
-                    frmMain.lblCrew.Left = 144
-                    frmMain.lblCrew.Width = 280
-                    frmMain.txtCrew.Left = 144
-                    frmMain.txtCrew.Width = 280
+                    frmMain.lblNotes.Left = 144 * sx
+                    frmMain.lblNotes.Width = 280 * sx
+                    frmMain.txtNotes.Left = 144 * sx
+                    frmMain.txtNotes.Width = 280 * sx
+                    frmMain.lblCrew.Left = 144 * sx
+                    frmMain.lblCrew.Width = 280 * sx
+                    frmMain.txtCrew.Left = 144 * sx
+                    frmMain.txtCrew.Width = 280 * sx
                 Case "2"
                     'Time entered as BLOCK TIME
 
@@ -396,14 +399,14 @@ Partial Module NORTENEXFunctions
                     frmMain.tbtBlock.Visible = True
                     frmMain.tbtBlock.BringToFront()
                     frmMain.tbtBlock.Enabled = True
-                    frmMain.lblNotes.Left = 8
-                    frmMain.lblNotes.Width = 416
-                    frmMain.txtNotes.Left = 8
-                    frmMain.txtNotes.Width = 416
-                    frmMain.lblCrew.Left = 8
-                    frmMain.lblCrew.Width = 416
-                    frmMain.txtCrew.Left = 8
-                    frmMain.txtCrew.Width = 416
+                    frmMain.lblNotes.Left = 8 * sx
+                    frmMain.lblNotes.Width = 416 * sx
+                    frmMain.txtNotes.Left = 8 * sx
+                    frmMain.txtNotes.Width = 416 * sx
+                    frmMain.lblCrew.Left = 8 * sx
+                    frmMain.lblCrew.Width = 416 * sx
+                    frmMain.txtCrew.Left = 8 * sx
+                    frmMain.txtCrew.Width = 416 * sx
 
             End Select
 
