@@ -125,6 +125,9 @@ Public Class ControlTests
             Assert.Equal(0, p.Value)
             p.Value = 2
             Assert.True(sic.Checked)
+            ' Tabbing onto an unticked box gives it the Tab key's KeyUp: the ticked role stays.
+            Raise(p, "rdoPIC_KeyUp", pic, New KeyEventArgs(Keys.Tab))
+            Assert.Equal(2, p.Value)
             p.Value = 7
             Assert.Equal(0, p.Value)
             Assert.False(pic.Checked Or sic.Checked Or dh.Checked)

@@ -99,7 +99,7 @@ Partial Public Class PICControl
             rdoPIC.Checked = False
             rdoSIC.Checked = False
             mValue = 3
-        Else
+        ElseIf mValue = 3 Then
             mValue = 0
         End If
     End Sub
@@ -109,7 +109,7 @@ Partial Public Class PICControl
             rdoDeadhead.Checked = False
             rdoSIC.Checked = False
             mValue = 1
-        Else
+        ElseIf mValue = 1 Then
             mValue = 0
         End If
     End Sub
@@ -119,7 +119,7 @@ Partial Public Class PICControl
             rdoPIC.Checked = False
             rdoDeadhead.Checked = False
             mValue = 2
-        Else
+        ElseIf mValue = 2 Then
             mValue = 0
         End If
     End Sub
