@@ -569,7 +569,7 @@ Module CreateNewDatabase
 			' both the success and the failure path.
 			oCmd = Nothing
 			oCat = Nothing
-			adoCon.Close()
+			If adoCon.State <> ADODB.ObjectStateEnum.adStateClosed Then adoCon.Close()
 			adoCon = Nothing
 			
 		End Try
