@@ -93,6 +93,7 @@ Module DataFunctions
 
         cn.ConnectionString = sConnectString
         cn.Open()
+        Try
 
         ' Assign procedure to command object
         cmd = New SqlClient.SqlCommand()
@@ -114,7 +115,9 @@ Module DataFunctions
         End If
 
         ' Close connection
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         If Not ParmArray Is Nothing Then
             PopulateOutputParms(cmd, ParmArray)
