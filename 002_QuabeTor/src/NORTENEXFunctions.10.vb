@@ -23,8 +23,8 @@ Partial Module NORTENEXFunctions
         ds = New DataSet
 
         Try
-            ' The database gets the code upper-cased and trimmed, while the cached rows below get
-            ' apt.Name as passed. Embedded double quotes are doubled because both values sit
+            ' The database gets the code upper-cased and trimmed, and so do the cached rows
+            ' below. Embedded double quotes are doubled because both values sit
             ' inside double-quoted SQL literals.
             SQL = "UPDATE tblICAO SET tblICAO.ICAO = """ & Replace(apt.Name.ToUpper.Trim, """", """""") & _
                     """, tblICAO.AirportName = """ & Replace(apt.AirportName, """", """""") & _
@@ -41,11 +41,11 @@ Partial Module NORTENEXFunctions
             ' column assignment throws, and the Catch returns False. Columns 1 and 3 hold the code
             ' and the airport name.
             icaoRow = frmMain.objdsNORTENEX.tblICAO.Rows.Find(apt.id)
-            icaoRow(1) = apt.Name
+            icaoRow(1) = apt.Name.ToUpper.Trim
             icaoRow(3) = apt.AirportName
             ' tblICAO_1 holds a second copy of the same rows, so both tables must be kept in step.
             icaoRow1 = frmMain.objdsNORTENEX.tblICAO_1.Rows.Find(apt.id)
-            icaoRow1(1) = apt.Name
+            icaoRow1(1) = apt.Name.ToUpper.Trim
             icaoRow1(3) = apt.AirportName
 
             If Not frmSearch Is Nothing Then
