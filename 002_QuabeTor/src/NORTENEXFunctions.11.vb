@@ -28,7 +28,7 @@ Partial Module NORTENEXFunctions
 
         ' Year 1 holds PIC, which sits at index 1 only when all three rows exist. Otherwise index
         ' 0 is the only row this code can count on.
-        If intRetVal = 3 Then
+        If intRetVal >= 3 Then
             rowID = 1
         Else
             rowID = 0
