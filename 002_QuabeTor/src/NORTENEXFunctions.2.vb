@@ -16,7 +16,7 @@ Partial Module NORTENEXFunctions
             ' There is no ORDER BY, so rows 0 to 7 are taken in whatever order the table returns
             ' them. With between one and seven rows, the first missing row throws. The labels set
             ' before it keep their new text, and the error is shown.
-            Dim strSQL As String = "SELECT tblUserPref.PrefText FROM tblUserPref WHERE (tblUserPref.PrefID<9)"
+            Dim strSQL As String = "SELECT tblUserPref.PrefText FROM tblUserPref WHERE (tblUserPref.PrefID<9) ORDER BY tblUserPref.PrefID"
 
             ExecSQL(strSQL, intRows, Aux)
             If Aux.Tables(0).Rows.Count > 0 Then
@@ -39,7 +39,7 @@ Partial Module NORTENEXFunctions
         Dim intRows As Integer
 
         Try
-            Dim strSQL As String = "SELECT tblUserPref.PrefText FROM tblUserPref WHERE (tblUserPref.PrefID<9)"
+            Dim strSQL As String = "SELECT tblUserPref.PrefText FROM tblUserPref WHERE (tblUserPref.PrefID<9) ORDER BY tblUserPref.PrefID"
 
             ExecSQL(strSQL, intRows, Aux)
             If Aux.Tables(0).Rows.Count > 0 Then
@@ -61,7 +61,7 @@ Partial Module NORTENEXFunctions
         Dim intRows As Integer
 
         Try
-            Dim strSQL As String = "SELECT tblUserPref.PrefText FROM tblUserPref WHERE (tblUserPref.PrefID<9)"
+            Dim strSQL As String = "SELECT tblUserPref.PrefText FROM tblUserPref WHERE (tblUserPref.PrefID<9) ORDER BY tblUserPref.PrefID"
 
             ExecSQL(strSQL, intRows, Aux)
             If Aux.Tables(0).Rows.Count > 0 Then
@@ -133,12 +133,13 @@ Partial Module NORTENEXFunctions
             strSQL &= "WHERE (EventID = " & intEventID & ")"
 
             ExecSQL(strSQL, intRecs)
+            blnSuccess = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Delete Record Error")
         End Try
-        ' True is returned even when the delete fails. The error only appears in the message box.
-        Return True
+        ' False is returned when the delete fails. The error also appears in the message box.
+        Return blnSuccess
     End Function
     Public Function ValidateRecord(ByRef strErrorMsg As String) As Boolean
         Dim Errs As Short = 0
@@ -199,9 +200,11 @@ Partial Module NORTENEXFunctions
                 If Resp = MsgBoxResult.Yes Then
                     newAirport = New ICAOdata
                     newAirport.Name = Trim(cbo.Text)
-                    ' The result of AddNewICAO is not checked, so True is returned even if the add
-                    ' failed.
-                    AddNewICAO(newAirport)
+                    ' False is returned if the add failed.
+                    If Not AddNewICAO(newAirport) Then
+                        strErrorMsg = "Airport " & strICAO & " could not be added."
+                        Return False
+                    End If
                     ' The normalized text is restored once the tables have been updated.
                     cbo.Text = strICAO
                 Else
@@ -322,9 +325,9 @@ Partial Module NORTENEXFunctions
 #Region "time display style"
     Public Sub ConfigureTimeStyle()
         Dim strKeyVal As String
-        ' CreateSubKey opens the key or creates it if absent, and it needs write access to
-        ' LocalMachine. Missing values fall back to the defaults given to GetValue.
-        Dim keyLmy As Microsoft.Win32.RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        ' OpenSubKey opens the key read-only and returns Nothing if it is absent. Missing values
+        ' fall back to the defaults given to GetValue.
+        Dim keyLmy As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
 
         If Not keyLmy Is Nothing Then
 
@@ -422,7 +425,7 @@ Partial Module NORTENEXFunctions
             End If
 
         End If
-        keyLmy.Close()
+        If Not keyLmy Is Nothing Then keyLmy.Close()
 
     End Sub
 #End Region
