@@ -81,10 +81,10 @@ Partial Module NORTENEXFunctions
                     Period = DateDiff("n", TimeFunctions.BOY(DateAdd("yyyy", -Period, StartDate)), StartDate)
                     'Minutes
                 Case DataClasses.PeriodInfo.Pinfo.Quarter
-                    Period = DateDiff("n", TimeFunctions.BOQ(DateAdd("yyyy", -Period, StartDate)), StartDate)
+                    Period = DateDiff("n", TimeFunctions.BOQ(DateAdd("q", -Period, StartDate)), StartDate)
                     'Minutes
                 Case DataClasses.PeriodInfo.Pinfo.Half
-                    Period = DateDiff("n", TimeFunctions.BOH(DateAdd("yyyy", -Period, StartDate)), StartDate)
+                    Period = DateDiff("n", TimeFunctions.BOH(DateAdd("m", -6 * Period, StartDate)), StartDate)
                     'Minutes
             End Select
         End If
@@ -262,10 +262,10 @@ Partial Module NORTENEXFunctions
                     Period = DateDiff("n", TimeFunctions.BOY(DateAdd("yyyy", -Period, StartDate)), StartDate)
                     'Minutes
                 Case DataClasses.PeriodInfo.Pinfo.Quarter
-                    Period = DateDiff("n", TimeFunctions.BOQ(DateAdd("yyyy", -Period, StartDate)), StartDate)
+                    Period = DateDiff("n", TimeFunctions.BOQ(DateAdd("q", -Period, StartDate)), StartDate)
                     'Minutes
                 Case DataClasses.PeriodInfo.Pinfo.Half
-                    Period = DateDiff("n", TimeFunctions.BOH(DateAdd("yyyy", -Period, StartDate)), StartDate)
+                    Period = DateDiff("n", TimeFunctions.BOH(DateAdd("m", -6 * Period, StartDate)), StartDate)
                     'Minutes
             End Select
         End If
