@@ -409,9 +409,9 @@ Partial Module NORTENEXFunctions
             If bUseAllDates Then nBlkTot += TotalInitialValues(DataClasses.tbtNames.GrandTotal, CType(frmTotals.cboCmd.SelectedItem, DataClasses.PICType))
 
             'Flight time
-            If tfmt.Flight = DataClasses.MyTimeFormat.ClockMode Then
-                ' For aircraft time only ClockMode gives a clock string. HHHmm falls through to
-                ' hours and tenths.
+            If tfmt.Flight = DataClasses.MyTimeFormat.ClockMode Or tfmt.Flight = DataClasses.MyTimeFormat.HHHmm Then
+                ' For aircraft time both ClockMode and HHHmm give a clock string. Any other
+                ' format shows hours and tenths.
                 frmTotals.txtAcftTotals.Text = ConvertMinutesToFlighTimeString(nBlkTot)
             Else
                 frmTotals.txtAcftTotals.Text = MinutesToHoursTenths(nBlkTot, True)
