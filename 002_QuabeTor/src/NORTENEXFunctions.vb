@@ -33,7 +33,7 @@ Partial Module NORTENEXFunctions
         Dim intNumRecsReturned As Integer
 
         strEventName = cbo.Text.Trim
-        If cbo.Text.Length = 0 Then
+        If strEventName.Length = 0 Then
             strErrorMsg = "Event names can't be blank."
             Return False
         End If
