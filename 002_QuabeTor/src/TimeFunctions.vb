@@ -17,10 +17,14 @@ Module TimeFunctions
         Dim tmeBlockOn As String = frmMain.txtOn.TimeString
         Dim tmeBlockIn As String = frmMain.txtIn.TimeString
 
-        ' CreateSubKey opens the key and creates it if it is absent. GetValue falls back to "101"
-        ' when no TimePref is stored.
-        regKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
-        sPrefs = regKey.GetValue("TimePref", "101")
+        ' OpenSubKey opens the key read-only. "101" is used when the key or TimePref is absent.
+        regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        If regKey Is Nothing Then
+            sPrefs = "101"
+        Else
+            sPrefs = regKey.GetValue("TimePref", "101")
+            regKey.Close()
+        End If
 
         ' The first character of TimePref picks the flight-time format: "0" gives H:mm, anything
         ' else gives decimal tenths.
@@ -175,8 +179,13 @@ Module TimeFunctions
         Dim objTimeTable As Object
 
         Dim regKey As RegistryKey
-        regKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
-        sPrefs = regKey.GetValue("TimeTable", "1")
+        regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        If regKey Is Nothing Then
+            sPrefs = "1"
+        Else
+            sPrefs = regKey.GetValue("TimeTable", "1")
+            regKey.Close()
+        End If
 
         ' HardTime forces table "1" and ignores the stored TimeTable preference.
         If HardTime = True Then
@@ -319,7 +328,7 @@ Module TimeFunctions
         BOM = DateAdd("d", 1 - DatePart("d", D), D)
     End Function
     Public Function BOMinute(ByVal D As DateTime) As DateTime
-        Return DateAdd("n", 1 - DatePart("n", D), D)
+        Return D.AddTicks(-(D.Ticks Mod TimeSpan.TicksPerMinute))
     End Function
     Public Function BOQ(ByVal D As Date) As Date
         ' Beginning of Quarter
@@ -327,7 +336,7 @@ Module TimeFunctions
         D = DateAdd(DateInterval.Minute, -DatePart(DateInterval.Minute, D), D)
         ' The first month of the quarter is 3*(q-1)+1. For example, 15 Aug is quarter 3, so month
         ' 7, giving 1 Jul.
-        BOQ = DateAdd("d", 1 - DatePart("d", D), DateAdd("m", 3 * (DatePart("q", D) - 1) + 1 - DatePart("m", D), D))
+        BOQ = DateAdd("m", 3 * (DatePart("q", D) - 1) + 1 - DatePart("m", D), DateAdd("d", 1 - DatePart("d", D), D))
     End Function
     Public Function BOH(ByVal D As Date) As Date
         ' Beginning of 1/2 year
