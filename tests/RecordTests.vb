@@ -185,6 +185,8 @@ Public Class RecordTests
         Dialogs.Answer(DialogResult.Yes)
         WhenShown(Of frmAcftType)(Sub(w)
                                       w.cboSeat.SelectedIndex = 2
+                                      ' Turbine ticked after turboprop takes its place.
+                                      w.chkTP.Checked = True : w.chkTurbine.Checked = True
                                       w.btnSave.PerformClick()
                                   End Sub)
         Raise(f.cboType, "OnGotFocus", EventArgs.Empty)
@@ -194,6 +196,7 @@ Public Class RecordTests
         Assert.True(f.Enabled And NORTENEXFunctions.My.frmSearch.Enabled)
         NORTENEXFunctions.My.frmSearch.Close()
         Assert.Equal(f.cboType.SelectedValue, Rows("SELECT AcftTypeID FROM tblAcftType WHERE AcftTypeName = 'C-17'").Rows(0)(0))
+        Assert.Equal("True|False", Stored("SELECT booTurbine, booTurboProp FROM tblAcftType WHERE AcftTypeName = 'C-17'"))
         Assert.Equal("Front", f.btnSeat.Text)
         f.btnSeat.PerformClick()
         Assert.Equal("Back", f.btnSeat.Text)

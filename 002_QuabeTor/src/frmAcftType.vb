@@ -280,12 +280,12 @@ Public Class frmAcftType
     End Sub
 
     ''' <summary>
-    ''' Turbine and turboprop exclude each other. Any change here, even an uncheck, clears the
+    ''' Turbine and turboprop exclude each other. Checking this box clears the
     ''' turboprop box.
     ''' </summary>
     Private Sub chkTurbine_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTurbine.CheckedChanged
         Turbine = chkTurbine.Checked
-        chkTP.Checked = False
+        If chkTurbine.Checked Then chkTP.Checked = False
     End Sub
 
     Private Sub chkHP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHP.CheckedChanged
@@ -293,11 +293,11 @@ Public Class frmAcftType
     End Sub
 
     ''' <summary>
-    ''' This is the mirror of the turbine handler. Any change here clears the turbine box.
+    ''' This is the mirror of the turbine handler. Checking this box clears the turbine box.
     ''' </summary>
     Private Sub chkTP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTP.CheckedChanged
         Turbo = chkTP.Checked
-        chkTurbine.Checked = False
+        If chkTP.Checked Then chkTurbine.Checked = False
     End Sub
 
     Private Sub chkRetract_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRetract.CheckedChanged
