@@ -42,6 +42,7 @@ Public Class frmCrewDuty
     tbtFDPLimit.ValueMinutes = CInt(FromRegister)
     FromRegister = CType(MyKey.GetValue("CDT", "1080"), String)
     tbtCDTLimit.ValueMinutes = CInt(FromRegister)
+    MyKey.Close()
 
     InitCrewDayDB(Me, False)
     txtUTC.Text = Format(NewTime, "HH:mm")
@@ -51,6 +52,7 @@ Public Class frmCrewDuty
 		Dim MyKey As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
 	  MyKey.SetValue("FDP", CType(tbtFDPLimit.ValueMinutes, String))
 	  MyKey.SetValue("CDT", CType(tbtCDTLimit.ValueMinutes, String))
+	  MyKey.Close()
 		' The main form picks up the new FDP limit when this form closes.
 		NORTENEXFunctions.My.frmMain.intFDPMinutes = tbtFDPLimit.ValueMinutes
 	  SaveCrewDayDatasetToXML()
