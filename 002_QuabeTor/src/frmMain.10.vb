@@ -96,6 +96,7 @@ Partial Public Class frmMain
                 Me.OleDbConnection1.Open()
 
                 Me.adAcftType.Update(ChangedRows)
+                Me.adEventAcc.Update(ChangedRows)
 
                 Me.adCurrencyInfo.Update(ChangedRows)
                 Me.adEventType.Update(ChangedRows)
@@ -213,13 +214,14 @@ Partial Public Class frmMain
         DisplayCurrentRecord()
         NORTENEXFunctions.ConfigureTimeStyle()
         Dim TimeBaseReg As RegistryKey
-        TimeBaseReg = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        TimeBaseReg = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
         Dim tmpTBString As String
         Dim tmpTBlocal As Date = Date.UtcNow
         ' Minutes from UTC to machine local time. In UTC-5 this is -300; in UTC+2 it is 120.
         Dim TimeBaseShort As Short = DateDiff(DateInterval.Minute, tmpTBlocal, tmpTBlocal.ToLocalTime)
         If TimeBaseReg Is Nothing = False Then
             tmpTBString = TimeBaseReg.GetValue("TimeBase", "UTC")
+            TimeBaseReg.Close()
             ' A stored "UTC" sets TimeBase to the machine's offset, "Local" sets it to 0, and any
             ' other value is read as a whole number of minutes.
             Select Case tmpTBString
@@ -269,6 +271,7 @@ Partial Public Class frmMain
             ' The default is the My Pictures folder, not a file, so File.Exists is false unless
             ' PicPath names a file, and the embedded picture is shown instead.
             PicPath = TimeBaseReg.GetValue("PicPath", System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
+            TimeBaseReg.Close()
 
             If System.IO.File.Exists(PicPath) Then
                 Dim tmpImage As System.Drawing.Image
@@ -805,6 +808,7 @@ Partial Public Class frmMain
             End If
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Critical, "Record Save Error")
+            Exit Sub
         End Try
 
         Try
@@ -849,7 +853,10 @@ Partial Public Class frmMain
                         Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").AddNew()
 
                         Me.objdsNORTENEX_PositionChanged()
-                        MakeNewRecord()
+                        If Not MakeNewRecord() Then
+                            MessageBox.Show("Could not Make new record", "Record Add Error")
+                            Exit Sub
+                        End If
                     Catch exp As Exception
                         MessageBox.Show(exp.Message, "Record Add Error")
                     End Try
