@@ -58,7 +58,7 @@ Partial Public Class frmMain
         If Not SetPathToDatabase(DBCreateStatus.NoShowDialogMakeNew) Then
             MsgBox("Unable To Locate or Create database", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, _
                     "Initilization Failure")
-            System.Windows.Forms.Application.Exit()
+            End
         End If
 
         'Add any initialization after the InitializeComponent() call
