@@ -57,6 +57,7 @@ Public Class frmSearch
                     End If
                 Next
             End If
+            regKey.Close()
         End If
 
 
@@ -110,6 +111,8 @@ Public Class frmSearch
 
             Case "Times"
                 Me.cboCompare.Visible = True
+                Me.cboCompare.BringToFront()
+                Me.txtSearchFor.BringToFront()
 
             Case "TakeOff Event"
                 Me.cboCompText.BringToFront()
