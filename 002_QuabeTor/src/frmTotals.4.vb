@@ -90,6 +90,7 @@ Partial Public Class frmTotals
             End Select
         Else : gbUTC.Text = "Base Totals On (UTC)"
         End If
+        If Not (KeyHandle Is Nothing) Then KeyHandle.Close()
 
         ' The default range is one month back from the time-based now. DateAdd clamps to the month
         ' end, so 31 March gives 28 or 29 February.
