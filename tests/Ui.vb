@@ -27,6 +27,13 @@ Public Module Ui
         Next
     End Sub
 
+    ' Presses and lets go of a key, as the keyboard does: the control gets the key down and up messages.
+    Public Sub PressKey(c As Control, key As Keys)
+        For Each msg In {&H100, &H101}
+            Send(c, msg, New IntPtr(key), IntPtr.Zero)
+        Next
+    End Sub
+
     Private Sub Send(c As Control, msg As Integer, wParam As IntPtr, lParam As IntPtr)
         GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {Message.Create(c.Handle, msg, wParam, lParam)})
     End Sub

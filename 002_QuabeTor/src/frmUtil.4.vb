@@ -171,7 +171,7 @@ Partial Public Class frmUtil
     Public Sub initACid()
         Dim key As RegistryKey
         Dim strValue As String
-        key = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        key = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor", False)
         If lbAcft.Items.Count > 0 Then
             lbAcft.SelectedIndex = 0
             cboType.SelectedIndex = 0
@@ -189,14 +189,25 @@ Partial Public Class frmUtil
                 For Each obj As AcftType In cboType.Items
                     If obj.id = CInt(strValue) Then
                         cboType.SelectedItem = obj
-                        Exit Sub
+                        Exit For
                     End If
                 Next
             End If
+            key.Close()
         End If
     End Sub
 
+    Private bSavingAcft As Boolean
+
     Private Sub lbAcft_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbAcft.SelectedIndexChanged
+        If bSavingAcft Then Exit Sub
+        ' The fields on screen belong to LastAC, so they are saved before another type is shown.
+        If Not LastAC Is Nothing AndAlso Not lbAcft.SelectedItem Is LastAC AndAlso lbAcft.Items.Contains(LastAC) Then
+            bSavingAcft = True
+            Dim bSaved As Boolean = SaveAcft()
+            bSavingAcft = False
+            If Not bSaved Then Exit Sub
+        End If
         ShowAcft()
     End Sub
 
@@ -318,7 +329,7 @@ Partial Public Class frmUtil
             Exit Sub
         End If
         ' An aircraft that fails validation keeps the form open.
-        If Not SaveAcft() Then
+        If lbAcft.Items.Count > 0 AndAlso Not SaveAcft() Then
             Beep()
             e.Cancel = True
             Exit Sub
@@ -326,7 +337,7 @@ Partial Public Class frmUtil
         Cursor.Current = Cursors.WaitCursor
         ' Airport save errors are ignored so they never block closing.
         Try
-            LastApt.Name = MakeString(Me.txtICAOName.Text)
+            LastApt.Name = MakeString(Me.txtICAOName.Text.ToUpper)
             LastApt.AirportName = MakeString(Me.txtAirportName.Text)
             SaveICAOInfo(LastApt)
         Catch excd As System.Exception
@@ -378,8 +389,12 @@ Partial Public Class frmUtil
                     nI += 1
                 End If
             Next
-            ' Numbers are padded to two digits from a count of existing "NewAircraft" names: 0
-            ' gives NewAircraft00, 3 gives NewAircraft03, 12 gives NewAircraft12.
+            Do While Me.lbAcft.FindStringExact("NewAircraft" & IIf(Len(CStr(nI)) = 1, "0" & CStr(nI), CStr(nI))) <> -1
+                nI += 1
+            Loop
+            ' Numbers start from a count of existing "NewAircraft" names, move past any name already
+            ' listed, and are padded to two digits: 0 gives NewAircraft00, 3 gives NewAircraft03, 12
+            ' gives NewAircraft12.
             Me.txtShortName.Text = "NewAircraft" & IIf(Len(CStr(nI)) = 1, "0" & CStr(nI), CStr(nI))
             Me.txtMaker.Text = ""
             Me.txtLongName.Text = ""
@@ -411,6 +426,7 @@ Partial Public Class frmUtil
             objAcftType.SeatConfig = CType(Me.cboSeat.SelectedIndex, DataClasses.AcftType.StCfg)
             ' The type goes into the list only when the database insert reports success.
             If AddNewAcftInfo(objAcftType) Then
+                LastAC = objAcftType
                 Me.lbAcft.Items.Add(objAcftType)
                 Me.lbAcft.SelectedItem = objAcftType
             End If
