@@ -245,8 +245,8 @@ Partial Public Class frmUtil
             Beep() : ep1.SetError(txtICAOName, "No more than 6 characters for ICAO Identifiers")
             Exit Sub
         End If
-        ' Any exception from filling LastApt or from SaveICAOInfo is caught and discarded, so the
-        ' tab switch goes ahead with no message to the user.
+        ' Any exception from filling LastApt or from SaveICAOInfo is caught and shown to the user,
+        ' and the tab switch goes ahead.
         Try
             ' Both fields are taken from the text as it stands, through MakeString, not from the
             ' trimmed text used for the length check.
@@ -254,6 +254,8 @@ Partial Public Class frmUtil
             LastApt.AirportName = NORTENEXFunctions.MakeString(txtAirportName.Text)
             NORTENEXFunctions.SaveICAOInfo(LastApt)
         Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show("Airport details could not be saved: " & ex.Message)
         End Try
 
         Cursor.Current = Cursors.Default
