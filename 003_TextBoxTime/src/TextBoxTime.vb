@@ -245,12 +245,12 @@ Public Class TextBoxTime
     End Sub
     Public Property TimeOffsetValue() As Short
         Get
-            ' The first read caches local time minus UTC as UTC minus local, in minutes: for
-            ' example, -120 on a machine two hours ahead of UTC.
+            ' The first read caches local time minus UTC, in minutes: for
+            ' example, 120 on a machine two hours ahead of UTC.
             If m_OffsetValue = -999 Then
                 Dim dt2 As DateTime = DateTime.UtcNow
                 Dim hr As Short
-                hr = DateDiff(DateInterval.Minute, dt2.ToLocalTime(), dt2)
+                hr = DateDiff(DateInterval.Minute, dt2, dt2.ToLocalTime())
                 m_OffsetValue = hr
             End If
             Return m_OffsetValue
