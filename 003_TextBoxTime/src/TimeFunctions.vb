@@ -132,9 +132,14 @@ Module TimeFunctions
             Exit Function
         End If
         Dim PFLkey As Microsoft.Win32.RegistryKey
-        PFLkey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        PFLkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
         ' A missing TimeTable value counts as table 1. HardTime forces table 1 whatever is stored.
-        strTimeTable = PFLkey.GetValue("TimeTable", "1")
+        If PFLkey Is Nothing Then
+            strTimeTable = "1"
+        Else
+            strTimeTable = PFLkey.GetValue("TimeTable", "1")
+            PFLkey.Close()
+        End If
         Dim tmpMinutesAdd As Object
         Dim tmpTimeTable
         If HardTime Then
