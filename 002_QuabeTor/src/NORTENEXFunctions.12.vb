@@ -86,6 +86,7 @@ Partial Module NORTENEXFunctions
         rsTime = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
 
         sTimeString = CStr(rsTime.GetValue("TimePref", "1011"))
+        rsTime.Close()
 
         ' TimePref holds four flags in order: flight, block, subcategory and initial times. "0"
         ' selects HHHmm; any other character, or a missing one in a short string, selects tenths.
@@ -500,6 +501,7 @@ Partial Module NORTENEXFunctions
             ' The default of 1 applies when the value is absent, as it does when the key cannot be
             ' opened.
             PTAL = CInt(rsTimeAloft.GetValue("AlwaysCivil", "1"))
+            rsTimeAloft.Close()
         Else
             PTAL = 1
         End If
