@@ -793,7 +793,7 @@ Partial Public Class dsNORTENEX
         Me.InitClass()
     End Sub
 
-    ' Used by NORTENEXFunctions.12.vb (Rows.Count).
+    ' Used by NORTENEXFunctions.DatabaseRecordAndCrewDuty.vb (Rows.Count).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblFlightLogPPC() As tblFlightLogPPCDataTable
@@ -802,7 +802,7 @@ Partial Public Class dsNORTENEX
         End Get
     End Property
 
-    ' Used by frmMain.7.vb (cboType.DataSource), frmUtil.4.vb (Rows.Find), NORTENEXFunctions.9.vb (AddtblAcftTypeRow).
+    ' Used by frmMain.InitializeComponentPart3.vb (cboType.DataSource), frmUtil.Tabs.vb (Rows.Find), NORTENEXFunctions.SearchAndAircraft.vb (AddtblAcftTypeRow).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblAcftType() As tblAcftTypeDataTable
@@ -811,7 +811,7 @@ Partial Public Class dsNORTENEX
         End Get
     End Property
 
-    ' Used by frmMain.7.vb (cboFrom.DataSource), frmUtil.4.vb and NORTENEXFunctions.10.vb (Rows.Find), NORTENEXFunctions.2.vb (AddtblICAORow).
+    ' Used by frmMain.InitializeComponentPart3.vb (cboFrom.DataSource), frmUtil.Tabs.vb and NORTENEXFunctions.SaveAirportAndInitialTimes.vb (Rows.Find), NORTENEXFunctions.DataAndValidation.vb (AddtblICAORow).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblICAO() As tblICAODataTable
@@ -820,7 +820,7 @@ Partial Public Class dsNORTENEX
         End Get
     End Property
 
-    ' Used by frmMain.7.vb (cboTo.DataSource), frmUtil.4.vb and NORTENEXFunctions.10.vb (Rows.Find), NORTENEXFunctions.2.vb (AddtblICAO_1Row).
+    ' Used by frmMain.InitializeComponentPart3.vb (cboTo.DataSource), frmUtil.Tabs.vb and NORTENEXFunctions.SaveAirportAndInitialTimes.vb (Rows.Find), NORTENEXFunctions.DataAndValidation.vb (AddtblICAO_1Row).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblICAO_1() As tblICAO_1DataTable
@@ -829,7 +829,7 @@ Partial Public Class dsNORTENEX
         End Get
     End Property
 
-    ' Used by frmMain.7.vb (cboTakeOff.DataSource), frmUtil.4.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoTakeOffRow).
+    ' Used by frmMain.InitializeComponentPart3.vb (cboTakeOff.DataSource), frmUtil.Tabs.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoTakeOffRow).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblEventInfoTakeOff() As tblEventInfoTakeOffDataTable
@@ -838,7 +838,7 @@ Partial Public Class dsNORTENEX
         End Get
     End Property
 
-    ' Used by frmMain.7.vb (cboInflight.DataSource), frmUtil.4.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoInFlightRow).
+    ' Used by frmMain.InitializeComponentPart3.vb (cboInflight.DataSource), frmUtil.Tabs.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoInFlightRow).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblEventInfoInFlight() As tblEventInfoInFlightDataTable
@@ -847,7 +847,7 @@ Partial Public Class dsNORTENEX
         End Get
     End Property
 
-    ' Used by frmMain.7.vb (cboApproach.DataSource), frmUtil.4.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoApproachRow).
+    ' Used by frmMain.InitializeComponentPart3.vb (cboApproach.DataSource), frmUtil.Tabs.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoApproachRow).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblEventInfoApproach() As tblEventInfoApproachDataTable
@@ -856,7 +856,7 @@ Partial Public Class dsNORTENEX
         End Get
     End Property
 
-    ' Used by frmMain.7.vb (cboLand.DataSource), frmUtil.4.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoLandRow).
+    ' Used by frmMain.InitializeComponentPart3.vb (cboLand.DataSource), frmUtil.Tabs.vb (Rows.Find), NORTENEXFunctions.vb (NewRow, AddtblEventInfoLandRow).
     <System.ComponentModel.Browsable(False), _
      System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     Public ReadOnly Property tblEventInfoLand() As tblEventInfoLandDataTable
@@ -869,7 +869,7 @@ Partial Public Class dsNORTENEX
     ''' MyBase.Clone builds a new dsNORTENEX through the parameterless constructor, drops its tables
     ''' and copies this set's schema into new typed tables. InitVars then binds the table fields (and
     ''' each table's column fields) to the copies. GetChanges makes its result through this Clone, so
-    ''' frmMain.10.vb can assign that result to a dsNORTENEX.
+    ''' frmMain.RecordsAndEvents.vb can assign that result to a dsNORTENEX.
     ''' </summary>
     Public Overrides Function Clone() As System.Data.DataSet
         Dim cln As dsNORTENEX = CType(MyBase.Clone, dsNORTENEX)
@@ -1154,7 +1154,7 @@ Partial Public Class dsNORTENEX
         End Sub
     End Class
 
-    ' NORTENEXFunctions.9.vb fills a new row and edits a found one by position (0 to 11, with
+    ' NORTENEXFunctions.SearchAndAircraft.vb fills a new row and edits a found one by position (0 to 11, with
     ' item 11 the seat configuration) and leaves the maker out, so intSeatConfig is column 11
     ' and txtActMaker comes last. Fill and Merge match columns by name, so this order does not
     ' affect them.
