@@ -7,7 +7,7 @@ Partial Public Class PICControl
     Private mValue As Byte
 
     ''' <summary>
-    ''' These numbers match the literals used in the Value setter and handlers.
+    ''' The Value setter and the handlers use these members.
     ''' </summary>
     Public Enum PICControlConst As Byte
         NoValue = 0
@@ -38,26 +38,26 @@ Partial Public Class PICControl
             ' Any number other than 1, 2 or 3 clears all three boxes and stores 0, so Value = 7
             ' reads back as 0.
             Select Case Value
-                Case 3
+                Case PICControlConst.DeadHead
                     rdoDeadhead.Checked = True
                     rdoPIC.Checked = False
                     rdoSIC.Checked = False
-                    mValue = 3
-                Case 1
+                    mValue = PICControlConst.DeadHead
+                Case PICControlConst.PIC
                     rdoPIC.Checked = True
                     rdoSIC.Checked = False
                     rdoDeadhead.Checked = False
-                    mValue = 1
-                Case 2
+                    mValue = PICControlConst.PIC
+                Case PICControlConst.SIC
                     rdoSIC.Checked = True
                     rdoPIC.Checked = False
                     rdoDeadhead.Checked = False
-                    mValue = 2
+                    mValue = PICControlConst.SIC
                 Case Else
                     rdoPIC.Checked = False
                     rdoSIC.Checked = False
                     rdoDeadhead.Checked = False
-                    mValue = 0
+                    mValue = PICControlConst.NoValue
             End Select
         End Set
     End Property
@@ -98,9 +98,9 @@ Partial Public Class PICControl
         If rdoDeadhead.Checked Then
             rdoPIC.Checked = False
             rdoSIC.Checked = False
-            mValue = 3
-        ElseIf mValue = 3 Then
-            mValue = 0
+            mValue = PICControlConst.DeadHead
+        ElseIf mValue = PICControlConst.DeadHead Then
+            mValue = PICControlConst.NoValue
         End If
     End Sub
 
@@ -108,9 +108,9 @@ Partial Public Class PICControl
         If rdoPIC.Checked Then
             rdoDeadhead.Checked = False
             rdoSIC.Checked = False
-            mValue = 1
-        ElseIf mValue = 1 Then
-            mValue = 0
+            mValue = PICControlConst.PIC
+        ElseIf mValue = PICControlConst.PIC Then
+            mValue = PICControlConst.NoValue
         End If
     End Sub
 
@@ -118,9 +118,9 @@ Partial Public Class PICControl
         If rdoSIC.Checked Then
             rdoPIC.Checked = False
             rdoDeadhead.Checked = False
-            mValue = 2
-        ElseIf mValue = 2 Then
-            mValue = 0
+            mValue = PICControlConst.SIC
+        ElseIf mValue = PICControlConst.SIC Then
+            mValue = PICControlConst.NoValue
         End If
     End Sub
 

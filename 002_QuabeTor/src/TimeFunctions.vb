@@ -201,7 +201,7 @@ Module TimeFunctions
         lngRetVal = intMinutes \ 60
         dblRetVal = intMinutes Mod 60
 
-        dblRetVal = GetStupidMinute(dblRetVal, objTimeTable)
+        dblRetVal = MinutesToTenthsText(dblRetVal, objTimeTable)
 
         ' "1" means the leftover minutes round up to a full hour. For example, 115 minutes with
         ' table 1 gives "2.0".
@@ -217,7 +217,7 @@ Module TimeFunctions
     ''' Maps a minute count (0–59) to ".0"–".9", or to "1" for a whole extra hour. Each consecutive
     ''' pair in arrList bounds one tenth.
     ''' </summary>
-    Public Function GetStupidMinute(ByVal MinuteTime As Object, ByVal TimeTablePref As Object) As String
+    Public Function MinutesToTenthsText(ByVal MinuteTime As Object, ByVal TimeTablePref As Object) As String
         Dim RetVal As String
         Dim arrList As New ArrayList
         Dim sSeparator As String = "."

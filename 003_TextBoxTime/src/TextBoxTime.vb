@@ -17,8 +17,8 @@ Public Class TextBoxTime
     Private mCharAccept As Integer
     Private mDisplayFormat As Integer
     Private mMinutes As Integer
-    Private mNum1 As Integer = 0
-    Private mNum2 As Integer = 0
+    Private mLastHourSpin As Integer = 0
+    Private mLastMinuteSpin As Integer = 0
     ''' <summary>
     ''' -999 marks the offset as not yet computed.
     ''' </summary>
@@ -63,7 +63,7 @@ Public Class TextBoxTime
                 Case 0, 1, 2
                     mCharAccept = Value
                 Case Else
-                    mCharAccept = 0
+                    mCharAccept = TextBoxTimeConstants.AnyCharacter
             End Select
         End Set
     End Property
@@ -71,11 +71,11 @@ Public Class TextBoxTime
         Get
             Try
                 Select Case mDisplayFormat
-                    Case 0
+                    Case DisplayFormatConsts.HoursTenths
                         TimeString = TimeFunctions.MinutesToHoursTenths(mMinutes, False)
-                    Case 2
+                    Case DisplayFormatConsts.HHHmm
                         TimeString = TimeFunctions.ConvertMinutesToFlighTimeString(mMinutes)
-                    Case 1
+                    Case DisplayFormatConsts.ClockOnly
                         TimeString = TimeFunctions.ConvertMinutesToClockString(mMinutes)
                 End Select
             Catch ex As Exception
@@ -87,7 +87,7 @@ Public Class TextBoxTime
                 ' Any parse failure leaves the field empty (-1).
                 timeStr = TimeFunctions.FormatStripper(Value)
                 Select Case mDisplayFormat
-                    Case 0
+                    Case DisplayFormatConsts.HoursTenths
                         If timeStr = "" Then
                             ValueMinutes = -1
                         Else
@@ -95,13 +95,13 @@ Public Class TextBoxTime
                             ' worth 6 minutes: for example, 15 becomes 90.
                             ValueMinutes = CInt(Trim(timeStr)) * 6
                         End If
-                    Case 1
+                    Case DisplayFormatConsts.ClockOnly
                         If timeStr = "" Then
                             ValueMinutes = -1
                         Else
                             ValueMinutes = TimeFunctions.ConvertHHMMtoMin(timeStr)
                         End If
-                    Case 2
+                    Case DisplayFormatConsts.HHHmm
                         If timeStr = "" Then
                             ValueMinutes = -1
                         Else
@@ -120,11 +120,11 @@ Public Class TextBoxTime
         Set(ByVal Value As DisplayFormatConsts)
             mDisplayFormat = Value
             Select Case mDisplayFormat
-                Case 0
+                Case DisplayFormatConsts.HoursTenths
                     txtCharSet.Text = TimeFunctions.MinutesToHoursTenths(mMinutes, False)
-                Case 2
+                Case DisplayFormatConsts.HHHmm
                     txtCharSet.Text = TimeFunctions.ConvertMinutesToFlighTimeString(mMinutes)
-                Case 1
+                Case DisplayFormatConsts.ClockOnly
                     txtCharSet.Text = TimeFunctions.ConvertMinutesToClockString(mMinutes)
             End Select
         End Set
@@ -140,19 +140,19 @@ Public Class TextBoxTime
             End If
             mMinutes = value
             Select Case mDisplayFormat
-                Case 0
+                Case DisplayFormatConsts.HoursTenths
                     Try
                         txtCharSet.Text = TimeFunctions.MinutesToHoursTenths(mMinutes, False)
                     Catch
                         txtCharSet.Text = "0.0"
                     End Try
-                Case 2
+                Case DisplayFormatConsts.HHHmm
                     Try
                         txtCharSet.Text = TimeFunctions.ConvertMinutesToFlighTimeString(mMinutes)
                     Catch ex As Exception
                         txtCharSet.Text = "00:00"
                     End Try
-                Case 1
+                Case DisplayFormatConsts.ClockOnly
                     Try
                         ' The clock format holds one day, so 1439 (23:59) is the highest minute
                         ' shown.
@@ -200,15 +200,15 @@ Public Class TextBoxTime
             Exit Sub
         End If
         Select Case mCharAccept
-            Case 0
+            Case TextBoxTimeConstants.AnyCharacter
                 Exit Sub
-            Case 1
+            Case TextBoxTimeConstants.NumericOnly
                 ' Only 0-9 pass, so ':' and '.' are rejected as well.
                 If (keyASCII >= 48) And (keyASCII <= 57) Then Exit Sub
                 e.Handled = True
                 RaiseEvent BadKeyEntered()
                 Beep()
-            Case 2
+            Case TextBoxTimeConstants.AlphaOnly
                 ' Only ASCII letters A-Z and a-z pass.
                 If (keyASCII >= 65) And (keyASCII <= 90) Then Exit Sub
                 If (keyASCII >= 97) And (keyASCII <= 122) Then Exit Sub
@@ -222,21 +222,19 @@ Public Class TextBoxTime
     End Sub
     Private Sub txtCharSet_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCharSet.GotFocus
         Dim timeStr As String
-        Dim apStr As String
         Me.NumericUpDown1.Visible = True
         Me.NumericUpDown2.Visible = True
         timeStr = Trim(txtCharSet.Text)
         Select Case mDisplayFormat
-            Case 0
+            Case DisplayFormatConsts.HoursTenths
                 If timeStr = "" Then ValueMinutes = -1
-            Case 2
+            Case DisplayFormatConsts.HHHmm
                 If timeStr = "" Then ValueMinutes = -1
-            Case 1
+            Case DisplayFormatConsts.ClockOnly
                 If timeStr = "" Then
                     ' Fills an empty clock field with UTC shifted by TimeOffsetValue minutes, then
                     ' raises MinuteValueChanged.
-                    apStr = Format(DateAdd(DateInterval.Minute, TimeOffsetValue, System.DateTime.UtcNow), "HH:mm")
-                    ValueMinutes = TimeFunctions.ConvertHHMMtoMin(apStr)
+                    ValueMinutes = TimeFunctions.ConvertHHMMtoMin(Format(DateAdd(DateInterval.Minute, TimeOffsetValue, System.DateTime.UtcNow), "HH:mm"))
                     RaiseEvent MinuteValueChanged(Me)
                 End If
             Case Else
@@ -249,9 +247,7 @@ Public Class TextBoxTime
             ' example, 120 on a machine two hours ahead of UTC.
             If m_OffsetValue = -999 Then
                 Dim dt2 As DateTime = DateTime.UtcNow
-                Dim hr As Short
-                hr = DateDiff(DateInterval.Minute, dt2, dt2.ToLocalTime())
-                m_OffsetValue = hr
+                m_OffsetValue = DateDiff(DateInterval.Minute, dt2, dt2.ToLocalTime())
             End If
             Return m_OffsetValue
         End Get
@@ -272,7 +268,7 @@ Public Class TextBoxTime
         Try
             ' Only the direction of the change matters, by comparison with the last seen spinner
             ' value, so each ValueChanged moves exactly one hour.
-            If mNum1 < Me.NumericUpDown1.Value Then
+            If mLastHourSpin < Me.NumericUpDown1.Value Then
                 mMinutes = mMinutes + 60
             Else
                 mMinutes = mMinutes - 60
@@ -282,7 +278,7 @@ Public Class TextBoxTime
                     mMinutes = mMinutes + 60
                 End If
             End If
-            mNum1 = Me.NumericUpDown1.Value
+            mLastHourSpin = Me.NumericUpDown1.Value
             ' Assigning through ValueMinutes redraws the text, applies the 1439 clock cap and
             ' raises ValueMnPropChanged.
             ValueMinutes = mMinutes
@@ -300,9 +296,9 @@ Public Class TextBoxTime
         Me.NumericUpDown2.Visible = True
         ' In HoursTenths one spinner step is a tenth of an hour (6 minutes); in the other formats
         ' it is 1 minute.
-        If mDisplayFormat = 0 Then
+        If mDisplayFormat = DisplayFormatConsts.HoursTenths Then
             Try
-                If mNum2 < Me.NumericUpDown2.Value Then
+                If mLastMinuteSpin < Me.NumericUpDown2.Value Then
                     mMinutes = mMinutes + 6
                 Else
                     mMinutes = mMinutes - 6
@@ -310,20 +306,20 @@ Public Class TextBoxTime
                     If mMinutes < 0 Then mMinutes = mMinutes + 6
 
                 End If
-                mNum2 = Me.NumericUpDown2.Value
+                mLastMinuteSpin = Me.NumericUpDown2.Value
                 ValueMinutes = mMinutes
             Catch ex As Exception
                 MsgBox("Time Input Error", MsgBoxStyle.Critical, "Numeric Up/Down Minute Format Error!")
             End Try
         Else
             Try
-                If mNum2 < Me.NumericUpDown2.Value Then
+                If mLastMinuteSpin < Me.NumericUpDown2.Value Then
                     mMinutes = mMinutes + 1
                 Else
                     mMinutes = mMinutes - 1
                     If mMinutes < 0 Then mMinutes = mMinutes + 1
                 End If
-                mNum2 = Me.NumericUpDown2.Value
+                mLastMinuteSpin = Me.NumericUpDown2.Value
                 ValueMinutes = mMinutes
             Catch ex As Exception
                 MsgBox("Time Input Error", MsgBoxStyle.Critical, "Numeric Up/Down Minute Format Error!")
@@ -337,7 +333,7 @@ Public Class TextBoxTime
         Dim timeStr As String
         timeStr = TimeFunctions.FormatStripper(txtCharSet.Text)
         Select Case mDisplayFormat
-            Case 0
+            Case DisplayFormatConsts.HoursTenths
                 Try
                     If timeStr = "" Then
                         ValueMinutes = -1
@@ -350,7 +346,7 @@ Public Class TextBoxTime
                     ' TBTValueChanged is not raised.
                     RaiseEvent TBTLostFocus(Me)
                 End Try
-            Case 1
+            Case DisplayFormatConsts.ClockOnly
                 Try
                     If timeStr = "" Then
                         ValueMinutes = -1
@@ -362,7 +358,7 @@ Public Class TextBoxTime
                 Catch ex As Exception
                     MsgBox("Time Input Error", MsgBoxStyle.Critical, "Lost Focus Format Error!")
                 End Try
-            Case 2
+            Case DisplayFormatConsts.HHHmm
                 Try
                     If timeStr = "" Then
                         ValueMinutes = -1

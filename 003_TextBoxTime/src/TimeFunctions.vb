@@ -153,7 +153,7 @@ Module TimeFunctions
             ' With table 1, 95 minutes is 1 h 35 min. 35 maps to ".6", which gives "1.6".
             lngHour = intMinutes \ 60
             intMinute = intMinutes Mod 60
-            tmpMinutesAdd = GetStupidMinute(intMinute, tmpTimeTable)
+            tmpMinutesAdd = MinutesToTenthsText(intMinute, tmpTimeTable)
             ' "1" means the minutes round up into the next hour, so 119 minutes under table 1
             ' gives "2.0".
             If tmpMinutesAdd = "1" Then
@@ -173,10 +173,10 @@ Module TimeFunctions
     ''' ".0", entries 1–18 pair up as the low and high bounds of tenths 1–9, and entry 19 starts
     ''' "1".
     ''' </summary>
-    Public Function GetStupidMinute(ByVal MinuteTime, ByVal TimeTablePref) As String
+    Public Function MinutesToTenthsText(ByVal MinuteTime, ByVal TimeTablePref) As String
         Dim MinuteList As New ArrayList
-        Dim stristhefrickenMinuteTime, sMultiplier As String
-        sMultiplier = "."
+        Dim tenthsText, decimalPoint As String
+        decimalPoint = "."
         Select Case TimeTablePref
             ' 0–2 is ".0", 3–8 is ".1", 27–33 is ".5", and 58 and up goes to the next hour.
             ' Settings other than 0 and 1 use this same table.
@@ -251,29 +251,29 @@ Module TimeFunctions
         End Select
 
         If MinuteTime <= MinuteList(0) Then
-            stristhefrickenMinuteTime = sMultiplier & "0"
+            tenthsText = decimalPoint & "0"
         ElseIf MinuteTime >= MinuteList(1) And MinuteTime <= MinuteList(2) Then
-            stristhefrickenMinuteTime = sMultiplier & "1"
+            tenthsText = decimalPoint & "1"
         ElseIf MinuteTime >= MinuteList(3) And MinuteTime <= MinuteList(4) Then
-            stristhefrickenMinuteTime = sMultiplier & "2"
+            tenthsText = decimalPoint & "2"
         ElseIf MinuteTime >= MinuteList(5) And MinuteTime <= MinuteList(6) Then
-            stristhefrickenMinuteTime = sMultiplier & "3"
+            tenthsText = decimalPoint & "3"
         ElseIf MinuteTime >= MinuteList(7) And MinuteTime <= MinuteList(8) Then
-            stristhefrickenMinuteTime = sMultiplier & "4"
+            tenthsText = decimalPoint & "4"
         ElseIf MinuteTime >= MinuteList(9) And MinuteTime <= MinuteList(10) Then
-            stristhefrickenMinuteTime = sMultiplier & "5"
+            tenthsText = decimalPoint & "5"
         ElseIf MinuteTime >= MinuteList(11) And MinuteTime <= MinuteList(12) Then
-            stristhefrickenMinuteTime = sMultiplier & "6"
+            tenthsText = decimalPoint & "6"
         ElseIf MinuteTime >= MinuteList(13) And MinuteTime <= MinuteList(14) Then
-            stristhefrickenMinuteTime = sMultiplier & "7"
+            tenthsText = decimalPoint & "7"
         ElseIf MinuteTime >= MinuteList(15) And MinuteTime <= MinuteList(16) Then
-            stristhefrickenMinuteTime = sMultiplier & "8"
+            tenthsText = decimalPoint & "8"
         ElseIf MinuteTime >= MinuteList(17) And MinuteTime <= MinuteList(18) Then
-            stristhefrickenMinuteTime = sMultiplier & "9"
+            tenthsText = decimalPoint & "9"
         ElseIf MinuteTime >= MinuteList(19) Then
-            stristhefrickenMinuteTime = "1"
+            tenthsText = "1"
         End If
-        Return stristhefrickenMinuteTime
+        Return tenthsText
     End Function
 
 
