@@ -196,7 +196,7 @@ Public Class frmAcftType
                 chkTurbine.Checked = False
                 txtMaker.Text = ""
                 ' Resets to index 0, while Load starts at index 1.
-                cboSeat.SelectedIndex = 0
+                cboSeat.SelectedIndex = DataClasses.AcftType.StCfg.SingleSeat
             End If
         End Set
     End Property
@@ -244,7 +244,7 @@ Public Class frmAcftType
     Private Sub frmAcftType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Setting the index here raises SelectedIndexChanged, which fills Seat before any user
         ' input.
-        cboSeat.SelectedIndex = 1
+        cboSeat.SelectedIndex = DataClasses.AcftType.StCfg.LeftRight
         Me.Visible = True
         txtShortName.Focus()
     End Sub

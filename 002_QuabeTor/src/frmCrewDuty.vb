@@ -12,11 +12,11 @@ Public Class frmCrewDuty
 	Private Sub frmCrewDuty_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' The main form's Timer2 is paused while this form is open and restarted only in Closing.
     NORTENEXFunctions.My.frmMain.Timer2.Stop()
-		Dim TimeBase As String
+		Dim timeBaseSetting As String
     Dim MyKey As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
     If MyKey IsNot Nothing Then
-      TimeBase = CType(MyKey.GetValue("TimeBase", "UTC"), String)
-      Select Case TimeBase
+      timeBaseSetting = CType(MyKey.GetValue("TimeBase", "UTC"), String)
+      Select Case timeBaseSetting
         Case "UTC"
           gbTime.Text = "Local"
         Case "Local"
@@ -75,7 +75,7 @@ Public Class frmCrewDuty
     If DoNotError Then Exit Sub
   	Dim q As Short
     For q = 0 To CShort(ListView1.Items.Count - 1)
-      If CBool(ListView1.Items(q).Selected) = True Then
+      If ListView1.Items(q).Selected Then
   			' List item q is shown from dataset row q + 2, so the first two rows of the table
   			' never appear in the list; keep this offset in step with the row-to-item mapping.
   			tbtValue.ValueMinutes = MakeInt(dsCrewDay.Tables(0).Rows(q + 2)(0))
@@ -101,7 +101,7 @@ Public Class frmCrewDuty
 	Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
 		Dim q As Short
 		For q = 0 To CShort(ListView1.Items.Count - 1)
-      If CBool(ListView1.Items(q).Selected) Then
+      If ListView1.Items(q).Selected Then
         insertTimeToPile(Me, q)
         Exit For
       End If
@@ -123,7 +123,7 @@ Public Class frmCrewDuty
     DoNotError = True
     Dim q As Short
     For q = 0 To CShort(ListView1.Items.Count - 1)
-      If CBool(ListView1.Items(q).Selected) Then
+      If ListView1.Items(q).Selected Then
         NORTENEXFunctions.RemoveTimeFromPile(Me, q)
         Exit For
       End If

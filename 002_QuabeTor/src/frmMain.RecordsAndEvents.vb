@@ -163,15 +163,15 @@ Partial Public Class frmMain
     ''' used by the toolbar.
     ''' </summary>
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        Dim TempName As String
+        Dim strErrorMsg As String
 
         Try
-            If Not NORTENEXFunctions.ValidICAO(cboTo, TempName) Then
+            If Not NORTENEXFunctions.ValidICAO(cboTo, strErrorMsg) Then
                 ErrorProvider1.SetError(Me.cboTo, "Destination Required")
                 Exit Sub
             End If
 
-            If Not NORTENEXFunctions.ValidICAO(cboFrom, TempName) Then
+            If Not NORTENEXFunctions.ValidICAO(cboFrom, strErrorMsg) Then
                 ErrorProvider1.SetError(Me.cboFrom, "Departure Location Required")
                 Exit Sub
             End If
@@ -182,7 +182,7 @@ Partial Public Class frmMain
             End If
             ' A type that is not in the list stops the save without an error message and moves
             ' focus to the tail box.
-            If (cboType.FindStringExact(cboType.Text) = -1) Then
+            If (cboType.FindStringExact(cboType.Text) = ListBox.NoMatches) Then
                 cboTail.Focus()
                 Exit Sub
             End If
@@ -213,20 +213,20 @@ Partial Public Class frmMain
         SetupUserPref()
         DisplayCurrentRecord()
         NORTENEXFunctions.ConfigureTimeStyle()
-        Dim TimeBaseReg As RegistryKey
-        TimeBaseReg = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
-        Dim tmpTBString As String
-        Dim tmpTBlocal As Date = Date.UtcNow
+        Dim regKey As RegistryKey
+        regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        Dim timeBaseSetting As String
+        Dim nowUtc As Date = Date.UtcNow
         ' Minutes from UTC to machine local time. In UTC-5 this is -300; in UTC+2 it is 120.
-        Dim TimeBaseShort As Short = DateDiff(DateInterval.Minute, tmpTBlocal, tmpTBlocal.ToLocalTime)
-        If TimeBaseReg Is Nothing = False Then
-            tmpTBString = TimeBaseReg.GetValue("TimeBase", "UTC")
-            TimeBaseReg.Close()
+        Dim localOffsetMinutes As Short = DateDiff(DateInterval.Minute, nowUtc, nowUtc.ToLocalTime)
+        If regKey Is Nothing = False Then
+            timeBaseSetting = regKey.GetValue("TimeBase", "UTC")
+            regKey.Close()
             ' A stored "UTC" sets TimeBase to the machine's offset, "Local" sets it to 0, and any
             ' other value is read as a whole number of minutes.
-            Select Case tmpTBString
+            Select Case timeBaseSetting
                 Case Is = "UTC"
-                    TimeBase = TimeBaseShort
+                    TimeBase = localOffsetMinutes
                     Me.ToolTip1.SetToolTip(NORTENEXFunctions.My.frmMain.DateTimePicker1, "Block Out Date (Local Time)")
 
                 Case Is = "Local"
@@ -237,14 +237,14 @@ Partial Public Class frmMain
                     ' A non-numeric value makes CInt throw, and nothing in this handler catches
                     ' it. CInt rounds but the tooltip uses CDbl: "-330" gives TimeBase -330 and
                     ' "-5.5 hrs".
-                    TimeBase = CInt(tmpTBString)
+                    TimeBase = CInt(timeBaseSetting)
                     Me.ToolTip1.SetToolTip(Me.DateTimePicker1, _
-                        "Block Out Date (Custom Time Offset: " & Format(CDbl(tmpTBString) / 60, "0.0") & " hrs)")
+                        "Block Out Date (Custom Time Offset: " & Format(CDbl(timeBaseSetting) / 60, "0.0") & " hrs)")
 
             End Select
             ' display tooltip for offset time 
         Else
-            TimeBase = TimeBaseShort
+            TimeBase = localOffsetMinutes
             Me.ToolTip1.SetToolTip(Me.DateTimePicker1, "Block Out Date (UTC)")
         End If
         Dim tmpdate As Date
@@ -265,13 +265,13 @@ Partial Public Class frmMain
         Timer1.Enabled = True
 
         Try
-            TimeBaseReg = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+            regKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor")
 
             Dim PicPath As String
             ' The default is the My Pictures folder, not a file, so File.Exists is false unless
             ' PicPath names a file, and the embedded picture is shown instead.
-            PicPath = TimeBaseReg.GetValue("PicPath", System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
-            TimeBaseReg.Close()
+            PicPath = regKey.GetValue("PicPath", System.Environment.GetFolderPath(Environment.SpecialFolder.MyPictures))
+            regKey.Close()
 
             If System.IO.File.Exists(PicPath) Then
                 Dim tmpImage As System.Drawing.Image
@@ -283,11 +283,11 @@ Partial Public Class frmMain
             Else
                 Dim picAssy As Reflection.Assembly
                 picAssy = System.Reflection.Assembly.GetExecutingAssembly
-                Dim thestr As IO.Stream
+                Dim picStream As IO.Stream
                 ' The name must match the embedded resource exactly. A missing resource gives
                 ' Nothing, FromStream then throws, and the Catch below reports it.
-                thestr = picAssy.GetManifestResourceStream("QuabeTor.C5LandingSmall.JPG")
-                PictureBox1.Image = System.Drawing.Image.FromStream(thestr)
+                picStream = picAssy.GetManifestResourceStream("QuabeTor.C5LandingSmall.JPG")
+                PictureBox1.Image = System.Drawing.Image.FromStream(picStream)
                 dblRatio = 1.3
             End If
             ' Keeps the picture's proportions by sizing the width from the fixed height.
@@ -768,19 +768,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ToolBar1_ButtonClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
-        Dim TempName As String
+        Dim strErrorMsg As String
         ToolBar1.Focus()
         Try
             ' Index 8 deletes. It skips the checks and the save so an incomplete record can still
             ' be removed. Every other button first saves the current record, and a failed check or
             ' save stops the move.
             If Me.ToolBar1.Buttons.IndexOf(e.Button) <> 8 Then
-                If Not NORTENEXFunctions.ValidICAO(cboTo, TempName) Then
+                If Not NORTENEXFunctions.ValidICAO(cboTo, strErrorMsg) Then
                     ErrorProvider1.SetError(Me.cboTo, "Destination Required")
                     Exit Sub
                 End If
 
-                If Not NORTENEXFunctions.ValidICAO(cboFrom, TempName) Then
+                If Not NORTENEXFunctions.ValidICAO(cboFrom, strErrorMsg) Then
                     ErrorProvider1.SetError(Me.cboFrom, "Departure Location Required")
                     Exit Sub
                 End If
@@ -789,7 +789,7 @@ Partial Public Class frmMain
                     ErrorProvider1.SetError(Me.cboType, "Aircraft Type Required")
                     Exit Sub
                 End If
-                If Me.cboType.FindStringExact(Me.cboType.Text) = -1 Then
+                If Me.cboType.FindStringExact(Me.cboType.Text) = ListBox.NoMatches Then
                     Me.cboTail.Focus()
                     Exit Sub
                 End If
@@ -821,14 +821,14 @@ Partial Public Class frmMain
                 Case 2
             'Leave be
                 Case 3
-                    Dim tmp1 As Integer = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position
-                    Dim tmp2 As Integer = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Count - 1
+                    Dim oldPosition As Integer = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position
+                    Dim lastIndex As Integer = Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Count - 1
                     ' The binding manager keeps Position inside the list, so +1 on the last row
-                    ' stays put. tmp1 and tmp2 are taken first so that case can be detected and a
-                    ' new record appended.
+                    ' stays put. oldPosition and lastIndex are taken first so that case can be
+                    ' detected and a new record appended.
                     Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").Position += 1
 
-                    If tmp1 = tmp2 Then
+                    If oldPosition = lastIndex Then
                         Try
                             Me.BindingContext(Me.objdsNORTENEX, "tblFlightLogPPC").EndCurrentEdit()
                             ' AddNew moves Position to the new row, and MakeNewRecord then fills

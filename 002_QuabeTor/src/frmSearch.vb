@@ -49,10 +49,10 @@ Public Class frmSearch
                 cboType.SelectedIndex = 0
             Else
                 Me.cboType.SelectedValue = CInt(strAC)
-                Dim temp As DataClasses.AcftType
-                For Each temp In cboType.Items
-                    If temp.id = CInt(strAC) Then
-                        cboType.SelectedItem = temp
+                Dim acft As DataClasses.AcftType
+                For Each acft In cboType.Items
+                    If acft.id = CInt(strAC) Then
+                        cboType.SelectedItem = acft
                         Exit For
                     End If
                 Next

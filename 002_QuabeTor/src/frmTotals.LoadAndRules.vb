@@ -159,7 +159,6 @@ Partial Public Class frmTotals
         cboPeriod121_SelectedIndexChanged()
         chkFormat_CheckedChanged()
 
-        Dim rdoName As String
         Select Case curDataView
             Case myDataView.dtv121
                 ' Convert.ToInt32 rounds a Decimal to the nearest even integer at .5, so 7.5
@@ -195,8 +194,7 @@ Partial Public Class frmTotals
                 txtMil3.Text = udLimits3.Value
                 txtMil4.Text = udLimits4.Value
 
-                rdoName = lastOpt.Name
-                Select Case rdoName
+                Select Case lastOpt.Name
                     Case "rdo1211" : dtvMil.Items(0).Label = CStr(m_P(4).Num) & "-" & m_P(4).Intervalname(m_P(4).Interval) & ":"
                     Case "rdo1212" : dtvMil.Items(1).Label = CStr(m_P(5).Num) & "-" & m_P(5).Intervalname(m_P(5).Interval) & ":"
                     Case "rdo1213" : dtvMil.Items(2).Label = CStr(m_P(6).Num) & "-" & m_P(6).Intervalname(m_P(6).Interval) & ":"
@@ -214,8 +212,7 @@ Partial Public Class frmTotals
                 txtUser3.Text = udLimits3.Value
                 txtUser4.Text = udLimits4.Value
 
-                rdoName = lastOpt.Name
-                Select Case rdoName
+                Select Case lastOpt.Name
                     Case "rdo1211" : dtvUser.Items(0).Label = CStr(m_P(8).Num) & "-" & m_P(8).Intervalname(m_P(8).Interval) & ":"
                     Case "rdo1212" : dtvUser.Items(1).Label = CStr(m_P(9).Num) & "-" & m_P(9).Intervalname(m_P(9).Interval) & ":"
                     Case "rdo1213" : dtvUser.Items(2).Label = CStr(m_P(10).Num) & "-" & m_P(10).Intervalname(m_P(10).Interval) & ":"

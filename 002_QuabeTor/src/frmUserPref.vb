@@ -20,7 +20,7 @@ Public Class frmUserPref
     Private Sub frmUserPref_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dsAC As New DataSet
         Dim StrSQL As String
-        Dim TimeRules, TimeBase As String
+        Dim TimeRules, regValue As String
         Dim ct As Integer
 
         'Get the aircraft database
@@ -63,13 +63,12 @@ Public Class frmUserPref
         End If
 
         'Set time rules
-        TimeBase = CStr(System.Convert.ToInt16(Val(KeyVal.GetValue("TimeTable", "0"))))
-        cboService.SelectedIndex = CInt(TimeBase)
+        cboService.SelectedIndex = System.Convert.ToInt16(Val(KeyVal.GetValue("TimeTable", "0")))
 
         'Set default aircraft preferences
         If KeyVal IsNot Nothing Then
-            TimeBase = CStr(KeyVal.GetValue("DefaultAC", "-1"))
-            If TimeBase = "-1" Then
+            regValue = CStr(KeyVal.GetValue("DefaultAC", "-1"))
+            If regValue = "-1" Then
                 Try
                     ' With no aircraft rows, index 0 is out of range and throws, so the
                     ' default-aircraft option is turned off.
@@ -80,7 +79,7 @@ Public Class frmUserPref
                     chkDefAcft.Enabled = False
                 End Try
             Else
-                cboDefAcft.SelectedValue = CInt(TimeBase)
+                cboDefAcft.SelectedValue = CInt(regValue)
                 chkDefAcft.Checked = True
                 cboDefAcft.Enabled = True
                 ' A stored ID that is no longer in the table leaves SelectedValue empty, so the
@@ -99,23 +98,23 @@ Public Class frmUserPref
 
         'Get the time input style
         If KeyVal IsNot Nothing Then
-            TimeBase = CStr(KeyVal.GetValue("TimeInputStyle", "0"))
-            cboTimeInStyle.SelectedIndex = CInt(TimeBase)
+            regValue = CStr(KeyVal.GetValue("TimeInputStyle", "0"))
+            cboTimeInStyle.SelectedIndex = CInt(regValue)
         End If
 
         'Set use last crew preference
         If KeyVal IsNot Nothing Then
-            TimeBase = CStr(KeyVal.GetValue("CrewCopy", Boolean.TrueString))
-            chkUseLastCrew.Checked = MakeBoolean(TimeBase)
+            regValue = CStr(KeyVal.GetValue("CrewCopy", Boolean.TrueString))
+            chkUseLastCrew.Checked = MakeBoolean(regValue)
         End If
 
         'Set the primary use preference
-        TimeBase = CStr(KeyVal.GetValue("AlwaysCivil", "1"))
-        cboPrimaryUse.SelectedIndex = CInt(TimeBase)
+        regValue = CStr(KeyVal.GetValue("AlwaysCivil", "1"))
+        cboPrimaryUse.SelectedIndex = CInt(regValue)
 
         'Is PIC or SIC the default?
-        TimeBase = CStr(KeyVal.GetValue("DefaultPIC", "0"))
-        Select Case TimeBase
+        regValue = CStr(KeyVal.GetValue("DefaultPIC", "0"))
+        Select Case regValue
             Case "0"
                 'Nothing is default
                 chkPIC.Checked = False
@@ -128,8 +127,8 @@ Public Class frmUserPref
 
         'Last to is next from preference
         If KeyVal IsNot Nothing Then
-            TimeBase = CStr(KeyVal.GetValue("ToIsFrom", Boolean.TrueString))
-            chkToIsFrom.Checked = MakeBoolean(TimeBase)
+            regValue = CStr(KeyVal.GetValue("ToIsFrom", Boolean.TrueString))
+            chkToIsFrom.Checked = MakeBoolean(regValue)
         End If
 
         'Time base determination
@@ -137,8 +136,8 @@ Public Class frmUserPref
             Dim TimeNow As Date = DateTime.UtcNow
             ' Offset of local time from UTC in minutes. At UTC-5 this gives -300.
             Dim newTimebase As Short = CShort(DateDiff(DateInterval.Minute, TimeNow, TimeNow.ToLocalTime))
-            TimeBase = CStr(KeyVal.GetValue("TimeBase", "UTC"))
-            Select Case TimeBase
+            regValue = CStr(KeyVal.GetValue("TimeBase", "UTC"))
+            Select Case regValue
                 Case "UTC"
                     rdoUTC.Checked = True
                     NORTENEXFunctions.TimeBase = newTimebase
@@ -149,8 +148,8 @@ Public Class frmUserPref
                     rdoCustom.Checked = True
                     ' Custom values are stored in minutes. -210 becomes -3.5 hours, which must
                     ' stay inside the up-down range of -12 to 12 in 0.5 steps.
-                    udOffset.Value = CDec(CDbl(TimeBase) / 60)
-                    NORTENEXFunctions.TimeBase = CShort(CInt(TimeBase))
+                    udOffset.Value = CDec(CDbl(regValue) / 60)
+                    NORTENEXFunctions.TimeBase = CShort(CInt(regValue))
             End Select
         End If
 

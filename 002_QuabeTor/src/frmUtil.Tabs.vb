@@ -58,37 +58,37 @@ Partial Public Class frmUtil
                     rowToDelete.Delete()
                 End If
                 If Me.rbAirports.Checked = True Then
-                    Dim objAT As New ICAOdata
-                    objAT = CType(objI, ICAOdata)
-                    sSQL = "DELETE tblICAO.ICAO FROM tblICAO WHERE (((tblICAO.ICAO)=""" & Replace(objAT.Name, """", """""") & """))"
+                    Dim objApt As New ICAOdata
+                    objApt = CType(objI, ICAOdata)
+                    sSQL = "DELETE tblICAO.ICAO FROM tblICAO WHERE (((tblICAO.ICAO)=""" & Replace(objApt.Name, """", """""") & """))"
                     Dim rowToDelete As DataRow
-                    rowToDelete = frmMain.objdsNORTENEX.tblICAO.Rows.Find(objAT.id)
+                    rowToDelete = frmMain.objdsNORTENEX.tblICAO.Rows.Find(objApt.id)
                     rowToDelete.Delete()
                     ' The airport is held in both tblICAO and tblICAO_1 in the dataset, so the row
                     ' is removed from each to match the database.
-                    rowToDelete = frmMain.objdsNORTENEX.tblICAO_1.Rows.Find(objAT.id)
+                    rowToDelete = frmMain.objdsNORTENEX.tblICAO_1.Rows.Find(objApt.id)
                     rowToDelete.Delete()
                 End If
                 If Me.rbEvents.Checked = True Then
-                    Dim objAT As New EventInfo
-                    objAT = CType(objI, EventInfo)
-                    sSQL = "DELETE tblEventInfo.EventName FROM(tblEventInfo) WHERE (((tblEventInfo.EventName)=""" & Replace(objAT.Name, """", """""") & """))"
+                    Dim objEvent As New EventInfo
+                    objEvent = CType(objI, EventInfo)
+                    sSQL = "DELETE tblEventInfo.EventName FROM(tblEventInfo) WHERE (((tblEventInfo.EventName)=""" & Replace(objEvent.Name, """", """""") & """))"
                     Select Case CInt(objI.EventType)
                         Case EventInfo.EvntType.Approach
                             Dim rowToDelete As DataRow
-                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoApproach.Rows.Find(objAT.id)
+                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoApproach.Rows.Find(objEvent.id)
                             rowToDelete.Delete()
                         Case EventInfo.EvntType.InFlight
                             Dim rowToDelete As DataRow
-                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoInFlight.Rows.Find(objAT.id)
+                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoInFlight.Rows.Find(objEvent.id)
                             rowToDelete.Delete()
                         Case EventInfo.EvntType.Landing
                             Dim rowToDelete As DataRow
-                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoLand.Rows.Find(objAT.id)
+                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoLand.Rows.Find(objEvent.id)
                             rowToDelete.Delete()
                         Case EventInfo.EvntType.TakeOff
                             Dim rowToDelete As DataRow
-                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoTakeOff.Rows.Find(objAT.id)
+                            rowToDelete = frmMain.objdsNORTENEX.tblEventInfoTakeOff.Rows.Find(objEvent.id)
                             rowToDelete.Delete()
                         Case Else
                             'do nothing
@@ -150,7 +150,7 @@ Partial Public Class frmUtil
         LoadAcftComboListBox(Me.lbAcft, True)
         LoadICAOComboListBox(Me.lbICAO, True)
         LoadAcftComboListBox(Me.cboType, False)
-        Me.cboSeat.SelectedIndex = 0
+        Me.cboSeat.SelectedIndex = DataClasses.AcftType.StCfg.SingleSeat
         initACid()
         LoadingFormAcft = False 'for if from input screen button, enables idle processing form loading
         ' LastApt starts as the first airport so later saves have a record to write. With an empty
@@ -389,7 +389,7 @@ Partial Public Class frmUtil
                     nI += 1
                 End If
             Next
-            Do While Me.lbAcft.FindStringExact("NewAircraft" & IIf(Len(CStr(nI)) = 1, "0" & CStr(nI), CStr(nI))) <> -1
+            Do While Me.lbAcft.FindStringExact("NewAircraft" & IIf(Len(CStr(nI)) = 1, "0" & CStr(nI), CStr(nI))) <> ListBox.NoMatches
                 nI += 1
             Loop
             ' Numbers start from a count of existing "NewAircraft" names, move past any name already

@@ -264,12 +264,9 @@ Partial Public Class frmUtil
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim i As Integer
-        Dim iTot As Integer
-        ' Items.Count is read once before the loop; an empty list gives iTot = -1, so the loop
-        ' body does not run.
-        iTot = clbDelete.Items.Count - 1
-
-        For i = 0 To iTot
+        ' Items.Count is read once, when the loop starts; an empty list gives an upper bound of
+        ' -1, so the loop body does not run.
+        For i = 0 To clbDelete.Items.Count - 1
 
             ' Each SetItemChecked call raises the list's ItemCheck event, once per item.
             clbDelete.SetItemChecked(i, True)
@@ -279,11 +276,8 @@ Partial Public Class frmUtil
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim i As Integer
-        Dim iTot As Integer
-        ' Same bounds as Button1: an empty list gives iTot = -1 and nothing is unticked.
-        iTot = clbDelete.Items.Count - 1
-
-        For i = 0 To iTot
+        ' Same bounds as Button1: an empty list gives an upper bound of -1 and nothing is unticked.
+        For i = 0 To clbDelete.Items.Count - 1
 
             ' Unticks every entry, one ItemCheck event per item.
             clbDelete.SetItemChecked(i, False)
