@@ -12,9 +12,9 @@ Module CreateNewDatabase
 		Dim oCat As New ADOX.Catalog		'Declares and creates the new catalog
 		Dim oCmd As ADODB.Command
 		Dim adoCon As ADODB.Connection
-		' s names the table being built, only so the error message can report where it failed. Set
-		' it before each new CREATE TABLE, or a failure is blamed on the previous table.
-		Dim s As String		'Holds table name
+		' tableName names the table being built, only so the error message can report where it
+		' failed. Set it before each new CREATE TABLE, or a failure is blamed on the previous table.
+		Dim tableName As String		'Holds table name
 		Dim db_dir As System.IO.DirectoryInfo
 		Dim extracted_dirname As String
 		
@@ -68,7 +68,7 @@ Module CreateNewDatabase
 			'This is a single long string.  We add it in chunks because the line
 			'gets too long to read.  It is CASE INSENSITIVE.
 			
-			s = "tblAcftType"
+			tableName = "tblAcftType"
 			'AcftTypeID  - Key into aircraft type
 			'booHeavy - Mission Profile Info.
 			'booMultiEngine - Mission Profile Info.
@@ -111,7 +111,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 
-			s = "tblAnnualTotals"
+			tableName = "tblAnnualTotals"
 			sSQL = "CREATE TABLE tblAnnualTotals("
 			sSQL = sSQL & "AnnTotalID int Primary Key NOT NULL, "
 			sSQL = sSQL & "intYear int, "
@@ -144,7 +144,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblAuxFLightTime"
+			tableName = "tblAuxFLightTime"
 			'AuxFlightTimeID
 			'EventID - foreign in event table
 			'dblXCountry
@@ -182,7 +182,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 
-			s = "tblCurrencyInfo"
+			tableName = "tblCurrencyInfo"
 			'CurrencyInfoID
 			'EventInfoID - tie to acft type
 			'intAcftType
@@ -207,7 +207,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 
-			s = "tblEventAcc"
+			tableName = "tblEventAcc"
 			'EvenAccID - Used for local indexing
 			'LogEventID - Connects to Parent Event Flight Log Event Table
 			'EventInfoID - Connects to Event Source Document on Erroneous Data
@@ -226,7 +226,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblEventInfo"
+			tableName = "tblEventInfo"
 			'EventInfoID - UNIQUE ID for this record.  Used for secondary key into this table
 			'EventName - Short format event name
 			'LongName - Long name for printout
@@ -332,7 +332,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblEventType"
+			tableName = "tblEventType"
 			'EventTypeID - ID for this event type
 			'EventTypeName - Event type name
 			sSQL = "CREATE TABLE tblEventType("
@@ -356,7 +356,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblFlightLogPPC"
+			tableName = "tblFlightLogPPC"
 			sSQL = "CREATE TABLE tblFlightLogPPC("
 			sSQL = sSQL & "EventID int Primary Key NOT NULL, "
 			sSQL = sSQL & "dteDate datetime, "
@@ -396,7 +396,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblICAO"
+			tableName = "tblICAO"
 			sSQL = "CREATE TABLE tblICAO("
 			sSQL = sSQL & "ICAOID int Primary Key NOT NULL, "
 			sSQL = sSQL & "ICAO Varchar(6), "
@@ -414,7 +414,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblOPRData"
+			tableName = "tblOPRData"
 			sSQL = "CREATE TABLE tblOPRData("
 			sSQL = sSQL & "OPRInfoID int Primary Key NOT NULL, "
 			sSQL = sSQL & "EventID int, "
@@ -425,7 +425,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblPeriodName"
+			tableName = "tblPeriodName"
 			'PeriodID - Int ID
 			'NickName - Short name like Day for Day
 			'Name - DaySingular
@@ -465,7 +465,7 @@ Module CreateNewDatabase
 			oCmd.CommandText = sSQL
 			oCmd.Execute()
 			
-			s = "tblUserPref"
+			tableName = "tblUserPref"
 			'PrefID - Int ID for this string
 			'PrefText - String for User Preferences
 			sSQL = "CREATE TABLE tblUserPref("
@@ -559,8 +559,8 @@ Module CreateNewDatabase
 			
 		Catch p As Exception
 			' Each Execute commits at once and there is no transaction. After a failure the file
-			' keeps every table and row built before the one named by s.
-			MsgBox(p.Message, MsgBoxStyle.Critical, "Initialize New Database Error in Table " & s)
+			' keeps every table and row built before the one named by tableName.
+			MsgBox(p.Message, MsgBoxStyle.Critical, "Initialize New Database Error in Table " & tableName)
 			MakeNewDB = False
 			Exit Function
 

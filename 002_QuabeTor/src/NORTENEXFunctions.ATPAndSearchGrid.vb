@@ -336,10 +336,10 @@ Partial Module NORTENEXFunctions
             If n > 0 Then
                 For i = 0 To n - 1
 
-                    Dim tmpdate As Object = r.Rows(i)(0)
+                    Dim yearTotal As Object = r.Rows(i)(0)
 
                     ' Each listed year row is added as minutes. A null value counts as zero.
-                    intMinutes += IIf(IsDBNull(tmpdate), 0, tmpdate)
+                    intMinutes += IIf(IsDBNull(yearTotal), 0, yearTotal)
                 Next
             End If
         End If

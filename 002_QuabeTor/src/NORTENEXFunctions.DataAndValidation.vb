@@ -327,11 +327,11 @@ Partial Module NORTENEXFunctions
         Dim strKeyVal As String
         ' OpenSubKey opens the key read-only and returns Nothing if it is absent. Missing values
         ' fall back to the defaults given to GetValue.
-        Dim keyLmy As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
+        Dim prefsKey As Microsoft.Win32.RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\EvroTia\\QuabeTor")
 
-        If Not keyLmy Is Nothing Then
+        If Not prefsKey Is Nothing Then
 
-            strKeyVal = keyLmy.GetValue("TimeInputStyle", "0")
+            strKeyVal = prefsKey.GetValue("TimeInputStyle", "0")
             ' The places below are the designer's, scaled as the window is (Mono scales it by its
             ' font); GroupBox2, which holds the time boxes, keeps its designer width of 136 scaled.
             Dim sx As Single = frmMain.GroupBox2.Width / 136
@@ -414,7 +414,7 @@ Partial Module NORTENEXFunctions
             End Select
 
             'Now hide seconds fields?
-            strKeyVal = keyLmy.GetValue("TimePref", "101")
+            strKeyVal = prefsKey.GetValue("TimePref", "101")
             ' Only the second character of TimePref is read, as TimeDispFormats and FigureTimes
             ' read it: "1" shows tenths in the block time box. With no setting it shows H:mm, the
             ' format FigureTimes then writes.
@@ -425,7 +425,7 @@ Partial Module NORTENEXFunctions
             End If
 
         End If
-        If Not keyLmy Is Nothing Then keyLmy.Close()
+        If Not prefsKey Is Nothing Then prefsKey.Close()
 
     End Sub
 #End Region

@@ -138,15 +138,15 @@ Partial Module NORTENEXFunctions
 
     Public Function SetPathToDatabase(ByVal d As DBCreateStatus) As Boolean
 
-        Dim RegistryRoot As RegistryKey
+        Dim dbPathKey As RegistryKey
         Dim DatabasePath As String
 
         Try
 
             'get computer's registry
-            RegistryRoot = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor\\DatabasePath")
+            dbPathKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\EvroTia\\QuabeTor\\DatabasePath")
             ' When no path is stored, the default is NORTENEX2.mdb in the program data folder.
-            DatabasePath = CStr(RegistryRoot.GetValue("DatabasePath", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Pocket Flight Log\Data\NORTENEX2.mdb"))
+            DatabasePath = CStr(dbPathKey.GetValue("DatabasePath", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Pocket Flight Log\Data\NORTENEX2.mdb"))
 
             'Set up the open database dialog
             frmMain.OpenFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Pocket Flight Log\Data\"
@@ -194,7 +194,7 @@ Partial Module NORTENEXFunctions
 
         ' The chosen path is written back so the next session finds the same database.
         sMDBPath = DatabasePath
-        RegistryRoot.SetValue("DatabasePath", DatabasePath)
+        dbPathKey.SetValue("DatabasePath", DatabasePath)
 
         'try to connect
         Try
@@ -215,7 +215,7 @@ Partial Module NORTENEXFunctions
     End Function
 
     Public Function MakeNewDBName(ByVal sDatabasePath As String) As String
-        Dim s_oPath As String
+        Dim newDbPath As String
         Dim DataPath As DirectoryInfo
 
         'make newname for database at same folderpath
@@ -229,22 +229,22 @@ Partial Module NORTENEXFunctions
             End Try
         End If
         'then build name
-        s_oPath = sDatabasePath & "\NORTENEX2.mdb"
+        newDbPath = sDatabasePath & "\NORTENEX2.mdb"
 
         'check if name exits
         Dim i As Integer = 1
         Dim sNum As String
         ' The first free name wins: NORTENEX2.mdb, then NORTENEX2-001.mdb, NORTENEX2-002.mdb and so on. Numbers
         ' are padded to three digits, so 1000 and above have four.
-        Do While File.Exists(s_oPath)  'new name
+        Do While File.Exists(newDbPath)  'new name
             sNum = i.ToString
             If Len(sNum) = 1 Then sNum = "00" & sNum
             If Len(sNum) = 2 Then sNum = "0" & sNum
-            s_oPath = sDatabasePath & "\NORTENEX2-" & sNum & ".mdb"
+            newDbPath = sDatabasePath & "\NORTENEX2-" & sNum & ".mdb"
             i = i + 1
         Loop
 
-        Return s_oPath  'return unique name
+        Return newDbPath  'return unique name
 
     End Function
 
@@ -302,7 +302,7 @@ Partial Module NORTENEXFunctions
         Dim dtDayEnd As Date
         Dim iCrewTotal As Integer
         Dim iCrewResult As Integer
-        Dim sc As Short
+        Dim rowNumber As Short
         Dim iTempResult As Integer
         Dim AlertColor As Color
         Dim AlertOff As Color
@@ -331,12 +331,12 @@ Partial Module NORTENEXFunctions
 
         'get start day
         dtNextDayPoint = CDate(dsCrewDay.Tables(0).Rows(0).Item(1))
-        sc = 0
+        rowNumber = 0
         ' The first two rows are not flights: row 0 holds the duty start time and row 1 the day
         ' end. Flight rows from the third on keep minutes in item 0 and a time in item 1.
         For Each FlightRow In dsCrewDay.Tables(0).Rows
-            sc = CShort(sc + 1)
-            If sc > 2 Then  'skipped rows
+            rowNumber = CShort(rowNumber + 1)
+            If rowNumber > 2 Then  'skipped rows
                 iTempResult = DateDiff(DateInterval.Minute, dtNextCrew, CDate(FlightRow(1)))
 
                 ' A flight time at or before the next departure contributes nothing; a later one
@@ -352,7 +352,7 @@ Partial Module NORTENEXFunctions
         Next
 
         'add up ratings to calc duty day end
-        dtDayEnd = DateAdd(DateInterval.Minute, intFDPMinutes, CDate(dtNextDayPoint))
+        dtDayEnd = DateAdd(DateInterval.Minute, intFDPMinutes, dtNextDayPoint)
         iCrewTotal = 0
         ' This sums item 0 of every row, including the first two, not only the flight rows.
         For Each FlightRow In dsCrewDay.Tables(0).Rows
@@ -387,7 +387,7 @@ Partial Module NORTENEXFunctions
         Dim AlertColor As Color
         Dim AlertOff As Color
         Dim FlightRow As DataRow
-        Dim RowView As Short
+        Dim rowNumber As Short
         Dim PTAL As New PeriodInfo
         Dim Rules As ALROLIOUserPrefRules
 
@@ -414,33 +414,33 @@ Partial Module NORTENEXFunctions
         ' Row 0 carries the duty start chosen on the form, which the frmMain overload reads as its
         ' start day.
         dsCrewDay.Tables(0).Rows(0).Item(1) = dtNextDayPoint
-        RowView = 0
+        rowNumber = 0
         'Adjust the time in the flights 10 days that are in the past and
         'calc time left in FTAL review then replaces the hours token with the 
         'amout of time to go in the ListView
 
         For Each FlightRow In dsCrewDay.Tables(0).Rows
-            RowView = CShort(RowView + 1)
-            If RowView > 2 Then  'skipped rows
+            rowNumber = CShort(rowNumber + 1)
+            If rowNumber > 2 Then  'skipped rows
                 iCrewResult = DateDiff(DateInterval.Minute, dtNextCrew, CDate(FlightRow(1)))
 
                 If iCrewResult <= 0 Then
                     FlightRow(0) = 0    ' blank out time used for elapsed
                     ' ListView items line up with the flight rows, so item index is the row number
                     ' less three.
-                    f.ListView1.Items(RowView - 3).Text = "00:00"
+                    f.ListView1.Items(rowNumber - 3).Text = "00:00"
                 End If
 
                 If FlightRow(0) > iCrewResult And iCrewResult > 0 Then
                     FlightRow(0) = iCrewResult ' change (reduce) to new starting time elapsed
-                    f.ListView1.Items(RowView - 3).Text = _
+                    f.ListView1.Items(rowNumber - 3).Text = _
                         Format(CDate((ConvertMinutesToFlighTimeString(iCrewResult))), "HH:mm")
                 End If
             End If
         Next
 
         'add up ratings to calc duty day end
-        Dim fdpex As DateTime = DateAdd(DateInterval.Minute, f.tbtFDPLimit.ValueMinutes, CDate(dtNextDayPoint))
+        Dim fdpex As DateTime = DateAdd(DateInterval.Minute, f.tbtFDPLimit.ValueMinutes, dtNextDayPoint)
         iCrewTotal = 0
         For Each FlightRow In dsCrewDay.Tables(0).Rows
             iCrewTotal += MakeInt(FlightRow.Item(0))
@@ -463,7 +463,7 @@ Partial Module NORTENEXFunctions
         End If
 
         'calculate results and display CDT value
-        dtDayEnd = DateAdd(DateInterval.Minute, f.tbtCDTLimit.ValueMinutes, CDate(dtNextDayPoint))
+        dtDayEnd = DateAdd(DateInterval.Minute, f.tbtCDTLimit.ValueMinutes, dtNextDayPoint)
         iCrewResult = DateDiff("n", DateAdd(DateInterval.Minute, iCrewTotal, dtNextCrew), dtDayEnd)
 
         'setup CDT display props
@@ -492,7 +492,7 @@ Partial Module NORTENEXFunctions
         'This function exists because opening the rules database everytime you
         'switch to or from the duty tab is stupid.
 
-        Dim PTAL As Integer
+        Dim alwaysCivil As Integer
         Dim PeriodToUse As Integer
         Dim rsTimeAloft As RegistryKey
 
@@ -500,15 +500,15 @@ Partial Module NORTENEXFunctions
         If Not rsTimeAloft Is Nothing Then
             ' The default of 1 applies when the value is absent, as it does when the key cannot be
             ' opened.
-            PTAL = CInt(rsTimeAloft.GetValue("AlwaysCivil", "1"))
+            alwaysCivil = CInt(rsTimeAloft.GetValue("AlwaysCivil", "1"))
             rsTimeAloft.Close()
         Else
-            PTAL = 1
+            alwaysCivil = 1
         End If
 
         ' AlwaysCivil 0 hides the time aloft controls and returns Nothing; 1 uses FAR121 rules
         ' with period 0; 2 uses User rules with period 8.
-        Select Case PTAL
+        Select Case alwaysCivil
             Case 0  'don't even show the PTAL thing
                 f.Label2.Visible = False
                 f.tbtTimeAloftLimit.Visible = False

@@ -105,32 +105,32 @@ Partial Module NORTENEXFunctions
         Dim drL As DataRow
         Dim li As ListViewItem
         Dim drLastDate As DateTime
-        Dim utcNow As DateTime
+        Dim dtNextCrew As DateTime
         ' CDate of a time-only string yields 1 Jan 0001. Adding today's day, month and year and
         ' then taking one of each back lands on today at that time. For 14:30 on 5 Mar 2024: Jan 6
         ' 0001, Apr 6 0001, Apr 6 2025, then back to 5 Mar 2024 14:30.
-        utcNow = CDate(f.txtUTC.Text)
-        utcNow = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Day, -1, utcNow)
-        utcNow = DateAdd(DateInterval.Month, -1, utcNow)
-        utcNow = DateAdd(DateInterval.Year, -1, utcNow)
+        dtNextCrew = CDate(f.txtUTC.Text)
+        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
 
         ' Running total of minutes. When it is zero the first period is anchored to the UTC time
         ' box; otherwise it chains from the last row's end time.
-        Dim ii As Integer = 0
+        Dim totalMinutes As Integer = 0
         For Each drL In dsCrewDay.Tables(0).Rows
-            ii += MakeInt(drL(0))
+            totalMinutes += MakeInt(drL(0))
         Next
         drL = dsCrewDay.Tables(0).NewRow
         drL(0) = f.tbtValue.ValueMinutes
-        If ii <> 0 Then
+        If totalMinutes <> 0 Then
             ' The end time is the previous row's end plus this period, so each row holds a running
             ' end, e.g. 10:00 + 90 min = 11:30.
             drL(1) = DateAdd(DateInterval.Minute, f.tbtValue.ValueMinutes, dsCrewDay.Tables(0).Rows(dsCrewDay.Tables(0).Rows.Count - 1)(1))
         Else
-            drL(1) = DateAdd(DateInterval.Minute, f.tbtValue.ValueMinutes, utcNow)
+            drL(1) = DateAdd(DateInterval.Minute, f.tbtValue.ValueMinutes, dtNextCrew)
         End If
         drLastDate = drL(1)
         drL(2) = Trim(f.txtNote.Text)
@@ -149,34 +149,34 @@ Partial Module NORTENEXFunctions
     ''' </summary>
     Public Sub insertTimeToPile(ByRef f As frmCrewDuty, ByRef i As Short)
         'Update dataset row with this info
-        Dim utcNow As DateTime
-        utcNow = CDate(f.txtUTC.Text)
-        utcNow = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Day, -1, utcNow)
-        utcNow = DateAdd(DateInterval.Month, -1, utcNow)
-        utcNow = DateAdd(DateInterval.Year, -1, utcNow)
+        Dim dtNextCrew As DateTime
+        dtNextCrew = CDate(f.txtUTC.Text)
+        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
 
         dsCrewDay.Tables(0).Rows(i + 2).Item(0) = f.tbtValue.ValueMinutes
         dsCrewDay.Tables(0).Rows(i + 2).Item(2) = Trim(f.txtNote.Text)
-        Dim ii As Integer = 0
-        Dim sh As Short = 0
+        Dim totalMinutes As Integer = 0
+        Dim rowIndex As Short = 0
         Dim drl As DataRow
         For Each drl In dsCrewDay.Tables(0).Rows
-            ii += MakeInt(drl(0))
+            totalMinutes += MakeInt(drl(0))
             ' Rows 0 and 1 are the start and limit rows and have no list item, hence the skip and
-            ' the sh - 2 index.
-            If sh > 1 Then
-                drl(1) = DateAdd(DateInterval.Minute, ii, utcNow)
-                f.ListView1.Items(sh - 2).Text = Format(CDate(ConvertMinutesToFlighTimeString(CLng((drl(0))))), "HH:mm")
-                f.ListView1.Items(sh - 2).SubItems(1).Text = Format(drl(1), "dd MMM @ HH:mm")
-                f.ListView1.Items(sh - 2).SubItems(2).Text = CStr(drl(2))
+            ' the rowIndex - 2 index.
+            If rowIndex > 1 Then
+                drl(1) = DateAdd(DateInterval.Minute, totalMinutes, dtNextCrew)
+                f.ListView1.Items(rowIndex - 2).Text = Format(CDate(ConvertMinutesToFlighTimeString(CLng((drl(0))))), "HH:mm")
+                f.ListView1.Items(rowIndex - 2).SubItems(1).Text = Format(drl(1), "dd MMM @ HH:mm")
+                f.ListView1.Items(rowIndex - 2).SubItems(2).Text = CStr(drl(2))
                 If (drl(0)) > 0 Then
-                    f.ListView1.Items(sh - 2).Checked = True
+                    f.ListView1.Items(rowIndex - 2).Checked = True
                 End If
             End If
-            sh += 1
+            rowIndex += 1
         Next
         UpdateCrewDuty(f)
     End Sub
@@ -186,35 +186,35 @@ Partial Module NORTENEXFunctions
     ''' times as the edit overload does.
     ''' </summary>
     Public Sub RemoveTimeFromPile(ByRef f As frmCrewDuty, ByVal i As Short)
-        Dim utcNow As DateTime
+        Dim dtNextCrew As DateTime
 
-        utcNow = CDate(f.txtUTC.Text)
+        dtNextCrew = CDate(f.txtUTC.Text)
 
-        utcNow = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), utcNow)
-        utcNow = DateAdd(DateInterval.Day, -1, utcNow)
-        utcNow = DateAdd(DateInterval.Month, -1, utcNow)
-        utcNow = DateAdd(DateInterval.Year, -1, utcNow)
+        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
 
         dsCrewDay.Tables(0).Rows(i + 2).Delete()
 
         f.ListView1.Items.Item(i).Remove()
-        Dim ii As Integer = 0
-        Dim sh As Short = 0
+        Dim totalMinutes As Integer = 0
+        Dim rowIndex As Short = 0
         Dim drl As DataRow
         For Each drl In dsCrewDay.Tables(0).Rows
-            ii += MakeInt(drl(0))
-            If sh > 1 Then
-                drl(1) = DateAdd(DateInterval.Minute, ii, utcNow)
-                f.ListView1.Items(sh - 2).Text = Format(CDate(ConvertMinutesToFlighTimeString(CLng((drl(0))))), "HH:mm")
-                f.ListView1.Items(sh - 2).SubItems(1).Text = Format(drl(1), "dd MMM @ HH:mm")
-                f.ListView1.Items(sh - 2).SubItems(2).Text = CStr(drl(2))
+            totalMinutes += MakeInt(drl(0))
+            If rowIndex > 1 Then
+                drl(1) = DateAdd(DateInterval.Minute, totalMinutes, dtNextCrew)
+                f.ListView1.Items(rowIndex - 2).Text = Format(CDate(ConvertMinutesToFlighTimeString(CLng((drl(0))))), "HH:mm")
+                f.ListView1.Items(rowIndex - 2).SubItems(1).Text = Format(drl(1), "dd MMM @ HH:mm")
+                f.ListView1.Items(rowIndex - 2).SubItems(2).Text = CStr(drl(2))
                 If (drl(0)) > 0 Then
-                    f.ListView1.Items(sh - 2).Checked = True
+                    f.ListView1.Items(rowIndex - 2).Checked = True
                 End If
             End If
-            sh += 1
+            rowIndex += 1
         Next
         UpdateCrewDuty(f)
     End Sub
@@ -328,16 +328,16 @@ Partial Module NORTENEXFunctions
     ''' </summary>
     Public Sub LoadCrewDutyListView(ByRef f As frmCrewDuty)
         f.ListView1.Items.Clear()
-        Dim sh As Short = 0
+        Dim rowIndex As Short = 0
         Dim drL As DataRow
         For Each drL In dsCrewDay.Tables(0).Rows
-            Select Case sh
+            Select Case rowIndex
                 Case 0 'JUST SET THEN START DATE
                     f.dtpStart.Value = drL(1)
-                    sh += 1
+                    rowIndex += 1
                 Case 1  'SET THE END OF DAY DATE
                     f.dtpDayEnd.Value = DateAdd(DateInterval.Minute, f.tbtCDTLimit.ValueMinutes, f.dtpStart.Value)
-                    sh += 1
+                    rowIndex += 1
                 Case Else         'ADD TEH REST AS TIMES TO THE LISTVIEW
                     Dim li As New ListViewItem
                     li = f.ListView1.Items.Add(Format(CDate(ConvertMinutesToFlighTimeString(MakeInt(drL(0)))), "HH:mm"))
@@ -352,7 +352,7 @@ Partial Module NORTENEXFunctions
     ''' 06:00 with an 840-minute limit gives an end of 20:00. Both files are written at once so the
     ''' day persists before any period is added. Returns False after showing the error.
     ''' </summary>
-    Public Function MakedsCrewDay(ByRef ds As DataSet, ByRef f As frmCrewDuty, ByVal pnf As String) As Boolean
+    Public Function MakedsCrewDay(ByRef ds As DataSet, ByRef f As frmCrewDuty, ByVal basePath As String) As Boolean
         'Load Crew day
         '19 JAN 2005
         Try
@@ -374,8 +374,8 @@ Partial Module NORTENEXFunctions
             drL(1) = DateAdd(DateInterval.Minute, f.tbtCDTLimit.ValueMinutes, f.dtpStart.Value)
             tb.Rows.Add(drL)
             'Write Default Logic
-            ds.WriteXml(pnf & "xml")
-            ds.WriteXmlSchema(pnf & "xsd")
+            ds.WriteXml(basePath & "xml")
+            ds.WriteXmlSchema(basePath & "xsd")
         Catch E As Exception
             MsgBox(E.Message(), MsgBoxStyle.Critical, "New Crew Day XML Error")
             Return False

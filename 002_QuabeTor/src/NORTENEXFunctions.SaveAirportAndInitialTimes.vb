@@ -11,7 +11,7 @@ Imports DataClasses
 Partial Module NORTENEXFunctions
 
     Public Function SaveICAOInfo(ByVal apt As DataClasses.ICAOdata) As Boolean
-        Dim explist As Integer
+        Dim intRecs As Integer
         Dim icaoRow1 As DataRow
         Dim icaoRow As DataRow
         Dim ds As DataSet
@@ -31,7 +31,7 @@ Partial Module NORTENEXFunctions
                     """ WHERE (((tblICAO.ICAOID)=" & apt.id & "))"
             ' A failed UPDATE only shows a message. The cached rows and the search list are still
             ' changed, and the function can still return True.
-            ExecSQL(SQL, explist)
+            ExecSQL(SQL, intRecs)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Update Airport Error")
         End Try
@@ -69,7 +69,7 @@ Partial Module NORTENEXFunctions
 
     Public Sub SaveInitialAcftTimes(ByVal ac As DataClasses.AcftType)
         Dim SQL As String
-        Dim explist As Integer
+        Dim intRecs As Integer
         Dim ckarray As String
 
         ' With no aircraft type, nothing is saved and no message is shown.
@@ -123,7 +123,7 @@ Partial Module NORTENEXFunctions
                 "AND ((tblAnnualTotals.SubCat1)=" & ac.id & "))"
             ' This is an UPDATE only. If the aircraft type has no row for this category, nothing
             ' is written and no row is created.
-            ExecSQL(SQL, explist)
+            ExecSQL(SQL, intRecs)
             'Cat 2 SIC
             'cat2 SIC
             ckarray = "11"
@@ -163,7 +163,7 @@ Partial Module NORTENEXFunctions
                 ",  tblAnnualTotals.CheckArray = """ & ckarray & _
                 """ WHERE (((tblAnnualTotals.intYear)=" & 2 & ") " & _
                 "AND ((tblAnnualTotals.SubCat1)=" & ac.id & "))"
-            ExecSQL(SQL, explist)
+            ExecSQL(SQL, intRecs)
             'Cat 4 Other
             'Cat 4 Other Times
             ckarray = "11"
@@ -203,7 +203,7 @@ Partial Module NORTENEXFunctions
                 ",  tblAnnualTotals.CheckArray = """ & ckarray & _
                 """ WHERE (((tblAnnualTotals.intYear)=" & 0 & ") " & _
                 "AND ((tblAnnualTotals.SubCat1)=" & ac.id & "))"
-            ExecSQL(SQL, explist)
+            ExecSQL(SQL, intRecs)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Save Initial Values Error")

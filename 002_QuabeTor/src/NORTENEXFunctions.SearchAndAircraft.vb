@@ -10,13 +10,13 @@ Partial Module NORTENEXFunctions
     ''' </summary>
     Public Function BuildSQL(ByRef searchfor As String) As String
 
-        Dim st As String     'what field to search
-        Dim sc As String     'comparison to use
-        Dim stext As String  'what to search for
+        Dim searchField As String   'what field to search
+        Dim dateOperator As String  'comparison to use
+        Dim textOperator As String  '=, <> or LIKE for text matches
 
-        sc = frmSearch.cboCompare.SelectedItem   'the comparison
-        st = frmSearch.cboField.SelectedItem     'the field
-        stext = frmSearch.cboCompText.SelectedItem      'type of match to use
+        dateOperator = frmSearch.cboCompare.SelectedItem   'the comparison
+        searchField = frmSearch.cboField.SelectedItem     'the field
+        textOperator = frmSearch.cboCompText.SelectedItem      'type of match to use
         Dim SearchTxt As String
         'trim whitespace and convert to Upper Case
         SearchTxt = VB.UCase(VB.Trim(frmSearch.txtSearchFor.Text))
@@ -59,16 +59,16 @@ Partial Module NORTENEXFunctions
         Dim MyCultureInfo As New System.Globalization.CultureInfo("en-US")
 
 
-        Select Case st
+        Select Case searchField
             'search type
             Case "Date"
                 'search by date in database
-                c = c & "WHERE (((tblFlightLogPPC.dteDate)" & sc & "#" & DateValue(frmSearch.dtp1.Value).ToString( _
+                c = c & "WHERE (((tblFlightLogPPC.dteDate)" & dateOperator & "#" & DateValue(frmSearch.dtp1.Value).ToString( _
                     "dd MMM yyyy", MyCultureInfo) & "#)) "
                 c = c & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'set the search string for datagrid display
                 'the ""we are looking for" string
-                searchfor = sc & " " & Format(frmSearch.dtp1.Value, "dd MMM yy")
+                searchfor = dateOperator & " " & Format(frmSearch.dtp1.Value, "dd MMM yy")
                 BuildSQL = c
 
 
@@ -81,13 +81,13 @@ Partial Module NORTENEXFunctions
 
                 ' The airport comes from a combo of known codes, so a partial match is turned into
                 ' an exact one. searchfor then shows "=" as well.
-                If stext = "LIKE" Then stext = "="
+                If textOperator = "LIKE" Then textOperator = "="
                 ' Double quotes inside the value are doubled so the string literal cannot end
                 ' early. The same rule applies to every quoted value in this module.
-                c = c & "WHERE (((tblICAO.ICAO)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                c = c & "WHERE (((tblICAO.ICAO)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 c = c & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "From " & stext & " " & SearchTxt
+                searchfor = "From " & textOperator & " " & SearchTxt
                 BuildSQL = c
 
 
@@ -96,11 +96,11 @@ Partial Module NORTENEXFunctions
                 myICAO = frmSearch.cboICAO.SelectedItem
                 SearchTxt = VB.UCase(VB.Trim(myICAO.Name))
 
-                If stext = "LIKE" Then stext = "="
-                c = c & "WHERE (((tblICAO_1.ICAO)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then textOperator = "="
+                c = c & "WHERE (((tblICAO_1.ICAO)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 c = c & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "To " & stext & " " & SearchTxt
+                searchfor = "To " & textOperator & " " & SearchTxt
                 BuildSQL = c
 
             Case "Type"
@@ -109,38 +109,38 @@ Partial Module NORTENEXFunctions
                 SearchTxt = myAcftType.Name
                 SearchTxt = VB.UCase(VB.Trim(SearchTxt))
 
-                If stext = "LIKE" Then stext = "="
-                c = c & "WHERE (((tblAcftType.AcftTypeName)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then textOperator = "="
+                c = c & "WHERE (((tblAcftType.AcftTypeName)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 c = c & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "Type " & stext & " " & SearchTxt
+                searchfor = "Type " & textOperator & " " & SearchTxt
                 BuildSQL = c
 
             Case "Crew"
                 ' Wrapping the text in % makes LIKE match it anywhere in the field. With "=" the
                 ' whole field must equal the upper-cased text.
-                If stext = "LIKE" Then SearchTxt = "%" & SearchTxt & "%"
-                c = c & "WHERE (((tblFlightLogPPC.memCrew)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then SearchTxt = "%" & SearchTxt & "%"
+                c = c & "WHERE (((tblFlightLogPPC.memCrew)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 c = c & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "Crew " & stext & " " & SearchTxt
+                searchfor = "Crew " & textOperator & " " & SearchTxt
                 BuildSQL = c
 
             Case "Notes"
-                If stext = "LIKE" Then SearchTxt = "%" & SearchTxt & "%"
-                c = c & "WHERE (((tblFlightLogPPC.Notes) " & stext & " """ & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then SearchTxt = "%" & SearchTxt & "%"
+                c = c & "WHERE (((tblFlightLogPPC.Notes) " & textOperator & " """ & VB.Replace(SearchTxt, """", """""") & """)) "
                 c = c & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "Notes " & stext & " " & SearchTxt
+                searchfor = "Notes " & textOperator & " " & SearchTxt
                 BuildSQL = c
 
 
             Case "Tail #"
-                If stext = "LIKE" Then SearchTxt = "%" & SearchTxt & "%"
-                c = c & "WHERE (((tblFlightLogPPC.strTail)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then SearchTxt = "%" & SearchTxt & "%"
+                c = c & "WHERE (((tblFlightLogPPC.strTail)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 c = c & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "Tail #  " & stext & " " & SearchTxt
+                searchfor = "Tail #  " & textOperator & " " & SearchTxt
                 BuildSQL = c
 
             Case "TakeOff Event"
@@ -149,44 +149,44 @@ Partial Module NORTENEXFunctions
                 ' The upper-cased name is used for "="; the LIKE pattern below uses the name as
                 ' stored.
                 SearchTxt = VB.UCase(myTakeOffEvent.Name)
-                If stext = "LIKE" Then SearchTxt = "%" & myTakeOffEvent.Name & "%"
-                ct = ct & "WHERE (((tblEventInfo.EventName)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then SearchTxt = "%" & myTakeOffEvent.Name & "%"
+                ct = ct & "WHERE (((tblEventInfo.EventName)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 ct = ct & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "TakeOff Event " & stext & " " & SearchTxt
+                searchfor = "TakeOff Event " & textOperator & " " & SearchTxt
                 BuildSQL = ct
 
             Case "InFlight Event"
                 Dim myInFlightEvent As New DataClasses.EventInfo
                 myInFlightEvent = frmSearch.cboFltEvent.SelectedItem     'the event
                 SearchTxt = VB.UCase(myInFlightEvent.Name)
-                If stext = "LIKE" Then SearchTxt = "%" & myInFlightEvent.Name & "%"
-                ct = ct & "WHERE (((tblEventInfo.EventName)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then SearchTxt = "%" & myInFlightEvent.Name & "%"
+                ct = ct & "WHERE (((tblEventInfo.EventName)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 ct = ct & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "InFlight Event " & stext & " " & SearchTxt
+                searchfor = "InFlight Event " & textOperator & " " & SearchTxt
                 BuildSQL = ct
 
             Case "Approach Event"
                 Dim myApprEvent As New DataClasses.EventInfo
                 myApprEvent = frmSearch.cboApproach.SelectedItem     'the event
                 SearchTxt = VB.UCase(myApprEvent.Name)
-                If stext = "LIKE" Then SearchTxt = "%" & myApprEvent.Name & "%"
-                ct = ct & "WHERE (((tblEventInfo.EventName)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then SearchTxt = "%" & myApprEvent.Name & "%"
+                ct = ct & "WHERE (((tblEventInfo.EventName)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 ct = ct & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "Approach Event " & stext & " " & SearchTxt
+                searchfor = "Approach Event " & textOperator & " " & SearchTxt
                 BuildSQL = ct
 
             Case "Landing Event"
                 Dim myLandEvent As New DataClasses.EventInfo
                 myLandEvent = frmSearch.cboLand.SelectedItem     'the event
                 SearchTxt = VB.UCase(myLandEvent.Name)
-                If stext = "LIKE" Then SearchTxt = "%" & myLandEvent.Name & "%"
-                ct = ct & "WHERE (((tblEventInfo.EventName)" & stext & """" & VB.Replace(SearchTxt, """", """""") & """)) "
+                If textOperator = "LIKE" Then SearchTxt = "%" & myLandEvent.Name & "%"
+                ct = ct & "WHERE (((tblEventInfo.EventName)" & textOperator & """" & VB.Replace(SearchTxt, """", """""") & """)) "
                 ct = ct & "ORDER BY tblFlightLogPPC.dteDate DESC"
                 'the ""we are looking for" string
-                searchfor = "Landing Event " & stext & " " & SearchTxt
+                searchfor = "Landing Event " & textOperator & " " & SearchTxt
                 BuildSQL = ct
 
 
@@ -225,8 +225,8 @@ Partial Module NORTENEXFunctions
     Public Sub ShowUnused(ByVal u As UnUsed, ByRef lb As System.Windows.Forms.CheckedListBox)
         Dim dt1 As DataTable
         Dim dt2 As DataTable
-        Dim nFields As Integer
-        Dim nFields1 As Integer
+        Dim nRows1 As Integer
+        Dim nRows2 As Integer
         Dim SQL1 As String
         Dim SQL2 As String
 
@@ -248,14 +248,14 @@ Partial Module NORTENEXFunctions
                     "WHERE (((tblEventAcc.EventInfoID) Is Null))"
         End Select
 
-        DataFunctions.ExecSQL(SQL1, nFields, dt1)
+        DataFunctions.ExecSQL(SQL1, nRows1, dt1)
 
-        If u = UnUsed.Airports Then DataFunctions.ExecSQL(SQL2, nFields1, dt2)
+        If u = UnUsed.Airports Then DataFunctions.ExecSQL(SQL2, nRows2, dt2)
 
         ' An empty result beeps and leaves lb unchanged. For airports, both queries must return
         ' rows.
-        If nFields < 1 Then Beep() : Exit Sub
-        If u = UnUsed.Airports AndAlso nFields1 < 1 Then Beep() : Exit Sub
+        If nRows1 < 1 Then Beep() : Exit Sub
+        If u = UnUsed.Airports AndAlso nRows2 < 1 Then Beep() : Exit Sub
         Dim ICAOs() As DataClasses.ICAOdata
         Dim nICAOcnt As Integer = 0
         Dim dr, dr1 As DataRow

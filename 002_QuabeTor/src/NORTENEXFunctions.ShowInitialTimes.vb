@@ -13,7 +13,7 @@ Partial Module NORTENEXFunctions
         Dim tmpCheckArray As String
         Dim dt As DataTable = New DataTable
         Dim intRetVal As Integer
-        Dim rowID As Integer
+        Dim rowIndex As Integer
         ' ORDER BY intYear is what ties each role to a row index below. Without it the PIC, SIC
         ' and Other rows could swap.
         Dim strMySQL As String = "SELECT tblAnnualTotals.* FROM tblAnnualTotals WHERE (((tblAnnualTotals.SubCat1)=" & CStr(ac.id) & ")) ORDER BY tblAnnualTotals.intYear"
@@ -29,9 +29,9 @@ Partial Module NORTENEXFunctions
         ' Year 1 holds PIC, which sits at index 1 only when all three rows exist. Otherwise index
         ' 0 is the only row this code can count on.
         If intRetVal >= 3 Then
-            rowID = 1
+            rowIndex = 1
         Else
-            rowID = 0
+            rowIndex = 0
         End If
 
         ' Each row has the same layout. Columns 6 to 20 are the fifteen category times in minutes,
@@ -40,41 +40,41 @@ Partial Module NORTENEXFunctions
         With frmUtil
 
             ' PIC details
-            .tbtPICNight.ValueMinutes = MakeInt(dt.Rows(rowID).Item(6))
-            .tbtPICIFR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(7))
-            .tbtPICXCountry.ValueMinutes = MakeInt(dt.Rows(rowID).Item(8))
-            .tbtPICSolo.ValueMinutes = MakeInt(dt.Rows(rowID).Item(9))
-            .tbtPICDualR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(10))
-            .tbtPICSimIFR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(11))
-            .tbtPICFormation.ValueMinutes = MakeInt(dt.Rows(rowID).Item(12))
-            .tbtPICSimulator.ValueMinutes = MakeInt(dt.Rows(rowID).Item(13))
-            .tbtPICCust01.ValueMinutes = MakeInt(dt.Rows(rowID).Item(14))
-            .tbtPICCust02.ValueMinutes = MakeInt(dt.Rows(rowID).Item(15))
+            .tbtPICNight.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(6))
+            .tbtPICIFR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(7))
+            .tbtPICXCountry.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(8))
+            .tbtPICSolo.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(9))
+            .tbtPICDualR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(10))
+            .tbtPICSimIFR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(11))
+            .tbtPICFormation.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(12))
+            .tbtPICSimulator.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(13))
+            .tbtPICCust01.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(14))
+            .tbtPICCust02.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(15))
 
-            .tbtPICPrimary.ValueMinutes = MakeInt(dt.Rows(rowID).Item(16))
-            .tbtPICSecondary.ValueMinutes = MakeInt(dt.Rows(rowID).Item(17))
-            .tbtPICInstructor.ValueMinutes = MakeInt(dt.Rows(rowID).Item(18))
-            .tbtPICEvaluator.ValueMinutes = MakeInt(dt.Rows(rowID).Item(19))
-            .tbtPICOther.ValueMinutes = MakeInt(dt.Rows(rowID).Item(20))
+            .tbtPICPrimary.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(16))
+            .tbtPICSecondary.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(17))
+            .tbtPICInstructor.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(18))
+            .tbtPICEvaluator.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(19))
+            .tbtPICOther.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(20))
 
-            .dvPIC.Items.Item(0).Text = Format(MakeInt(dt.Rows(rowID).Item(21)), "##,##0")
-            .dvPIC.Items.Item(1).Text = Format(MakeInt(dt.Rows(rowID).Item(22)), "##,##0")
+            .dvPIC.Items.Item(0).Text = Format(MakeInt(dt.Rows(rowIndex).Item(21)), "##,##0")
+            .dvPIC.Items.Item(1).Text = Format(MakeInt(dt.Rows(rowIndex).Item(22)), "##,##0")
 
             ' CheckArray flags use character positions 3 to 17, and position j marks column j + 3.
             ' New rows are written with seventeen zeros, so positions 1 and 2 are never read here.
-            tmpCheckArray = MakeString(dt.Rows(rowID).Item(23))
-            Dim TempVar As Integer
+            tmpCheckArray = MakeString(dt.Rows(rowIndex).Item(23))
+            Dim roleTotal As Integer
             Dim j As Integer
-            TempVar = 0
+            roleTotal = 0
             ' The role total adds only the flagged categories. For example, with Night (position
             ' 3, column 6) at 120 and IFR (position 4, column 7) at 45 both flagged, the total is
             ' 165 minutes.
             For j = 3 To 17
                 If MakeBoolean(Mid(tmpCheckArray, j, 1)) Then
-                    TempVar = TempVar + MakeInt(dt.Rows(rowID).Item(j + 3))
+                    roleTotal = roleTotal + MakeInt(dt.Rows(rowIndex).Item(j + 3))
                 End If
             Next j
-            .tbtPICTotal.ValueMinutes = TempVar
+            .tbtPICTotal.ValueMinutes = roleTotal
 
             ' cb1 to cb15 follow positions 3 to 17 in the same order as the columns.
             ' addPICInitVals depends on that same pairing.
@@ -96,33 +96,33 @@ Partial Module NORTENEXFunctions
 
             ' SIC details
 
-            rowID = 2 ' alter the active row in the table
+            rowIndex = 2 ' alter the active row in the table
 
             ' Year 2, the SIC row, always sits at index 2 here, so this line needs at least three
             ' rows.
-            .tbtSICNight.ValueMinutes = MakeInt(dt.Rows(rowID).Item(6))
-            .tbtSICIFR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(7))
-            .tbtSICXCountry.ValueMinutes = MakeInt(dt.Rows(rowID).Item(8))
-            .tbtSICSolo.ValueMinutes = MakeInt(dt.Rows(rowID).Item(9))
-            .tbtSICDualR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(10))
-            .tbtSICSimIFR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(11))
-            .tbtSICFormation.ValueMinutes = MakeInt(dt.Rows(rowID).Item(12))
-            .tbtSICSimulator.ValueMinutes = MakeInt(dt.Rows(rowID).Item(13))
-            .tbtSICCust01.ValueMinutes = MakeInt(dt.Rows(rowID).Item(14))
-            .tbtSICCust02.ValueMinutes = MakeInt(dt.Rows(rowID).Item(15))
+            .tbtSICNight.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(6))
+            .tbtSICIFR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(7))
+            .tbtSICXCountry.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(8))
+            .tbtSICSolo.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(9))
+            .tbtSICDualR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(10))
+            .tbtSICSimIFR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(11))
+            .tbtSICFormation.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(12))
+            .tbtSICSimulator.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(13))
+            .tbtSICCust01.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(14))
+            .tbtSICCust02.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(15))
 
-            .tbtSICPrimary.ValueMinutes = MakeInt(dt.Rows(rowID).Item(16))
-            .tbtSICSecondary.ValueMinutes = MakeInt(dt.Rows(rowID).Item(17))
-            .tbtSICInstructor.ValueMinutes = MakeInt(dt.Rows(rowID).Item(18))
-            .tbtSICEvaluator.ValueMinutes = MakeInt(dt.Rows(rowID).Item(19))
-            .tbtSICOther.ValueMinutes = MakeInt(dt.Rows(rowID).Item(20))
+            .tbtSICPrimary.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(16))
+            .tbtSICSecondary.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(17))
+            .tbtSICInstructor.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(18))
+            .tbtSICEvaluator.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(19))
+            .tbtSICOther.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(20))
 
-            .dtvSIC.Items.Item(0).Text = Format(MakeInt(dt.Rows(rowID).Item(21)), "##,##0")
-            .dtvSIC.Items.Item(1).Text = Format(MakeInt(dt.Rows(rowID).Item(22)), "##,##0")
+            .dtvSIC.Items.Item(0).Text = Format(MakeInt(dt.Rows(rowIndex).Item(21)), "##,##0")
+            .dtvSIC.Items.Item(1).Text = Format(MakeInt(dt.Rows(rowIndex).Item(22)), "##,##0")
 
             ' This reads the SIC row's own flags. The checkboxes and the total below both come
             ' from this string, not the PIC one.
-            tmpCheckArray = MakeString(dt.Rows(rowID).Item(23))
+            tmpCheckArray = MakeString(dt.Rows(rowIndex).Item(23))
             .cbSIC1.Checked = MakeBoolean(Mid(tmpCheckArray, 3, 1))
             .cbSIC2.Checked = MakeBoolean(Mid(tmpCheckArray, 4, 1))
             .cbSIC3.Checked = MakeBoolean(Mid(tmpCheckArray, 5, 1))
@@ -139,42 +139,42 @@ Partial Module NORTENEXFunctions
             .cbSIC14.Checked = MakeBoolean(Mid(tmpCheckArray, 16, 1))
             .cbSIC15.Checked = MakeBoolean(Mid(tmpCheckArray, 17, 1))
 
-            TempVar = 0
+            roleTotal = 0
 
             For j = 3 To 17
                 If MakeBoolean(Mid(tmpCheckArray, j, 1)) Then
-                    TempVar = TempVar + MakeInt(dt.Rows(rowID).Item(j + 3))
+                    roleTotal = roleTotal + MakeInt(dt.Rows(rowIndex).Item(j + 3))
                 End If
             Next j
 
-            .tbtSICTotal.ValueMinutes = TempVar
+            .tbtSICTotal.ValueMinutes = roleTotal
 
             ' Other details
 
-            rowID = 0
+            rowIndex = 0
 
             ' Year 0, the Other row, is first after ordering.
-            .tbtONight.ValueMinutes = MakeInt(dt.Rows(rowID).Item(6))
-            .tbtOIFR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(7))
-            .tbtOXCountry.ValueMinutes = MakeInt(dt.Rows(rowID).Item(8))
-            .tbtOSolo.ValueMinutes = MakeInt(dt.Rows(rowID).Item(9))
-            .tbtODualR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(10))
-            .tbtOSimIFR.ValueMinutes = MakeInt(dt.Rows(rowID).Item(11))
-            .tbtOFormation.ValueMinutes = MakeInt(dt.Rows(rowID).Item(12))
-            .tbtOSimulator.ValueMinutes = MakeInt(dt.Rows(rowID).Item(13))
-            .tbtOCust01.ValueMinutes = MakeInt(dt.Rows(rowID).Item(14))
-            .tbtOCust02.ValueMinutes = MakeInt(dt.Rows(rowID).Item(15))
+            .tbtONight.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(6))
+            .tbtOIFR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(7))
+            .tbtOXCountry.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(8))
+            .tbtOSolo.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(9))
+            .tbtODualR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(10))
+            .tbtOSimIFR.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(11))
+            .tbtOFormation.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(12))
+            .tbtOSimulator.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(13))
+            .tbtOCust01.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(14))
+            .tbtOCust02.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(15))
 
-            .tbtOPrimary.ValueMinutes = MakeInt(dt.Rows(rowID).Item(16))
-            .tbtOSecondary.ValueMinutes = MakeInt(dt.Rows(rowID).Item(17))
-            .tbtOInstructor.ValueMinutes = MakeInt(dt.Rows(rowID).Item(18))
-            .tbtOEvaluator.ValueMinutes = MakeInt(dt.Rows(rowID).Item(19))
-            .tbtOOther.ValueMinutes = MakeInt(dt.Rows(rowID).Item(20))
+            .tbtOPrimary.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(16))
+            .tbtOSecondary.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(17))
+            .tbtOInstructor.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(18))
+            .tbtOEvaluator.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(19))
+            .tbtOOther.ValueMinutes = MakeInt(dt.Rows(rowIndex).Item(20))
 
-            .dtvOther.Items.Item(0).Text = Format(MakeInt(dt.Rows(rowID).Item(21)), "##,##0")
-            .dtvOther.Items.Item(1).Text = Format(MakeInt(dt.Rows(rowID).Item(22)), "##,##0")
+            .dtvOther.Items.Item(0).Text = Format(MakeInt(dt.Rows(rowIndex).Item(21)), "##,##0")
+            .dtvOther.Items.Item(1).Text = Format(MakeInt(dt.Rows(rowIndex).Item(22)), "##,##0")
 
-            tmpCheckArray = MakeString(dt.Rows(rowID).Item(23))
+            tmpCheckArray = MakeString(dt.Rows(rowIndex).Item(23))
             .cbO1.Checked = MakeBoolean(Mid(tmpCheckArray, 3, 1))
             .cbO2.Checked = MakeBoolean(Mid(tmpCheckArray, 4, 1))
             .cbO3.Checked = MakeBoolean(Mid(tmpCheckArray, 5, 1))
@@ -191,15 +191,15 @@ Partial Module NORTENEXFunctions
             .cbO14.Checked = MakeBoolean(Mid(tmpCheckArray, 16, 1))
             .cbO15.Checked = MakeBoolean(Mid(tmpCheckArray, 17, 1))
 
-            TempVar = 0
+            roleTotal = 0
 
             For j = 3 To 17
                 If MakeBoolean(Mid(tmpCheckArray, j, 1)) Then
-                    TempVar = TempVar + MakeInt(dt.Rows(rowID).Item(j + 3))
+                    roleTotal = roleTotal + MakeInt(dt.Rows(rowIndex).Item(j + 3))
                 End If
             Next j
 
-            .tbtOTotal.ValueMinutes = TempVar
+            .tbtOTotal.ValueMinutes = roleTotal
 
             ' This must come after all three role totals are set, because it reads them back from
             ' the controls.
@@ -215,8 +215,7 @@ Partial Module NORTENEXFunctions
     Public Sub HandleLegacyDatabase(ByRef intRetVal As Integer, ByVal ac As AcftType, ByRef dt As DataTable)
         Dim dt2 As DataTable = New DataTable
         Dim newID As Integer
-        Dim rowID As Integer
-        Dim rowID2 As Integer
+        Dim nRecs As Integer
         Dim tmpRetVal As Integer
         Dim strTmp As String
 
@@ -236,22 +235,22 @@ Partial Module NORTENEXFunctions
             ' The year-1 (PIC) row is inserted only when the aircraft has no rows at all. When it
             ' is skipped, newID is left unused.
             strTmp = "INSERT INTO tblAnnualTotals ( AnnTotalID, intYear, SubCat1, CheckArray ) VALUES (" & newID & ", " & 1 & ", " & CStr(ac.id) & ", ""00000000000000000"")"
-            ExecSQL(strTmp, rowID)
+            ExecSQL(strTmp, nRecs)
         End If
 
         ' This block moves any existing entries that might be filed under the year 1930 to year 1
         If intRetVal < 3 Then
             ' Rows filed under year 1930 become the year-1 row, so they are read as PIC totals.
             strTmp = "UPDATE tblAnnualTotals SET tblAnnualTotals.intYear = " & 1 & " WHERE (((tblAnnualTotals.intYear)=1930) AND ((tblAnnualTotals.SubCat1)=" & CStr(ac.id) & "))"
-            ExecSQL(strTmp, rowID2)
+            ExecSQL(strTmp, nRecs)
             ' Year 2 holds SIC and year 0 holds Other. Both start with all flags cleared, so their
             ' totals start at zero.
             strTmp = "INSERT INTO tblAnnualTotals ( AnnTotalID, intYear, SubCat1, CheckArray ) VALUES (" & newID + 1 & ", " & 2 & _
                         ", " & CStr(ac.id) & ", ""00000000000000000"")"
-            ExecSQL(strTmp, rowID2)
+            ExecSQL(strTmp, nRecs)
             strTmp = "INSERT INTO tblAnnualTotals ( AnnTotalID, intYear, SubCat1, CheckArray ) VALUES (" & newID + 2 & ", " & 0 & _
                         ", " & CStr(ac.id) & ", ""00000000000000000"")"
-            ExecSQL(strTmp, rowID2)
+            ExecSQL(strTmp, nRecs)
             strTmp = "SELECT tblAnnualTotals.* FROM tblAnnualTotals WHERE (((tblAnnualTotals.SubCat1)=" & CStr(ac.id) & "))" & " ORDER BY tblAnnualTotals.intYear"
             ' The same query and ordering as the caller's, so the row indexes there stay valid.
             ExecSQL(strTmp, intRetVal, dt)

@@ -20,7 +20,6 @@ Partial Module NORTENEXFunctions
         '  strPrim = Primary time
         '  strSec  = Secondary Time
         '  strOther = Other time
-        Dim retval As Boolean = False
         Dim divisor As Double
         Dim Dsec, Dprim, DOther As Double
         Dim remainder As Object
@@ -108,13 +107,12 @@ Partial Module NORTENEXFunctions
             DOther = intBlock - (Dprim + Dsec)
         End If
         strPrim = CStr(Dprim) : strSec = Dsec : strOther = DOther
-        retval = True
-        Return retval
+        Return True
     End Function
     '---------------------------------------------------
     Public Sub UpdateTotals(ByRef P() As DataClasses.PeriodInfo, ByVal inDate As Date)
 
-        Dim c0 As Color = Color.LightBlue
+        Dim highlightColor As Color = Color.LightBlue
         Dim c2 As Color = Color.LightGray
         Dim c1 As Color = Color.LemonChiffon
         ' this code is being marked for deletion
@@ -126,50 +124,50 @@ Partial Module NORTENEXFunctions
         LoadAllRules(P)
         ' Each row is tinted and repainted before FFTIP runs, so the row being worked on shows
         ' while it computes. It is then set back to ControlLight.
-        frmTotals.dtv121.Items(0).TextBackColor = c0 : frmTotals.dtv121.Refresh()
+        frmTotals.dtv121.Items(0).TextBackColor = highlightColor : frmTotals.dtv121.Refresh()
         ' LoadAllRules has just reloaded P from the table, so any values the caller held in P are
         ' replaced. P must have at least 12 entries.
         frmTotals.dtv121.Items(0).Text = FFTIP(P(0), inDate, False, ALROLIOUserPrefRules.FAR121)
         frmTotals.dtv121.Items(0).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtv121.Items(1).TextBackColor = c0 : frmTotals.dtv121.Refresh()
+        frmTotals.dtv121.Items(1).TextBackColor = highlightColor : frmTotals.dtv121.Refresh()
         frmTotals.dtv121.Items(1).Text = FFTIP(P(1), inDate, False, ALROLIOUserPrefRules.FAR121)
         frmTotals.dtv121.Items(1).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtv121.Items(2).TextBackColor = c0 : frmTotals.dtv121.Refresh()
+        frmTotals.dtv121.Items(2).TextBackColor = highlightColor : frmTotals.dtv121.Refresh()
         frmTotals.dtv121.Items(2).Text = FFTIP(P(2), inDate, False, ALROLIOUserPrefRules.FAR121)
         frmTotals.dtv121.Items(2).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtv121.Items(3).TextBackColor = c0 : frmTotals.dtv121.Refresh()
+        frmTotals.dtv121.Items(3).TextBackColor = highlightColor : frmTotals.dtv121.Refresh()
         frmTotals.dtv121.Items(3).Text = FFTIP(P(3), inDate, False, ALROLIOUserPrefRules.FAR121)
         frmTotals.dtv121.Items(3).TextBackColor = SystemColors.ControlLight
         frmTotals.dtv121.Refresh()
 
         '    dtvMil items 0-3
-        frmTotals.dtvMil.Items(0).TextBackColor = c0 : frmTotals.dtvMil.Refresh()
+        frmTotals.dtvMil.Items(0).TextBackColor = highlightColor : frmTotals.dtvMil.Refresh()
         ' Military rows use P(4)..P(7). The user rows below use P(8)..P(11).
         frmTotals.dtvMil.Items(0).Text = FFTIP(P(4), inDate, False, ALROLIOUserPrefRules.USMil)
         frmTotals.dtvMil.Items(0).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtvMil.Items(1).TextBackColor = c0 : frmTotals.dtvMil.Refresh()
+        frmTotals.dtvMil.Items(1).TextBackColor = highlightColor : frmTotals.dtvMil.Refresh()
         frmTotals.dtvMil.Items(1).Text = FFTIP(P(5), inDate, False, ALROLIOUserPrefRules.USMil)
         frmTotals.dtvMil.Items(1).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtvMil.Items(2).TextBackColor = c0 : frmTotals.dtvMil.Refresh()
+        frmTotals.dtvMil.Items(2).TextBackColor = highlightColor : frmTotals.dtvMil.Refresh()
         frmTotals.dtvMil.Items(2).Text = FFTIP(P(6), inDate, False, ALROLIOUserPrefRules.USMil)
         frmTotals.dtvMil.Items(2).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtvMil.Items(3).TextBackColor = c0 : frmTotals.dtvMil.Refresh()
+        frmTotals.dtvMil.Items(3).TextBackColor = highlightColor : frmTotals.dtvMil.Refresh()
         frmTotals.dtvMil.Items(3).Text = FFTIP(P(7), inDate, False, ALROLIOUserPrefRules.USMil)
         frmTotals.dtvMil.Items(3).TextBackColor = SystemColors.ControlLight
         frmTotals.dtvMil.Refresh()
 
 
         '    dtvUser items 0-3
-        frmTotals.dtvUser.Items(0).TextBackColor = c0 : frmTotals.dtvUser.Refresh()
+        frmTotals.dtvUser.Items(0).TextBackColor = highlightColor : frmTotals.dtvUser.Refresh()
         frmTotals.dtvUser.Items(0).Text = FFTIP(P(8), inDate, False, ALROLIOUserPrefRules.User)
         frmTotals.dtvUser.Items(0).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtvUser.Items(1).TextBackColor = c0 : frmTotals.dtvUser.Refresh()
+        frmTotals.dtvUser.Items(1).TextBackColor = highlightColor : frmTotals.dtvUser.Refresh()
         frmTotals.dtvUser.Items(1).Text = FFTIP(P(9), inDate, False, ALROLIOUserPrefRules.User)
         frmTotals.dtvUser.Items(1).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtvUser.Items(2).TextBackColor = c0 : frmTotals.dtvUser.Refresh()
+        frmTotals.dtvUser.Items(2).TextBackColor = highlightColor : frmTotals.dtvUser.Refresh()
         frmTotals.dtvUser.Items(2).Text = FFTIP(P(10), inDate, False, ALROLIOUserPrefRules.User)
         frmTotals.dtvUser.Items(2).TextBackColor = SystemColors.ControlLight
-        frmTotals.dtvUser.Items(3).TextBackColor = c0 : frmTotals.dtvUser.Refresh()
+        frmTotals.dtvUser.Items(3).TextBackColor = highlightColor : frmTotals.dtvUser.Refresh()
         frmTotals.dtvUser.Items(3).Text = FFTIP(P(11), inDate, False, ALROLIOUserPrefRules.User)
         frmTotals.dtvUser.Items(3).TextBackColor = SystemColors.ControlLight
         frmTotals.dtvUser.Refresh()
@@ -243,7 +241,7 @@ Partial Module NORTENEXFunctions
             End If
         Else
             For el = 0 To 11
-                Dim strval, strNum, delim, buff As String
+                Dim strval, strChar, delim, buff As String
                 strval = Trim(CStr(myDS.Tables(0).Rows(el).Item(1)))
                 delim = "-"
                 ' Each field is gathered one character at a time until the next expected
@@ -252,9 +250,9 @@ Partial Module NORTENEXFunctions
                 buff = Mid(strval, 1, 1)
                 'Handle each string information here.
                 For pos = 2 To Len(strval)
-                    strNum = Mid(strval, pos, 1)
-                    If IsDBNull(strNum) Then Exit For
-                    If strNum = delim Then
+                    strChar = Mid(strval, pos, 1)
+                    If IsDBNull(strChar) Then Exit For
+                    If strChar = delim Then
                         Select Case delim
                             Case "-"
                                 ' The text before "-" must be numeric or the conversion throws.
@@ -288,7 +286,7 @@ Partial Module NORTENEXFunctions
 
                         buff = "" 'Reset the string for a new value
                     Else
-                        buff = buff & strNum
+                        buff = buff & strChar
                     End If
                 Next                'grab one number string.
             Next 'next time period in array!.
@@ -357,9 +355,9 @@ Partial Module NORTENEXFunctions
 
     End Function
 
-    Public Function abs(ByVal int As Integer) As Integer
-        If int < 0 Then Return int * -1
-        Return int
+    Public Function abs(ByVal value As Integer) As Integer
+        If value < 0 Then Return value * -1
+        Return value
     End Function
 
 End Module

@@ -18,10 +18,10 @@ Partial Module NORTENEXFunctions
         Dim nSortieCt As Integer
         Dim tfmt As New DataClasses.TimeDisplayPrefs
         Dim ci As System.Globalization.CultureInfo
-        Dim nStandardBackColor As Color
+        Dim highlightColor As Color
 
         'Initialize Total displays to zero.
-        nStandardBackColor = Color.LightBlue
+        highlightColor = Color.LightBlue
         ' The zero text is built in the current display format so the reset cells look like real
         ' totals.
         If frmMain.SubCatDisplayFormat = frmMain.SubCatDsply.HoursTenths Then
@@ -56,7 +56,7 @@ Partial Module NORTENEXFunctions
             ' Three flags, in the order all aircraft, command and include dates, feed
             ' bitstringFilter. The same string filters every query below, so all totals on the
             ' screen share one selection.
-            strCriteria = bit(CType(frmTotals.chkAllAcft.Checked, Boolean)) & bit(CType(frmTotals.chkCommand.Checked, Boolean)) & bit(CType(frmTotals.chkIncDates.Checked, Boolean))
+            strCriteria = bit(frmTotals.chkAllAcft.Checked) & bit(frmTotals.chkCommand.Checked) & bit(frmTotals.chkIncDates.Checked)
 
             'sum the total for each time category.
             strSQL = "SELECT tblFlightLogPPC.Night, tblFlightLogPPC.IFR, tblAuxFLightTime.dblXCountry, tblAuxFLightTime.dblSolo, tblAuxFLightTime.dblDualReceived, tblAuxFLightTime.dblSimIFR, tblAuxFLightTime.dblFormation, tblAuxFLightTime.dblSimular, tblAuxFLightTime.dblCustom01, tblAuxFLightTime.dblCustom02, tblAuxFLightTime.dblPrimaryTime, tblAuxFLightTime.dblSecondaryTime, tblAuxFLightTime.dblIPTime, tblAuxFLightTime.dblEvaluatorTime, tblAuxFLightTime.dblOtherTime "
@@ -99,79 +99,79 @@ Partial Module NORTENEXFunctions
                             ' Each category highlights its own cell and returns the previous cell
                             ' to ControlLight. Refresh is called before the text is set, so the
                             ' highlight shows while the work moves on.
-                            frmTotals.dtvSubTotals.Items(0).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(0).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(0).Text = s
                         Case DataClasses.tbtNames.IFR
                             frmTotals.dtvSubTotals.Items(0).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(1).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(1).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(1).Text = s
                         Case DataClasses.tbtNames.XCountry
                             frmTotals.dtvSubTotals.Items(1).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(2).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(2).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(2).Text = s
                         Case DataClasses.tbtNames.Solo
                             frmTotals.dtvSubTotals.Items(2).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(3).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(3).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(3).Text = s
                         Case DataClasses.tbtNames.DualR
                             frmTotals.dtvSubTotals.Items(3).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(4).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(4).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(4).Text = s
                         Case DataClasses.tbtNames.SimIFR
                             frmTotals.dtvSubTotals.Items(4).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(5).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(5).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(5).Text = s
                         Case DataClasses.tbtNames.Formation
                             frmTotals.dtvSubTotals.Items(5).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(6).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(6).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(6).Text = s
                         Case DataClasses.tbtNames.Simulator
                             frmTotals.dtvSubTotals.Items(6).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(7).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(7).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(7).Text = s
                         Case DataClasses.tbtNames.Cust01
                             frmTotals.dtvSubTotals.Items(7).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(8).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(8).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(8).Text = s
                         Case DataClasses.tbtNames.Cust02
                             frmTotals.dtvSubTotals.Items(8).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(9).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(9).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(9).Text = s
                         Case DataClasses.tbtNames.Primary
                             frmTotals.dtvSubTotals.Items(9).TextBackColor = SystemColors.ControlLight
                             ' From Primary onward the values go to the second list, dtv781, items
                             ' 0 to 4.
-                            frmTotals.dtv781.Items(0).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(0).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(0).Text = s
                         Case DataClasses.tbtNames.Secondary
                             frmTotals.dtv781.Items(0).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(1).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(1).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(1).Text = s
                         Case DataClasses.tbtNames.Instructor
                             frmTotals.dtv781.Items(1).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(2).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(2).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(2).Text = s
                         Case DataClasses.tbtNames.Evaluator
                             frmTotals.dtv781.Items(2).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(3).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(3).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(3).Text = s
                         Case DataClasses.tbtNames.Other
                             frmTotals.dtv781.Items(3).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(4).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(4).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(4).Text = s
                     End Select
@@ -192,77 +192,77 @@ Partial Module NORTENEXFunctions
                     End If
                     Select Case CType(l, DataClasses.tbtNames)
                         Case DataClasses.tbtNames.Night
-                            frmTotals.dtvSubTotals.Items(0).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(0).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(0).Text = s
                         Case DataClasses.tbtNames.IFR
                             frmTotals.dtvSubTotals.Items(0).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(1).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(1).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(1).Text = s
                         Case DataClasses.tbtNames.XCountry
                             frmTotals.dtvSubTotals.Items(1).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(2).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(2).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(2).Text = s
                         Case DataClasses.tbtNames.Solo
                             frmTotals.dtvSubTotals.Items(2).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(3).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(3).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(3).Text = s
                         Case DataClasses.tbtNames.DualR
                             frmTotals.dtvSubTotals.Items(3).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(4).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(4).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(4).Text = s
                         Case DataClasses.tbtNames.SimIFR
                             frmTotals.dtvSubTotals.Items(4).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(5).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(5).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(5).Text = s
                         Case DataClasses.tbtNames.Formation
                             frmTotals.dtvSubTotals.Items(5).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(6).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(6).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(6).Text = s
                         Case DataClasses.tbtNames.Simulator
                             frmTotals.dtvSubTotals.Items(6).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(7).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(7).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(7).Text = s
                         Case DataClasses.tbtNames.Cust01
                             frmTotals.dtvSubTotals.Items(7).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(8).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(8).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(8).Text = s
                         Case DataClasses.tbtNames.Cust02
                             frmTotals.dtvSubTotals.Items(8).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtvSubTotals.Items(9).TextBackColor = nStandardBackColor
+                            frmTotals.dtvSubTotals.Items(9).TextBackColor = highlightColor
                             frmTotals.dtvSubTotals.Refresh()
                             frmTotals.dtvSubTotals.Items(9).Text = s
                         Case DataClasses.tbtNames.Primary
                             frmTotals.dtvSubTotals.Items(9).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(0).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(0).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(0).Text = s
                         Case DataClasses.tbtNames.Secondary
                             frmTotals.dtv781.Items(0).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(1).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(1).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(1).Text = s
                         Case DataClasses.tbtNames.Instructor
                             frmTotals.dtv781.Items(1).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(2).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(2).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(2).Text = s
                         Case DataClasses.tbtNames.Evaluator
                             frmTotals.dtv781.Items(2).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(3).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(3).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(3).Text = s
                         Case DataClasses.tbtNames.Other
                             frmTotals.dtv781.Items(3).TextBackColor = SystemColors.ControlLight
-                            frmTotals.dtv781.Items(4).TextBackColor = nStandardBackColor
+                            frmTotals.dtv781.Items(4).TextBackColor = highlightColor
                             frmTotals.dtv781.Refresh()
                             frmTotals.dtv781.Items(4).Text = s
                     End Select
@@ -270,7 +270,7 @@ Partial Module NORTENEXFunctions
                 frmTotals.dtv781.Items(4).TextBackColor = SystemColors.ControlLight
             End If
             ' Briefly flashes dtv121 item 0 without changing its text.
-            frmTotals.dtv121.Items(0).TextBackColor = nStandardBackColor
+            frmTotals.dtv121.Items(0).TextBackColor = highlightColor
             frmTotals.dtv121.Refresh()
             frmTotals.dtv121.Items(0).TextBackColor = SystemColors.ControlLight
 
@@ -300,7 +300,7 @@ Partial Module NORTENEXFunctions
 
                 ' A zero or negative total is shown as a plain "0".
                 If nOprVals(i) > 0 Then
-                    frmTotals.dtvOPR.Items(i).Text = Format(MakeInt(nOprVals(i)), "###,###,##0")
+                    frmTotals.dtvOPR.Items(i).Text = Format(nOprVals(i), "###,###,##0")
                 Else
                     frmTotals.dtvOPR.Items(i).Text = "0"
                 End If

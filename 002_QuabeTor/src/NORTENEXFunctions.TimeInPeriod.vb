@@ -20,7 +20,7 @@ Partial Module NORTENEXFunctions
         'Declarations
         Dim mySQL As String
         Dim MyData As DataTable
-        Dim PeriodStart, FlightOn, PeriodBegin As Date
+        Dim FlightStart, FlightEnd, PeriodBegin As Date
         Dim FlightTime As Integer
         Dim FTIP As Integer = 0
 
@@ -139,28 +139,27 @@ Partial Module NORTENEXFunctions
                     'Figure out the start and stop of the flight
                     'START: Original code written in a .PRG language
                     Dim zF As String = CStr(DateValue(row(0))) & " " & CStr(TimeValue(row(1)))
-                    ' zF and zX are built the same way, so FlightOn starts at takeoff and becomes
+                    ' zF and zX are built the same way, so FlightEnd starts at takeoff and becomes
                     ' the landing time once FlightTime is added.
                     Dim zX As String = CStr(DateValue(row!dteDate)) & " " & CStr(TimeValue(row(1)))
-                    PeriodStart = CType(zF, Date)
-                    FlightOn = CType(zX, Date)
+                    FlightStart = CType(zF, Date)
+                    FlightEnd = CType(zX, Date)
                     Dim spnTime As New TimeSpan(0, 0, FlightTime, 0, 0)
-                    Dim zTS As TimeSpan = spnTime
-                    FlightOn = FlightOn.Add(zTS)
+                    FlightEnd = FlightEnd.Add(spnTime)
 
                     ' Only flights starting at or after Minus48 and strictly before StartDate
                     ' count. Rows fetched up to Plus48 are dropped here.
-                    If (PeriodStart >= CType(Minus48, Date)) And (PeriodStart < StartDate) Then
+                    If (FlightStart >= Minus48) And (FlightStart < StartDate) Then
                         ' A flight that landed before PeriodBegin adds nothing, even though the
                         ' query fetched it.
-                        If FlightOn >= PeriodBegin Then
+                        If FlightEnd >= PeriodBegin Then
                             'We now know this is active
-                            'Is the period start before this date
-                            If PeriodStart <= PeriodBegin Then
-                                'We must now determine when FlightOn vs begining of the period 
+                            'Does the flight start at or before PeriodBegin?
+                            If FlightStart <= PeriodBegin Then
+                                'We must now determine when FlightEnd vs begining of the period 
                                 'and do the math
-                                If StartDate >= FlightOn Then
-                                    FTIP = FTIP + DateDiff("n", PeriodBegin, FlightOn)
+                                If StartDate >= FlightEnd Then
+                                    FTIP = FTIP + DateDiff("n", PeriodBegin, FlightEnd)
                                 Else
                                     ' The flight spans the whole window, so the full window length
                                     ' is added.
@@ -169,10 +168,10 @@ Partial Module NORTENEXFunctions
                                 End If
                             Else
                                 'ok this begins within the period, when does it finish?
-                                If FlightOn > StartDate Then
+                                If FlightEnd > StartDate Then
                                     ' The flight started inside the window but ends after
                                     ' StartDate, so it counts only up to StartDate.
-                                    FTIP = FTIP + DateDiff("n", PeriodStart, StartDate)
+                                    FTIP = FTIP + DateDiff("n", FlightStart, StartDate)
                                     'flight ends after the period started and must be prorated
                                 Else
                                     'this begins and ends during the period
@@ -206,7 +205,7 @@ Partial Module NORTENEXFunctions
         'Declarations
         Dim mySQL As String
         Dim MyData As DataTable
-        Dim PeriodStart, FlightOn, PeriodBegin As Date
+        Dim FlightStart, FlightEnd, PeriodBegin As Date
         Dim FlightTime As Integer
         Dim zFTIP As String
         Dim FTIP As Integer = 0
@@ -292,25 +291,25 @@ Partial Module NORTENEXFunctions
             'data returned... process through records
             For Each row As DataRow In MyData.Rows
                 Dim dteDate As Date
-                Dim dteOn As Date
+                Dim dteStart As Date
 
                 'assign values to variables from record set
                 If IsDBNull(row(1)) = True Or IsDBNull(row(2)) = True Then
                     FlightTime = 0
                 Else
-                    ' dteOn holds the start column (dteOff or dteOut) and dteOff holds the end
-                    ' column, whatever the names suggest.
+                    ' dteStart holds the start column (dteOff or dteOut) and dteEnd holds the end
+                    ' column (dteOn or dteIn).
                     dteDate = CType(row(0), Date)
-                    dteOn = CType(row(1), Date)
-                    Dim dteOff As Date = CType(row(2), Date)
+                    dteStart = CType(row(1), Date)
+                    Dim dteEnd As Date = CType(row(2), Date)
                     If Not (P.bHHmm) Then
-                        FlightTime = FindFlightTime(dteOn, dteOff) * 60 'Determine flight time for the current record
+                        FlightTime = FindFlightTime(dteStart, dteEnd) * 60 'Determine flight time for the current record
                     Else
                         ' Formatting with "HH:mm" drops the date and the seconds, so the
                         ' difference is between times of day and wraps past midnight as below.
-                        FlightTime = DateDiff("n", TimeValue(dteOn.ToString("HH:mm", culture)), TimeValue(dteOff.ToString("HH:mm", culture)))
+                        FlightTime = DateDiff("n", TimeValue(dteStart.ToString("HH:mm", culture)), TimeValue(dteEnd.ToString("HH:mm", culture)))
                         If FlightTime < 0 Then
-                            FlightTime = DateDiff("n", TimeValue(dteOn.ToString("HH:mm", culture)), DateAdd(DateInterval.Day, 1, TimeValue(dteOff.ToString("HH:mm", culture))))
+                            FlightTime = DateDiff("n", TimeValue(dteStart.ToString("HH:mm", culture)), DateAdd(DateInterval.Day, 1, TimeValue(dteEnd.ToString("HH:mm", culture))))
                         End If
 
                     End If
@@ -320,26 +319,25 @@ Partial Module NORTENEXFunctions
                     'Figure out the start and stop of the flight
                     'START: Original code written in a .PRG language
                     Dim strDate As String = dteDate.ToString("dd MMM yyyy", culture)
-                    Dim strTime As String = dteOn.ToString("HH:mm", culture)
-                    PeriodStart = CType(strDate & " " & strTime, Date)
-                    ' FlightOn starts at takeoff and becomes the landing time once FlightTime is
+                    Dim strTime As String = dteStart.ToString("HH:mm", culture)
+                    FlightStart = CType(strDate & " " & strTime, Date)
+                    ' FlightEnd starts at takeoff and becomes the landing time once FlightTime is
                     ' added.
-                    FlightOn = PeriodStart
+                    FlightEnd = FlightStart
                     Dim spnTime As New TimeSpan(0, 0, FlightTime, 0, 0)
-                    Dim zTS As TimeSpan = spnTime
-                    FlightOn = FlightOn.Add(zTS)
+                    FlightEnd = FlightEnd.Add(spnTime)
 
                     ' Only flights starting at or after Minus48 and before StartDate count. A
                     ' flight landing before PeriodBegin is skipped even though it was fetched.
-                    If (PeriodStart >= CType(Minus48, Date)) And (PeriodStart < StartDate) Then
-                        If FlightOn >= PeriodBegin Then
+                    If (FlightStart >= Minus48) And (FlightStart < StartDate) Then
+                        If FlightEnd >= PeriodBegin Then
                             'We now know this is active
-                            'Is the period start before this date
-                            If PeriodStart <= PeriodBegin Then
-                                'We must now determine when FlightOn vs begining of the period 
+                            'Does the flight start at or before PeriodBegin?
+                            If FlightStart <= PeriodBegin Then
+                                'We must now determine when FlightEnd vs begining of the period 
                                 'and do the math
-                                If StartDate >= FlightOn Then
-                                    FTIP = FTIP + DateDiff("n", PeriodBegin, FlightOn)
+                                If StartDate >= FlightEnd Then
+                                    FTIP = FTIP + DateDiff("n", PeriodBegin, FlightEnd)
                                 Else
                                     ' The flight spans the whole window, so the full window length
                                     ' is added.
@@ -348,10 +346,10 @@ Partial Module NORTENEXFunctions
                                 End If
                             Else
                                 'ok this begins within the period, when does it finish?
-                                If FlightOn > StartDate Then
+                                If FlightEnd > StartDate Then
                                     ' The flight started inside the window but ends after
                                     ' StartDate, so it counts only up to StartDate.
-                                    FTIP = FTIP + DateDiff("n", PeriodStart, StartDate)
+                                    FTIP = FTIP + DateDiff("n", FlightStart, StartDate)
                                     'flight ends after the period started and must be prorated
                                 Else
                                     'this begins and ends during the period
@@ -382,7 +380,6 @@ Partial Module NORTENEXFunctions
     Public Function StripCharacter(ByVal txtIn As String, ByVal txtStripMe As String) As String
         Dim x As Integer = 0
         Dim strOne As String
-        Dim strout As String
         Dim strTemp As String = ""
         Do Until x = txtIn.Length
             x += 1
@@ -393,8 +390,7 @@ Partial Module NORTENEXFunctions
                 strTemp += Mid(txtIn, x, 1)
             End If
         Loop
-        strout = strTemp
-        Return strout
+        Return strTemp
     End Function
 
     ''' <summary>
@@ -404,7 +400,7 @@ Partial Module NORTENEXFunctions
     ''' </summary>
     Public Function ChooseFilters(ByVal Minus48 As Date, ByVal Plus48 As Date, ByVal rule As ALROLIOUserPrefRules) As String
         'Choose which filter to use
-        Dim strFlight As String
+        Dim strFilterCode As String
         Dim strSql As String
         Dim culture As System.Globalization.CultureInfo
         culture = New System.Globalization.CultureInfo("en-US")
@@ -416,7 +412,7 @@ Partial Module NORTENEXFunctions
         Select Case rule
             Case NORTENEXFunctions.ALROLIOUserPrefRules.FAR121
                 'Its the current rule
-                strFlight = bit(frmTotals.chkUseMilTime.Checked) & bit(frmTotals.chkUseDeadhead.Checked) & bit(frmTotals.chkOnlyDeadhead.Checked) & bit(frmTotals.chkOnlyMil.Checked)
+                strFilterCode = bit(frmTotals.chkUseMilTime.Checked) & bit(frmTotals.chkUseDeadhead.Checked) & bit(frmTotals.chkOnlyDeadhead.Checked) & bit(frmTotals.chkOnlyMil.Checked)
             Case ALROLIOUserPrefRules.USMil
                 Dim strMilCivil As String
                 ' For USMil the first and fourth characters are inverted, so a checked box gives
@@ -432,15 +428,15 @@ Partial Module NORTENEXFunctions
                 Else
                     strOnlyMilCivil = "1"
                 End If
-                strFlight = strMilCivil & bit(frmTotals.chkMilDeadHead.Checked) & bit(frmTotals.chkMilOnlyDeadHead.Checked) & strOnlyMilCivil
+                strFilterCode = strMilCivil & bit(frmTotals.chkMilDeadHead.Checked) & bit(frmTotals.chkMilOnlyDeadHead.Checked) & strOnlyMilCivil
             Case ALROLIOUserPrefRules.User
                 'STUFF FROM THE USER RULE
-                strFlight = bit(frmTotals.chkUserIncMil.Checked) & bit(frmTotals.chkUserIncDeadHead.Checked) & bit(frmTotals.chkUserOnlyDeadHead.Checked) & bit(frmTotals.chkUserOnlyMil.Checked)
+                strFilterCode = bit(frmTotals.chkUserIncMil.Checked) & bit(frmTotals.chkUserIncDeadHead.Checked) & bit(frmTotals.chkUserOnlyDeadHead.Checked) & bit(frmTotals.chkUserOnlyMil.Checked)
         End Select
 
         ' Codes that mean the same filter share a clause. "1000" and "0001" drop deadhead legs
         ' only. "1100" and "0101" filter on date alone. "1110" and "0111" keep deadhead legs only.
-        Select Case strFlight
+        Select Case strFilterCode
             Case "0000"
                 ' "0000" drops both military and deadhead legs.
                 strSql = "WHERE (((tblFlightLogPPC.dteDate)>=#" & strMinus48 & _

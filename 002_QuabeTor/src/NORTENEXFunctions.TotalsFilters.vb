@@ -52,7 +52,7 @@ Partial Module NORTENEXFunctions
 		Return strFilter
 	End Function
 
-	Public Function TotalInitialValues(ByVal x As tbtNames, ByVal cmd As PICType) As Integer
+	Public Function TotalInitialValues(ByVal category As tbtNames, ByVal cmd As PICType) As Integer
 		Dim ac As New AcftType
 		Dim strSubCat As String
 		Dim dtResults As DataTable
@@ -60,7 +60,7 @@ Partial Module NORTENEXFunctions
 		ac = frmTotals.cboType.SelectedItem
 		' Each time category maps to its column in tblAnnualTotals, and GrandTotal reads
 		' dblYTDTotals. A category not listed leaves strSubCat as Nothing.
-		Select Case x
+		Select Case category
 			Case tbtNames.Cust01
 				strSubCat = "SubCat12"
 			Case tbtNames.Cust02
@@ -100,12 +100,12 @@ Partial Module NORTENEXFunctions
 		End Select
 		Dim sqlString As String = "SELECT tblAnnualTotals." & strSubCat & " FROM tblAnnualTotals "
 		sqlString &= "WHERE (((tblAnnualTotals.SubCat1)=" & ac.id & ")) ORDER BY tblAnnualTotals.intYear"
-		Dim strError As String
-		DataFunctions.ExecSQL(sqlString, strError, dtResults)
+		Dim strRecCount As String
+		DataFunctions.ExecSQL(sqlString, strRecCount, dtResults)
 
-		If strError = 3 Then
+		If strRecCount = 3 Then
 		Else
-			HandleLegacyDatabase(strError, ac, dtResults)
+			HandleLegacyDatabase(strRecCount, ac, dtResults)
 		End If
 
 		' The first character is the all-aircraft box and the second the command box, matching the
@@ -115,15 +115,15 @@ Partial Module NORTENEXFunctions
 		sqlString = "SELECT tblAnnualTotals." & strSubCat & " FROM tblAnnualTotals "
 		sqlString &= TotalsBitFilter(filter, cmd, ac)
 
-		DataFunctions.ExecSQL(sqlString, strError, dtResults)
+		DataFunctions.ExecSQL(sqlString, strRecCount, dtResults)
 
 		' With no matching rows the total stays 0.
-		Dim x1 As Integer = 0
+		Dim total As Integer = 0
 
 		For Each dr As DataRow In dtResults.Rows
-			x1 += MakeInt(dr(0))
+			total += MakeInt(dr(0))
 		Next
-		Return x1
+		Return total
 	End Function
 
 

@@ -42,7 +42,7 @@ Partial Module NORTENEXFunctions
         Select Case cbo.Name
             Case "cboTakeOff"
                 strEventType = "TakeOff"
-                nEventType = 0
+                nEventType = DataClasses.EventInfo.EvntType.TakeOff
                 dr = frmMain.objdsNORTENEX.tblEventInfoTakeOff.NewRow()
                 ' FindStringExact ignores case, so "takeoff" clashes with "TakeOff". A name
                 ' already in this combo returns True with an empty message; one in another combo
@@ -63,7 +63,7 @@ Partial Module NORTENEXFunctions
                 End If
             Case "cboInflight"
                 strEventType = "InFlight"
-                nEventType = 1
+                nEventType = DataClasses.EventInfo.EvntType.InFlight
                 dr = frmMain.objdsNORTENEX.tblEventInfoInFlight.NewRow()
                 If frmMain.cboTakeOff.FindStringExact(strEventName) <> -1 Then
                     strErrorMsg = "That Event is already a TakeOff Event, please choose another name."
@@ -80,7 +80,7 @@ Partial Module NORTENEXFunctions
                 End If
             Case "cboApproach"
                 strEventType = "Approach"
-                nEventType = 2
+                nEventType = DataClasses.EventInfo.EvntType.Approach
                 dr = frmMain.objdsNORTENEX.tblEventInfoApproach.NewRow()
                 If frmMain.cboTakeOff.FindStringExact(strEventName) <> -1 Then
                     strErrorMsg = "That Event is already a TakeOff Event, please choose another name."
@@ -97,7 +97,7 @@ Partial Module NORTENEXFunctions
                 End If
             Case "cboLand"
                 strEventType = "Landing"
-                nEventType = 3
+                nEventType = DataClasses.EventInfo.EvntType.Landing
                 dr = frmMain.objdsNORTENEX.tblEventInfoLand.NewRow()
                 If frmMain.cboTakeOff.FindStringExact(strEventName) <> -1 Then
                     strErrorMsg = "That Event is already a TakeOff Event, please choose another name."
@@ -180,7 +180,7 @@ Partial Module NORTENEXFunctions
             ' Entries are keyed by seat, event ID and day/night together. Day is stored as
             ' CShort(True), which is -1, and night as 0, and the same values go to the DayOrNt
             ' column.
-            If EventLog(2, x) = intSeat And EventLog(3, x) = intEventInfoID And EventLog(1, x) = CShort(MakeBoolean(bDayNt)) Then
+            If EventLog(2, x) = intSeat And EventLog(3, x) = intEventInfoID And EventLog(1, x) = CShort(bDayNt) Then
                 ListHasItem = True
                 Exit For
             End If
