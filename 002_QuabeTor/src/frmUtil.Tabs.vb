@@ -389,13 +389,13 @@ Partial Public Class frmUtil
                     nI += 1
                 End If
             Next
-            Do While Me.lbAcft.FindStringExact("NewAircraft" & IIf(Len(CStr(nI)) = 1, "0" & CStr(nI), CStr(nI))) <> ListBox.NoMatches
-                nI += 1
-            Loop
             ' Numbers start from a count of existing "NewAircraft" names, move past any name already
             ' listed, and are padded to two digits: 0 gives NewAircraft00, 3 gives NewAircraft03, 12
             ' gives NewAircraft12.
-            Me.txtShortName.Text = "NewAircraft" & IIf(Len(CStr(nI)) = 1, "0" & CStr(nI), CStr(nI))
+            Do
+                Me.txtShortName.Text = "NewAircraft" & IIf(Len(CStr(nI)) = 1, "0" & CStr(nI), CStr(nI))
+                nI += 1
+            Loop While Me.lbAcft.FindStringExact(Me.txtShortName.Text) <> ListBox.NoMatches
             Me.txtMaker.Text = ""
             Me.txtLongName.Text = ""
             ' Clearing the boxes does not re-check any others, because each CheckedChanged handler
