@@ -13,9 +13,9 @@ Partial Module NORTENEXFunctions
         Dim intRows As Integer
 
         Try
-            ' There is no ORDER BY, so rows 0 to 7 are taken in whatever order the table returns
-            ' them. With between one and seven rows, the first missing row throws. The labels set
-            ' before it keep their new text, and the error is shown.
+            ' Rows 0 to 7 are taken in PrefID order. With between one and seven rows, the first
+            ' missing row throws. The labels set before it keep their new text, and the error is
+            ' shown.
             Dim strSQL As String = "SELECT tblUserPref.PrefText FROM tblUserPref WHERE (tblUserPref.PrefID<9) ORDER BY tblUserPref.PrefID"
 
             ExecSQL(strSQL, intRows, Aux)
