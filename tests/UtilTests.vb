@@ -160,7 +160,6 @@ Public Class UtilTests
                 Assert.Equal("C-5|Lockheed Martin|False|1 T-38|Talon|True|2 C172||False|2", Stored("SELECT AcftTypeName, CASE AcftTypeID WHEN 1 THEN txtActMaker ELSE txtLongAcftName END, booFighter, intSeatConfig FROM tblAcftType ORDER BY AcftTypeID"))
                 Assert.Equal("True|True|True|False", Stored("SELECT booFighter, booMilitary, booHighPerformance, booHeavy FROM tblAcftType WHERE AcftTypeID = 2"))
                 Assert.Equal("Galaxy", Stored("SELECT txtLongAcftName FROM tblAcftType WHERE AcftTypeID = 1"))
-                ' A new type's name skips one still listed after an earlier new type was renamed.
                 WithUtilities(f, Sub(u)
                                      u.tbMain.SelectedIndex = 2
                                      ' An edit is saved when the arrow key moves on to the next type.
@@ -168,6 +167,7 @@ Public Class UtilTests
                                      u.txtLongName.Text = "Skyhawk"
                                      PressKey(u.lbAcft, Keys.Down)
                                      Assert.Equal("T-38", u.txtShortName.Text)
+                                     ' A new type's name skips one still listed after an earlier new type was renamed.
                                      u.btnAddAcft.PerformClick() : u.btnAddAcft.PerformClick()
                                      Pick(u.lbAcft, 3)
                                      u.txtShortName.Text = "C-130"
