@@ -315,19 +315,20 @@ Partial Module NORTENEXFunctions
 
         dtNextCrew = f.txtUTC.Text  'take next departure time entered
         ' f.txtUTC holds only a time, so the date starts at day 1, month 1, year 1. Adding the
-        ' base day, month and year and then taking one off each moves the entered time onto the
-        ' TimeBase-shifted UTC date. Example: 14:30 with base day 15, month 6, year Y gives day
-        ' 16, month 7, year Y+1, then the 15th of month 6 of year Y at 14:30.
-        dtNextCrew = DateAdd(DateInterval.Day, _
-            (DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
+        ' base month and year and then taking one off each, then the same with the base day, moves
+        ' the entered time onto the TimeBase-shifted UTC date; the day comes last, so no month
+        ' shortens it. Example: 14:30 with base day 15, month 6, year Y gives month 7, year Y+1,
+        ' then the 1st of month 6 of year Y, then the 15th at 14:30.
         dtNextCrew = DateAdd(DateInterval.Month, _
             (DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, _
             (DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
-        'remove the base day, month and year of the entered time
-        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
+        'remove the base month and year of the entered time, then add the base day
         dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, _
+            (DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
 
         'get start day
         dtNextDayPoint = CDate(dsCrewDay.Tables(0).Rows(0).Item(1))
@@ -396,16 +397,16 @@ Partial Module NORTENEXFunctions
         PTAL = findTimeAloft(f, Rules)
 
         Dim dtNextCrew As Date = f.txtUTC.Text  'take next departure time entered
-        dtNextCrew = DateAdd(DateInterval.Day, _
-            (DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Month, _
             (DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, _
             (DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
-        'remove the base day, month and year of the entered time
-        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
+        'remove the base month and year of the entered time, then add the base day
         dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, _
+            (DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, Date.UtcNow))), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
 
         'get start day
         dtNextDayPoint = f.dtpStart.Value

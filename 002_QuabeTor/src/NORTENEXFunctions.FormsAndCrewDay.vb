@@ -106,16 +106,17 @@ Partial Module NORTENEXFunctions
         Dim li As ListViewItem
         Dim drLastDate As DateTime
         Dim dtNextCrew As DateTime
-        ' CDate of a time-only string yields 1 Jan 0001. Adding today's day, month and year and
-        ' then taking one of each back lands on today at that time. For 14:30 on 5 Mar 2024: Jan 6
-        ' 0001, Apr 6 0001, Apr 6 2025, then back to 5 Mar 2024 14:30.
+        ' CDate of a time-only string yields 1 Jan 0001. Adding today's month and year and then
+        ' taking one of each back lands on the 1st of this month; adding today's day and taking one
+        ' back then lands on today at that time. The day comes last, so no month shortens it. For
+        ' 14:30 on 5 Mar 2024: Apr 1 0001, Apr 1 2025, 1 Mar 2024, then 5 Mar 2024 14:30.
         dtNextCrew = CDate(f.txtUTC.Text)
-        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
-        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
 
         ' Running total of minutes. When it is zero the first period is anchored to the UTC time
         ' box; otherwise it chains from the last row's end time.
@@ -151,12 +152,12 @@ Partial Module NORTENEXFunctions
         'Update dataset row with this info
         Dim dtNextCrew As DateTime
         dtNextCrew = CDate(f.txtUTC.Text)
-        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
-        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
 
         dsCrewDay.Tables(0).Rows(i + 2).Item(0) = f.tbtValue.ValueMinutes
         dsCrewDay.Tables(0).Rows(i + 2).Item(2) = Trim(f.txtNote.Text)
@@ -190,12 +191,12 @@ Partial Module NORTENEXFunctions
 
         dtNextCrew = CDate(f.txtUTC.Text)
 
-        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Month, DatePart(DateInterval.Month, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, DatePart(DateInterval.Year, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
-        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Month, -1, dtNextCrew)
         dtNextCrew = DateAdd(DateInterval.Year, -1, dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, DateAdd(DateInterval.Minute, TimeBase, DateTime.UtcNow)), dtNextCrew)
+        dtNextCrew = DateAdd(DateInterval.Day, -1, dtNextCrew)
 
         dsCrewDay.Tables(0).Rows(i + 2).Delete()
 
