@@ -326,22 +326,21 @@ Partial Module NORTENEXFunctions
 
                 intMinutes += FlightMinutes
             Next
+        End If
 
-            ' These carried-forward rows are read only when at least one non-deadhead flight
-            ' exists, so an empty log shows zero total time.
-            sql = "SELECT tblAnnualTotals.dblYTDTotals " & _
-            "FROM(tblAnnualTotals) WHERE (((tblAnnualTotals.intYear)=0)) OR (((tblAnnualTotals.intYear)=1)) " & _
-            "OR (((tblAnnualTotals.intYear)=2)) OR (((tblAnnualTotals.intYear)=3)) OR (((tblAnnualTotals.intYear)=1930))"
-            ExecSQL(sql, n, r)
-            If n > 0 Then
-                For i = 0 To n - 1
+        ' These carried-forward rows are added whether or not any non-deadhead flight exists.
+        sql = "SELECT tblAnnualTotals.dblYTDTotals " & _
+        "FROM(tblAnnualTotals) WHERE (((tblAnnualTotals.intYear)=0)) OR (((tblAnnualTotals.intYear)=1)) " & _
+        "OR (((tblAnnualTotals.intYear)=2)) OR (((tblAnnualTotals.intYear)=3)) OR (((tblAnnualTotals.intYear)=1930))"
+        ExecSQL(sql, n, r)
+        If n > 0 Then
+            For i = 0 To n - 1
 
-                    Dim yearTotal As Object = r.Rows(i)(0)
+                Dim yearTotal As Object = r.Rows(i)(0)
 
-                    ' Each listed year row is added as minutes. A null value counts as zero.
-                    intMinutes += IIf(IsDBNull(yearTotal), 0, yearTotal)
-                Next
-            End If
+                ' Each listed year row is added as minutes. A null value counts as zero.
+                intMinutes += IIf(IsDBNull(yearTotal), 0, yearTotal)
+            Next
         End If
 
         ' 90000 minutes is 1500 hours of total time.
