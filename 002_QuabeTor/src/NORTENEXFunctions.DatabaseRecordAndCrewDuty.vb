@@ -190,6 +190,7 @@ Partial Module NORTENEXFunctions
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Set Database Path Error")
+            Return False
         End Try
 
         ' The chosen path is written back so the next session finds the same database.
