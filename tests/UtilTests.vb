@@ -210,6 +210,10 @@ Public Class UtilTests
                                      Assert.Equal("150|225", u.tbtPICTotal.ValueMinutes & "|" & u.tbtGrandTotal.ValueMinutes)
                                      Assert.True(u.cb2.Checked And u.cbO3.Checked And Not u.cb3.Checked)
                                  End Sub)
+                ' A type that holds only its PIC and SIC rows gets its Other row alone.
+                NORTENEXFunctions.ExecParams("DELETE FROM tblAnnualTotals WHERE intYear = ?", {0})
+                WithUtilities(f, Sub(u) Assert.Equal(30, u.tbtSICNight.ValueMinutes))
+                Assert.Equal("0 1 2", Stored("SELECT intYear FROM tblAnnualTotals WHERE SubCat1 = 1 ORDER BY intYear"))
                 Assert.Empty(Dialogs.Seen)
             End Using
         Finally

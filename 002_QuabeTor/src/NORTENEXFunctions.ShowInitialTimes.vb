@@ -218,6 +218,7 @@ Partial Module NORTENEXFunctions
         Dim nRecs As Integer
         Dim tmpRetVal As Integer
         Dim strTmp As String
+        Dim strYearRow As String = "SELECT AnnTotalID FROM tblAnnualTotals WHERE intYear = ? AND SubCat1 = ?"
 
         ' New keys are taken above the current table-wide maximum. That way up to three inserted
         ' rows (newID to newID + 2) cannot clash with existing keys.
@@ -243,14 +244,14 @@ Partial Module NORTENEXFunctions
             ' Rows filed under year 1930 become the year-1 row, so they are read as PIC totals.
             strTmp = "UPDATE tblAnnualTotals SET tblAnnualTotals.intYear = " & 1 & " WHERE (((tblAnnualTotals.intYear)=1930) AND ((tblAnnualTotals.SubCat1)=" & CStr(ac.id) & "))"
             ExecSQL(strTmp, nRecs)
-            ' Year 2 holds SIC and year 0 holds Other. Both start with all flags cleared, so their
-            ' totals start at zero.
+            ' Year 2 holds SIC and year 0 holds Other. Each is added only where the type lacks it,
+            ' with all flags cleared, so its totals start at zero.
             strTmp = "INSERT INTO tblAnnualTotals ( AnnTotalID, intYear, SubCat1, CheckArray ) VALUES (" & newID + 1 & ", " & 2 & _
                         ", " & CStr(ac.id) & ", ""00000000000000000"")"
-            ExecSQL(strTmp, nRecs)
+            If ExecParams(strYearRow, New Object() {2, ac.id}, New DataTable) = 0 Then ExecSQL(strTmp, nRecs)
             strTmp = "INSERT INTO tblAnnualTotals ( AnnTotalID, intYear, SubCat1, CheckArray ) VALUES (" & newID + 2 & ", " & 0 & _
                         ", " & CStr(ac.id) & ", ""00000000000000000"")"
-            ExecSQL(strTmp, nRecs)
+            If ExecParams(strYearRow, New Object() {0, ac.id}, New DataTable) = 0 Then ExecSQL(strTmp, nRecs)
             strTmp = "SELECT tblAnnualTotals.* FROM tblAnnualTotals WHERE (((tblAnnualTotals.SubCat1)=" & CStr(ac.id) & "))" & " ORDER BY tblAnnualTotals.intYear"
             ' The same query and ordering as the caller's, so the row indexes there stay valid.
             ExecSQL(strTmp, intRetVal, dt)
